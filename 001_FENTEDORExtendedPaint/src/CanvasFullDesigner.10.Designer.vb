@@ -1,0 +1,4 @@
+Partial Class CanvasFullDesigner
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

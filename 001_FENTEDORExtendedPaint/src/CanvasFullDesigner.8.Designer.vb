@@ -1,0 +1,6 @@
+Imports DevExpress.XtraBars
+
+Partial Class CanvasFullDesigner
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

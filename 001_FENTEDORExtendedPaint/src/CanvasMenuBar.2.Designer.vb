@@ -1,0 +1,54 @@
+Partial Class CanvasMenuBar
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents mnuMain As MenuStrip
+    Friend WithEvents mnuFile As ToolStripMenuItem
+    Friend WithEvents btnNewProject As ToolStripMenuItem
+    Friend WithEvents btnOpenProject As ToolStripMenuItem
+    Friend WithEvents mnuFile_00 As ToolStripSeparator
+    Friend WithEvents btnSave As ToolStripMenuItem
+    Friend WithEvents btnSaveAs As ToolStripMenuItem
+    Friend WithEvents mnuFile_01 As ToolStripSeparator
+    Friend WithEvents btnPNG As ToolStripMenuItem
+    Friend WithEvents mnuExport As ToolStripMenuItem
+    Friend WithEvents btnPNG_2 As ToolStripMenuItem
+    Friend WithEvents btnTIFF As ToolStripMenuItem
+    Friend WithEvents btnBtmap As ToolStripMenuItem
+    Friend WithEvents btnJPG As ToolStripMenuItem
+    Friend WithEvents btnJpgCmyk As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents btnPdfExport As ToolStripMenuItem
+    Friend WithEvents mnuFile_02 As ToolStripSeparator
+    Friend WithEvents btnCloseProject As ToolStripMenuItem
+    Friend WithEvents btnExit As ToolStripMenuItem
+    Friend WithEvents mnuEdit As ToolStripMenuItem
+    Friend WithEvents btnUndo As ToolStripMenuItem
+    Friend WithEvents btnRedo As ToolStripMenuItem
+    Friend WithEvents mnuEdit_00 As ToolStripSeparator
+    Friend WithEvents btnCopy As ToolStripMenuItem
+    Friend WithEvents btnPaste As ToolStripMenuItem
+    Friend WithEvents btnPasteImaheFromClipbaord As ToolStripMenuItem
+    Friend WithEvents mnuEdit_01 As ToolStripSeparator
+    Friend WithEvents btnSelectAll As ToolStripMenuItem
+    Friend WithEvents btnClearSelection As ToolStripMenuItem
+    Friend WithEvents mnuEdit_02 As ToolStripSeparator
+    Friend WithEvents btnProjectResize As ToolStripMenuItem
+    Friend WithEvents btnChangeBackground As ToolStripMenuItem
+    Friend WithEvents mnuLayers As ToolStripMenuItem
+    Friend WithEvents mnuAlignToProject As ToolStripMenuItem
+    Friend WithEvents mnuAlignment As ToolStripMenuItem
+    Friend WithEvents mnuArrangeLayers As ToolStripMenuItem
+    Friend WithEvents mnuLayers_01 As ToolStripSeparator
+    Friend WithEvents mnuAlignToCurrent As ToolStripMenuItem
+    Friend WithEvents btnWidthSame As ToolStripMenuItem
+    Friend WithEvents btnHeightSame As ToolStripMenuItem
+    Friend WithEvents btnSizeSame As ToolStripMenuItem
+    Friend WithEvents mnuLayers_02 As ToolStripSeparator
+    Friend WithEvents btnHorSpacing As ToolStripMenuItem
+    Friend WithEvents btnVerSpacing As ToolStripMenuItem
+    Friend WithEvents btnHorSpacingRem As ToolStripMenuItem
+    Friend WithEvents btnVerSpacingRem As ToolStripMenuItem
+    Friend WithEvents mnuDraw As ToolStripMenuItem
+    Friend WithEvents mnuSvgImage As ToolStripMenuItem
+    Friend WithEvents mnuImportSvg As ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class CanvasMenuBar
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents btnSendBackward As ToolStripMenuItem
+    Friend WithEvents btnBringForeward As ToolStripMenuItem
+    Friend WithEvents btnBringToFront As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents btnAlign2ObjectMidCent As ToolStripMenuItem
+    Friend WithEvents mnuNormalText As ToolStripMenuItem
+    Friend WithEvents mnuRichText As ToolStripMenuItem
+    Friend WithEvents mnuDraw_00 As ToolStripSeparator
+    Friend WithEvents mnuAddImage As ToolStripMenuItem
+    Friend WithEvents mnuAddQrCode As ToolStripMenuItem
+    Friend WithEvents mnuDraw_01 As ToolStripSeparator
+    Friend WithEvents mnuLine As ToolStripMenuItem
+    Friend WithEvents mnuPolyline As ToolStripMenuItem
+    Friend WithEvents mnuCurve As ToolStripMenuItem
+    Friend WithEvents mnuFreeHand As ToolStripMenuItem
+    Friend WithEvents mnuDraw_02 As ToolStripSeparator
+    Friend WithEvents mnuTriangle As ToolStripMenuItem
+    Friend WithEvents mnuNormalTriangle As ToolStripMenuItem
+    Friend WithEvents mnuLeftTriangle As ToolStripMenuItem
+    Friend WithEvents mnuRightTriangle As ToolStripMenuItem
+    Friend WithEvents mnuRect As ToolStripMenuItem
+    Friend WithEvents mnuSquare As ToolStripMenuItem
+    Friend WithEvents mnuRectangle As ToolStripMenuItem
+    Friend WithEvents mnuTrapezoid As ToolStripMenuItem
+    Friend WithEvents mnuNormalTrapezoid As ToolStripMenuItem
+    Friend WithEvents mnuLeftTrapezoid As ToolStripMenuItem
+    Friend WithEvents mnuRightTrapezoid As ToolStripMenuItem
+    Friend WithEvents mnuDiamond As ToolStripMenuItem
+    Friend WithEvents mnuParallelogram As ToolStripMenuItem
+    Friend WithEvents mnuPentagon As ToolStripMenuItem
+    Friend WithEvents mnuHexagon As ToolStripMenuItem
+    Friend WithEvents mnuDraw_03 As ToolStripSeparator
+    Friend WithEvents mnuCircle As ToolStripMenuItem
+    Friend WithEvents mnuEllipse As ToolStripMenuItem
+    Friend WithEvents mnuDraw_04 As ToolStripSeparator
+    Friend WithEvents mnuArrow As ToolStripMenuItem
+    Friend WithEvents mnuPoint As ToolStripMenuItem
+    Friend WithEvents mnuPoint_1 As ToolStripMenuItem
+    Friend WithEvents mnuPoint_2 As ToolStripMenuItem
+    Friend WithEvents mnuPoint_3 As ToolStripMenuItem
+    Friend WithEvents mnuPoint_4 As ToolStripMenuItem
+    Friend WithEvents mnuPoint_5 As ToolStripMenuItem
+    Friend WithEvents mnuPoint_6 As ToolStripMenuItem
+    Friend WithEvents mnuStar As ToolStripMenuItem
+    Friend WithEvents mnu4CorStar As ToolStripMenuItem
+    Friend WithEvents mnu5CorStar_1 As ToolStripMenuItem
+    Friend WithEvents mnu5CorStar_2 As ToolStripMenuItem
+    Friend WithEvents mnu6CorStar As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As ToolStripSeparator
+    Friend WithEvents mnuCustomStar As ToolStripMenuItem
+End Class
