@@ -33,28 +33,17 @@ Partial Public Class Annotater
         _IsLoading = False
     End Sub
 
-    Public _tPts As New System.Drawing.Drawing2D.GraphicsPath
 
-    Public _IsResizing As eResizing = eResizing.None
-    Public _AnnotaterType As ObjectModes = ObjectModes.Text
 
-    Public _BorderType As eBorderType = eBorderType.None
 
-    Public _TextType As eTextType = eTextType.Normal
 
-    Public _BackgroundFlip As BackgroundFlip = BackgroundFlip.None
 
     ' Handdled Item
 
     ' Rating
-    Public _RatingBackColor As SerialColor = New SerialColor(Color.Gray)
-    Public _RatingColor As SerialColor = New SerialColor(Color.Gold)
 
-    Public _LayerMode As LayerModes = LayerModes.None
 
-    Public _ShadowScale As Double = 1.0
 
-    Public _BarcodeType As BarcodeTypes = BarcodeTypes.Text
 
     Public _MyMatrix As Drawing2D.Matrix
 
@@ -581,7 +570,7 @@ Partial Public Class Annotater
                         ' The RTF is converted to HTML so HtmlRenderer can measure it.
                         ' Right-to-left text is wrapped in a dir=rtl div so it is laid out in that
                         ' direction.
-                        Dim html As String = RtfPipe.Rtf.ToHtml(RtfText, Nothing)
+                        Dim html As String = RtfPipe.Rtf.ToHtml(RtfText)
                         If IsRTL() Then html = "<div dir=rtl>" & html & "</div>"
                         Dim htmlSize As SizeF = HtmlRender.MeasureGdiPlus(gr, html, maxWidth, Nothing, Nothing, Nothing)
                         ' The height adds the vertical margins plus a further 40 pixels. The width

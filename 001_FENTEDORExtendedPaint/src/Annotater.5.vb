@@ -75,7 +75,7 @@ Partial Public Class Annotater
     ''' Deserialisation goes through this setter, so it raises no event and triggers no redraw.
     ''' </summary>
     <Xml.Serialization.XmlElementAttribute("BarcodeBackColor")>
-    <ComponentModel.Browsable(False)>
+    <System.ComponentModel.Browsable(False)>
     Public Property SBarcodeBackColor() As Structures.SerialColor
         Get
             Return New Structures.SerialColor(_BarcodeBackColor)

@@ -19,7 +19,7 @@ Partial Public Class Annotater
 #Region "Drawing"
 
 	Public Sub DrawPoint()
-		Using bX As New Bitmap(ObjectWidth, ObjectHeight)
+		Using bX As New Bitmap(CInt(ObjectWidth), CInt(ObjectHeight))
 			Using gfx As Graphics = Graphics.FromImage(bX)
 				gfx.CompositingQuality = CompositingQuality.HighQuality
 				gfx.InterpolationMode = InterpolationMode.HighQualityBicubic
@@ -67,8 +67,8 @@ Partial Public Class Annotater
                         ' Example: 70 percent gives Floor(3.5) = 3 filled stars, and the other 2
                         ' are drawn in the back colour.
                         n = Math.Floor(RatingPorgress / 100 * 5)
-                        Dim bImg As Image = ImageTools.Convertor.ImageFromSvg(My.Resources.base_star.Replace("_color_", Colors.ColorHelper.ColorToHEX(RatingBackColor.ToColor())), ObjectHeight)
-                        Dim fImg As Image = ImageTools.Convertor.ImageFromSvg(My.Resources.base_star.Replace("_color_", Colors.ColorHelper.ColorToHEX((RatingColor.ToColor))), ObjectHeight)
+                        Dim bImg As Image = ImageTools.Convertor.ImageFromSvg(My.Resources.base_star.Replace("_color_", FENTEDOR.Colors.ColorHelper.ColorToHEX(RatingBackColor.ToColor())), ObjectHeight)
+                        Dim fImg As Image = ImageTools.Convertor.ImageFromSvg(My.Resources.base_star.Replace("_color_", FENTEDOR.Colors.ColorHelper.ColorToHEX((RatingColor.ToColor))), ObjectHeight)
                         If RotateAngle = 90 Then
                             bImg.RotateFlip(RotateFlipType.Rotate90FlipNone)
                             fImg.RotateFlip(RotateFlipType.Rotate90FlipNone)

@@ -147,7 +147,7 @@ Partial Public Class CanvasBase
 #Region "Events"
 
     Public Event CanvasResize As CanvasResizeEventHandler
-    Public Event IsSelected As IsSelectedEventHandler
+    Public Event IsSelected As Annotater.IsSelectedEventHandler
     Public Event NoneSelected As NoneSelectedEventHandler
     Public Event AddText As AddTextEventHandler
     Public Event AddImage As AddImageEventHandler

@@ -16,7 +16,7 @@ Partial Public Class CanvasBase
     Private ptsResizeRectTopLeft() As PointF = New PointF(-1) {}
     Private ptsResizeRectBottomLeft() As PointF = New PointF(-1) {}
     Private _actionIntex As System.Int32 = 0
-    Private NewHistoryController As HistoryItems = New HistoryItems()
+    Friend NewHistoryController As HistoryItems = New HistoryItems()
     Private _R1 As Integer = 0
     Private _R2 As New RectangleF
     Private _R3 As String = ""
@@ -50,9 +50,9 @@ Partial Public Class CanvasBase
     Private _Selectable As Boolean = True
     Private _Points As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
     Private _gPath As GraphicsPath = New GraphicsPath
-    Dim IsMouseDown As Boolean = False
+    Friend IsMouseDown As Boolean = False
     Dim SkipBuffer As Boolean = False
-    Dim PreventPaint As Boolean = False
+    Friend PreventPaint As Boolean = False
     Public ContrllingUndoRedo As Boolean = False
     Public Sub New()
 

@@ -182,6 +182,7 @@ Partial Public Class CanvasBase
                 ' to work from.
                 If IsMouseOver_Rotate(e.Location) Then
                     MouseRotating = True
+                    MovingAnnoID = CurrentAnnotator.ID : oldRot = CurrentAnnotator.RotateAngle : oldRec = CurrentAnnotator.Rect
                     CurrentAnnotator.IsLoading = True
                     Cursor.Current = CurrentAnnotator.MakeCursor(eCursorType.Rot)
                     Exit Sub

@@ -384,7 +384,7 @@ Partial Public Class CanvasBase
             SelectionRectImage = Nothing
         End If
 
-        SelectionRectImage = New Bitmap(OuterRect.Width, OuterRect.Height)
+        SelectionRectImage = New Bitmap(CInt(OuterRect.Width), CInt(OuterRect.Height))
         Using g As Graphics = Graphics.FromImage(SelectionRectImage)
             g.SmoothingMode = SmoothingMode.AntiAlias
 

@@ -312,37 +312,37 @@ Partial Public Class CanvasFullDesigner
     ''' Run activation event
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event RunAct As RunActEventHandler
+    Public Event RunAct As CanvasMenuBar.ActivateEventHandler
     ''' <summary>
     ''' Share additional details to the caller
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event Details As DetailsEventHandler
+    Public Event Details As CanvasMenuBar.DetailsEventHandler
     ''' <summary>
     ''' Run update event
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event RunUpdate As RunUpdateEventHandler
+    Public Event RunUpdate As CanvasMenuBar.RunUpdateEventHandler
     ''' <summary>
     ''' Display about information event
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event AboutMe As AboutMeEventHandler
+    Public Event AboutMe As CanvasMenuBar.AboutMeEventHandler
     ''' <summary>
     ''' Add shape event
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event AddShape As AddShapeEventHandler
+    Public Event AddShape As CanvasMenuBar.AddShapeEventHandler
     ''' <summary>
     ''' Call setings panel
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event CallOptions As CallOptionsEventHandler
+    Public Event CallOptions As CanvasMenuBar.CallOptionsEventHandler
     ''' <summary>
     ''' Close application event
     ''' </summary>
     ''' <remarks>Spec. Canvas tools</remarks>
-    Public Event CloseApplication As CloseApplicationEventHandler
+    Public Event CloseApplication As CanvasMenuBar.CloseApplicationEventHandler
 
 #Region "Properties"
 

@@ -295,6 +295,11 @@
         [in]
         cm
         mm
+        ''' <summary>The long names that frmResizeImage uses for the same units.</summary>
+        Pixels = px
+        Inches = [in]
+        Centimeters = cm
+        Milimeters = mm
     End Enum
 End Module
 

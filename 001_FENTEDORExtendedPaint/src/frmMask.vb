@@ -43,7 +43,7 @@ Public Class frmMask
     ''' Zero RGB rows and a zero offset row turn every pixel black while keeping its alpha, e.g.
     ''' (255,0,0,128) becomes (0,0,0,128).
     ''' </summary>
-    Public Function doRecolorImage(ByVal image As Image, _val As Color) As Bitmap
+    Public Shared Function doRecolorImage(ByVal image As Image, _val As Color) As Bitmap
         Dim colorMatrix As ColorMatrix = New ColorMatrix(New Single()() {New Single(4) {},
           New Single(4) {},
           New Single(4) {},

@@ -1,0 +1,60 @@
+Imports System.ComponentModel
+
+''' <summary>Shows UserControl in a drop-down under Parent while IsVisible is set: placed by
+''' HorizontalPlacement, at least MinWidth wide (-1: the control's width), fading in over
+''' AnimationSpeed milliseconds (0: at once), closing on a click elsewhere when AutoClose is set.</summary>
+Public Class Popup
+    Inherits Component
+
+    Public Enum ePlacement
+        Left
+        Center
+        Right
+    End Enum
+
+    Private _dropDown As ToolStripDropDown
+
+    Public Property AnimationSpeed As Integer
+    Public Property AutoClose As Boolean = True
+    Public Property HorizontalPlacement As ePlacement = ePlacement.Left
+    Public Property MinWidth As Integer = -1
+    Public Property Parent As Control
+    Public Property UserControl As Control
+
+    Public Property IsVisible As Boolean
+        Get
+            Return _dropDown IsNot Nothing AndAlso _dropDown.Visible
+        End Get
+        Set(value As Boolean)
+            If value = IsVisible Then Return
+            If value Then Show() Else _dropDown.Close()
+        End Set
+    End Property
+
+    Private Sub Show()
+        If Parent Is Nothing OrElse UserControl Is Nothing Then Return
+        If MinWidth > 0 Then UserControl.Width = Math.Max(UserControl.Width, MinWidth)
+        _dropDown?.Dispose()
+        _dropDown = New ToolStripDropDown With {.AutoClose = AutoClose, .Padding = Padding.Empty}
+        _dropDown.Items.Add(New ToolStripControlHost(UserControl) With {.Margin = Padding.Empty, .Padding = Padding.Empty})
+        Dim x = If(HorizontalPlacement = ePlacement.Left, 0,
+                   If(HorizontalPlacement = ePlacement.Center, (Parent.Width - UserControl.Width) \ 2, Parent.Width - UserControl.Width))
+        If AnimationSpeed > 0 Then
+            _dropDown.Opacity = 0
+            Dim started = Environment.TickCount
+            Dim t As New Timer With {.Interval = 15}
+            AddHandler t.Tick, Sub()
+                                   _dropDown.Opacity = Math.Min(1, (Environment.TickCount - started) / AnimationSpeed)
+                                   If _dropDown.Opacity >= 1 Then t.Dispose()
+                               End Sub
+            t.Start()
+        End If
+        _dropDown.Show(Parent, New Point(x, Parent.Height))
+    End Sub
+
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then _dropDown?.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
+End Class

@@ -1,0 +1,90 @@
+Imports System.ComponentModel
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Repository
+
+''' <summary>The settings of a PaddingEditor or FontStyleEditor: a button edit whose button opens a popup.</summary>
+Public Class RepositoryItemPopupValueEdit
+    Inherits RepositoryItemButtonEdit
+
+    Public Property PopupFormSize As Size = New Size(200, 150)
+    Public Property PopupFormMinSize As Size
+    Public Property PopupSizeable As Boolean = True
+    Public Property ShowPopupCloseButton As Boolean = True
+End Class
+
+''' <summary>A box showing a value as text, whose buttons open a popup (the Content) to edit the value.
+''' While the popup is open the editor counts as focused, as the callers apply only focused changes.</summary>
+Public MustInherit Class PopupValueEdit
+    Inherits ButtonEdit
+
+    Private _popup As ToolStripDropDown
+
+    Public Sub New()
+        Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    End Sub
+
+    Protected Overrides Function CreateProperties() As RepositoryItem
+        Return New RepositoryItemPopupValueEdit()
+    End Function
+
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+    Public Shadows ReadOnly Property Properties As RepositoryItemPopupValueEdit
+        Get
+            Return CType(MyBase.Properties, RepositoryItemPopupValueEdit)
+        End Get
+    End Property
+
+    Public Overrides ReadOnly Property Focused As Boolean
+        Get
+            Return MyBase.Focused OrElse (_popup IsNot Nothing AndAlso _popup.Visible)
+        End Get
+    End Property
+
+    ''' <summary>The controls the popup shows, set to the current value.</summary>
+    Protected MustOverride Function CreateContent() As Control
+
+    Protected Overrides Sub OnButtonPressed(e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+        MyBase.OnButtonPressed(e)
+        ShowPopup()
+    End Sub
+
+    Private Sub ShowPopup()
+        _popup?.Dispose()
+        Dim p = Properties
+        Dim panel As New Panel With {.Size = p.PopupFormSize, .MinimumSize = p.PopupFormMinSize, .Font = Font}
+        Dim content = CreateContent()
+        content.Dock = DockStyle.Fill
+        panel.Controls.Add(content)
+        If p.ShowPopupCloseButton Then
+            Dim close As New Button With {.Text = "Close", .Dock = DockStyle.Bottom}
+            AddHandler close.Click, Sub() ClosePopup()
+            panel.Controls.Add(close)
+        End If
+        If p.PopupSizeable Then
+            ' A grip in the bottom right corner: dragging it resizes the popup.
+            Dim grip As New Label With {.Text = "◢", .AutoSize = True, .Cursor = Cursors.SizeNWSE, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
+            grip.Location = New Point(panel.Width - grip.PreferredWidth, panel.Height - grip.PreferredHeight)
+            AddHandler grip.MouseMove, Sub(s, e)
+                                           If e.Button <> MouseButtons.Left Then Return
+                                           Dim pt = panel.PointToClient(grip.PointToScreen(e.Location))
+                                           panel.Size = New Size(Math.Max(pt.X, 20), Math.Max(pt.Y, 20))
+                                           _popup.Items(0).Size = panel.Size
+                                       End Sub
+            panel.Controls.Add(grip)
+            grip.BringToFront()
+        End If
+        _popup = New ToolStripDropDown With {.Padding = Padding.Empty}
+        _popup.Items.Add(New ToolStripControlHost(panel) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = panel.Size})
+        _popup.Show(Me, New Point(0, Height))
+    End Sub
+
+    Private Sub ClosePopup()
+        _popup?.Close()
+    End Sub
+
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then _popup?.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
+End Class
