@@ -18,6 +18,9 @@ Public Class LibrariesTests
         Assert.AreEqual("#80123456", ColorHelper.ColorToHEX(half))
         Assert.AreEqual(half.ToArgb(), ColorHelper.HEXtoColor(ColorHelper.ColorToHEX(half)).ToArgb())
         Assert.AreEqual(Color.Red.ToArgb(), ColorHelper.HEXtoColor("#f00").ToArgb())
+        ' The other colour forms an SVG's colour list holds.
+        Assert.AreEqual(Color.FromArgb(128, 0, 128, 255).ToArgb(), ColorHelper.HEXtoColor("rgba(0, 128, 100%, 0.5)").ToArgb())
+        Assert.AreEqual(Color.Red.ToArgb(), ColorHelper.HEXtoColor("red").ToArgb())
     End Sub
 
     <Test>

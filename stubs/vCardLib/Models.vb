@@ -81,7 +81,7 @@ Namespace Models
         End Function
 
         ''' <summary>RFC 2426 text escaping: backslash, comma, semicolon and line breaks.</summary>
-        Friend Shared Function Escape(s As String) As String
+        Private Shared Function Escape(s As String) As String
             If s Is Nothing Then Return ""
             Return s.Replace("\", "\\").Replace(",", "\,").Replace(";", "\;").Replace(vbCrLf, "\n").Replace(vbLf, "\n")
         End Function

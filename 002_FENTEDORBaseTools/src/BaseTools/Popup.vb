@@ -34,9 +34,14 @@ Public Class Popup
     Private Sub Show()
         If Parent Is Nothing OrElse UserControl Is Nothing Then Return
         If MinWidth > 0 Then UserControl.Width = Math.Max(UserControl.Width, MinWidth)
-        _dropDown?.Dispose()
-        _dropDown = New ToolStripDropDown With {.AutoClose = AutoClose, .Padding = Padding.Empty}
-        _dropDown.Items.Add(New ToolStripControlHost(UserControl) With {.Margin = Padding.Empty, .Padding = Padding.Empty})
+        ' One drop-down for the component, so that closing it never disposes UserControl.
+        If _dropDown Is Nothing Then _dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
+        If _dropDown.Items.Count = 0 OrElse CType(_dropDown.Items(0), ToolStripControlHost).Control IsNot UserControl Then
+            _dropDown.Items.Clear()
+            _dropDown.Items.Add(New ToolStripControlHost(UserControl) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False})
+        End If
+        _dropDown.Items(0).Size = UserControl.Size
+        _dropDown.AutoClose = AutoClose
         Dim x = If(HorizontalPlacement = ePlacement.Left, 0,
                    If(HorizontalPlacement = ePlacement.Center, (Parent.Width - UserControl.Width) \ 2, Parent.Width - UserControl.Width))
         If AnimationSpeed > 0 Then

@@ -13,8 +13,9 @@ Namespace Global.FENTEDOR.DataBase
             End Using
         End Function
 
-        ''' <summary>The object of template's type that the XML holds.</summary>
+        ''' <summary>The object of template's type that the XML holds; the template itself for no XML.</summary>
         Public Shared Function DeserializeObject(Of T)(xml As String, template As T) As T
+            If String.IsNullOrEmpty(xml) Then Return template
             Using sr As New StringReader(xml)
                 Return CType(New XmlSerializer(template.GetType()).Deserialize(sr), T)
             End Using

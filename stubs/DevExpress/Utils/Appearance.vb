@@ -52,34 +52,16 @@ Namespace DevExpress.Utils
         Public Property UseForeColor As Boolean
         Public Property UseFont As Boolean
         Public Property UseTextOptions As Boolean
-        Public Property UseBorderColor As Boolean
-        Public Property UseImage As Boolean
     End Class
 
     Public Class TextOptions
         Public Property HAlignment As HorzAlignment
-        Public Property VAlignment As VertAlignment
-        Public Property WordWrap As WordWrap
-
-        ''' <summary>The ContentAlignment these options stand for (Near/Top where default).</summary>
-        Public Function ToContentAlignment() As ContentAlignment
-            Dim col As Integer = If(HAlignment = HorzAlignment.Center, 1, If(HAlignment = HorzAlignment.Far, 2, 0))
-            Dim row As Integer = If(VAlignment = VertAlignment.Center OrElse VAlignment = VertAlignment.Default, 1, If(VAlignment = VertAlignment.Bottom, 2, 0))
-            Return CType(1 << (row * 4 + col), ContentAlignment)
-        End Function
     End Class
-
-    Public Enum WordWrap
-        [Default]
-        Wrap
-        NoWrap
-    End Enum
 
     ''' <summary>Colours, font and text options of a control part. Changed is raised on each change so the owner can apply it.</summary>
     Public Class AppearanceObject
         Private _backColor As Color = Color.Empty
         Private _foreColor As Color = Color.Empty
-        Private _borderColor As Color = Color.Empty
         Private _font As Font
 
         Public Event Changed As EventHandler
@@ -98,8 +80,6 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
-        Public Property BackColor2 As Color = Color.Empty
-
         Public Property ForeColor As Color
             Get
                 Return _foreColor
@@ -107,17 +87,6 @@ Namespace DevExpress.Utils
             Set(value As Color)
                 _foreColor = value
                 Options.UseForeColor = Not value.IsEmpty
-                OnChanged()
-            End Set
-        End Property
-
-        Public Property BorderColor As Color
-            Get
-                Return _borderColor
-            End Get
-            Set(value As Color)
-                _borderColor = value
-                Options.UseBorderColor = Not value.IsEmpty
                 OnChanged()
             End Set
         End Property
@@ -132,20 +101,6 @@ Namespace DevExpress.Utils
                 OnChanged()
             End Set
         End Property
-
-        Public Sub Assign(source As AppearanceObject)
-            _backColor = source._backColor
-            _foreColor = source._foreColor
-            _borderColor = source._borderColor
-            _font = source._font
-            Options.UseBackColor = source.Options.UseBackColor
-            Options.UseForeColor = source.Options.UseForeColor
-            Options.UseFont = source.Options.UseFont
-            Options.UseTextOptions = source.Options.UseTextOptions
-            TextOptions.HAlignment = source.TextOptions.HAlignment
-            TextOptions.VAlignment = source.TextOptions.VAlignment
-            OnChanged()
-        End Sub
 
         ''' <summary>Puts the used values on a WinForms control.</summary>
         Public Sub ApplyTo(c As Control)
@@ -181,15 +136,7 @@ Namespace DevExpress.Utils
             Me.Key = key
         End Sub
         Public ReadOnly Property Key As Keys
-        Public ReadOnly Property IsExist As Boolean
-            Get
-                Return Key <> Keys.None
-            End Get
-        End Property
         Public Shared ReadOnly Property Empty As New KeyShortcut(Keys.None)
-        Public Overrides Function ToString() As String
-            Return If(IsExist, New KeysConverter().ConvertToString(Key), "")
-        End Function
     End Class
 
 End Namespace

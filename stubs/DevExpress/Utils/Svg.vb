@@ -1,10 +1,12 @@
 ' Stand-in for the DevExpress WinForms control suite, which can't be had here: the SVG image holder and image options.
-Imports System.IO
+Imports System.ComponentModel
+Imports System.Globalization
 
 Namespace DevExpress.Utils.Svg
 
-    ''' <summary>An SVG document kept as its text.</summary>
-    <Serializable>
+    ''' <summary>An SVG document kept as its text. A .resx entry of this type may hold the SVG text (or its
+    ''' UTF-8 bytes): the converter below makes the image from it.</summary>
+    <Serializable, TypeConverter(GetType(SvgImageConverter))>
     Public Class SvgImage
         Public Sub New()
             Me.New("<svg xmlns=""http://www.w3.org/2000/svg""/>")
@@ -12,28 +14,33 @@ Namespace DevExpress.Utils.Svg
         Public Sub New(svgText As String)
             Me.SvgText = svgText
         End Sub
-        Public Sub New(stream As Stream)
-            Using reader As New StreamReader(stream)
-                SvgText = reader.ReadToEnd()
-            End Using
-        End Sub
-
         Public ReadOnly Property SvgText As String
-
-        Public Shared Function FromStream(stream As Stream) As SvgImage
-            Return New SvgImage(stream)
-        End Function
-        Public Shared Function FromFile(path As String) As SvgImage
-            Return New SvgImage(File.ReadAllText(path))
-        End Function
-
-        Public Sub Save(stream As Stream)
-            Dim bytes = Text.Encoding.UTF8.GetBytes(SvgText)
-            stream.Write(bytes, 0, bytes.Length)
-        End Sub
 
         Public Overrides Function ToString() As String
             Return SvgText
+        End Function
+    End Class
+
+    Public Class SvgImageConverter
+        Inherits TypeConverter
+
+        Public Overrides Function CanConvertFrom(context As ITypeDescriptorContext, sourceType As Type) As Boolean
+            Return sourceType Is GetType(String) OrElse sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+
+        Public Overrides Function ConvertFrom(context As ITypeDescriptorContext, culture As CultureInfo, value As Object) As Object
+            If TypeOf value Is String Then Return New SvgImage(CStr(value))
+            If TypeOf value Is Byte() Then Return New SvgImage(Text.Encoding.UTF8.GetString(CType(value, Byte())))
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
+
+        Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
+            Return destinationType Is GetType(String) OrElse MyBase.CanConvertTo(context, destinationType)
+        End Function
+
+        Public Overrides Function ConvertTo(context As ITypeDescriptorContext, culture As CultureInfo, value As Object, destinationType As Type) As Object
+            If destinationType Is GetType(String) AndAlso TypeOf value Is SvgImage Then Return CType(value, SvgImage).SvgText
+            Return MyBase.ConvertTo(context, culture, value, destinationType)
         End Function
     End Class
 
@@ -72,7 +79,6 @@ Namespace DevExpress.Utils
         Public Property ImageIndex As Integer = -1
         Public Property AllowGlyphSkinning As DefaultBoolean = DefaultBoolean.Default
         Public Property Location As XtraEditors.ImageLocation = XtraEditors.ImageLocation.Default
-        Public Property ImageToTextAlignment As XtraEditors.ImageAlignToText
     End Class
 
 End Namespace

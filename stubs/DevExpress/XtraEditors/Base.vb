@@ -17,14 +17,6 @@ Namespace DevExpress.XtraEditors
         BottomRight
     End Enum
 
-    Public Enum ImageAlignToText
-        None
-        LeftCenter
-        RightCenter
-        TopCenter
-        BottomCenter
-    End Enum
-
     ''' <summary>A Form whose Appearance (font, colours) is put on the form.</summary>
     Public Class XtraForm
         Inherits Form
@@ -87,8 +79,6 @@ Namespace DevExpress.XtraEditors.Repository
         Private _readOnly As Boolean
 
         Public Event PropertiesChanged As EventHandler
-        Public Event EditValueChanged As EventHandler
-        Public Event EditValueChanging As Controls.ChangingEventHandler
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub() OnPropertiesChanged()
@@ -98,7 +88,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Name As String = ""
         Public Property AutoHeight As Boolean = True
         Public Property AllowMouseWheel As Boolean = True
-        Public Property Tag As Object
 
         Public Property BorderStyle As Controls.BorderStyles
             Get
@@ -120,9 +109,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
-        ''' <summary>The editor this item's settings belong to when it is a control's own item.</summary>
-        Public Property OwnerEdit As BaseEdit
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initCount += 1
         End Sub
@@ -130,14 +116,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _initCount > 0 Then _initCount -= 1
             OnPropertiesChanged()
-        End Sub
-
-        Public Sub BeginUpdate()
-            BeginInit()
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
         End Sub
 
         Public ReadOnly Property IsLoading As Boolean
@@ -160,14 +138,6 @@ Namespace DevExpress.XtraEditors.Repository
         Protected Overridable Function CreateEditorInstance() As BaseEdit
             Return New TextEdit()
         End Function
-
-        Friend Sub RaiseEditValueChanged(sender As Object, e As EventArgs)
-            RaiseEvent EditValueChanged(sender, e)
-        End Sub
-
-        Friend Sub RaiseEditValueChanging(sender As Object, e As Controls.ChangingEventArgs)
-            RaiseEvent EditValueChanging(sender, e)
-        End Sub
     End Class
 
 End Namespace
@@ -185,7 +155,6 @@ Namespace DevExpress.XtraEditors
         Private _settingValue As Boolean
 
         Public Event EditValueChanged As EventHandler
-        Public Event EditValueChanging As Controls.ChangingEventHandler
 
         Public Sub New()
             SetProperties(CreateProperties())
@@ -208,7 +177,6 @@ Namespace DevExpress.XtraEditors
         Public Sub SetProperties(item As Repository.RepositoryItem)
             If _properties IsNot Nothing Then RemoveHandler _properties.PropertiesChanged, AddressOf PropertiesChangedHandler
             _properties = item
-            If item.OwnerEdit Is Nothing Then item.OwnerEdit = Me
             AddHandler item.PropertiesChanged, AddressOf PropertiesChangedHandler
             OnPropertiesChanged()
         End Sub
@@ -240,14 +208,13 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Object)
                 If Object.Equals(value, _editValue) Then Return
-                Dim args As New Controls.ChangingEventArgs(_editValue, value)
-                RaiseEvent EditValueChanging(Me, args)
-                Properties.RaiseEditValueChanging(Me, args)
-                If args.Cancel Then
-                    ShowEditValue(_editValue)
+                If Properties.IsLoading Then
+                    ' The designer's values (between BeginInit and EndInit) are taken without events.
+                    _editValue = value
+                    ShowEditValue(value)
                     Return
                 End If
-                _editValue = args.NewValue
+                _editValue = value
                 If Not _settingValue Then
                     _settingValue = True
                     Try
@@ -278,7 +245,6 @@ Namespace DevExpress.XtraEditors
 
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-            Properties.RaiseEditValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Public Property [ReadOnly] As Boolean
@@ -338,27 +304,12 @@ Namespace DevExpress.XtraEditors
             AddHandler inner.KeyPress, Sub(s, e) OnKeyPress(e)
             AddHandler inner.MouseDown, Sub(s, e) OnMouseDown(e)
             AddHandler inner.MouseUp, Sub(s, e) OnMouseUp(e)
+            AddHandler inner.MouseWheel, Sub(s, e) OnMouseWheel(e)
             AddHandler inner.Click, Sub(s, e) OnClick(e)
             AddHandler inner.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler inner.GotFocus, Sub(s, e) ForwardFocus(True, e)
             AddHandler inner.LostFocus, Sub(s, e) ForwardFocus(False, e)
         End Sub
     End Class
-
-End Namespace
-
-Namespace DevExpress.XtraEditors.Controls
-
-    Public Class ChangingEventArgs
-        Inherits CancelEventArgs
-        Public Sub New(oldValue As Object, newValue As Object)
-            Me.OldValue = oldValue
-            Me.NewValue = newValue
-        End Sub
-        Public ReadOnly Property OldValue As Object
-        Public Property NewValue As Object
-    End Class
-
-    Public Delegate Sub ChangingEventHandler(sender As Object, e As ChangingEventArgs)
 
 End Namespace

@@ -311,16 +311,6 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub OnButtonPressed(e As Controls.ButtonPressedEventArgs)
         End Sub
 
-        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-            For Each eb In Properties.Buttons
-                If eb.Shortcut IsNot Nothing AndAlso eb.Shortcut.IsExist AndAlso eb.Shortcut.Key = keyData Then
-                    PerformClick(eb)
-                    Return True
-                End If
-            Next
-            Return MyBase.ProcessCmdKey(msg, keyData)
-        End Function
-
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then _tips.Dispose()
             MyBase.Dispose(disposing)

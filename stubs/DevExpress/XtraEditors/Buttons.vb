@@ -29,7 +29,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property ImageOptions As New SimpleButtonImageOptions
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property StyleController As Object
-        Public Property AllowFocus As Boolean = True
 
         Private Sub ShowImage()
             Image = ImageOptions.Image
@@ -104,10 +103,8 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             AutoSize = True
-            AddHandler Appearance.Changed, AddressOf Appearance_Changed
         End Sub
 
-        Public ReadOnly Property Appearance As New AppearanceObject
         Public Property StyleController As Object
         Public Property AllowHtmlString As Boolean
 
@@ -120,11 +117,6 @@ Namespace DevExpress.XtraEditors
                 AutoSize = value <> LabelAutoSizeMode.None AndAlso value <> LabelAutoSizeMode.Vertical
             End Set
         End Property
-
-        Private Sub Appearance_Changed(sender As Object, e As EventArgs)
-            Appearance.ApplyTo(Me)
-            If Appearance.Options.UseTextOptions Then TextAlign = Appearance.TextOptions.ToContentAlignment()
-        End Sub
 
         ''' <summary>With AllowHtmlString the simple tags (&lt;b&gt;, &lt;br&gt; …) are taken out of the shown text.</summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -141,6 +133,7 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A container panel (a WinForms Panel).</summary>
     Public Class PanelControl
         Inherits Panel
+        Implements System.ComponentModel.ISupportInitialize
 
         Public Property AllowTouchScroll As Boolean
         Public Property FireScrollEventOnMouseWheel As Boolean
@@ -149,6 +142,12 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
+
+        ' The designer brackets its settings with these; a panel has nothing to defer.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Public Shadows Property BorderStyle As Controls.BorderStyles

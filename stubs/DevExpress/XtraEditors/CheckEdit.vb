@@ -28,7 +28,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
         Public Property Value As Object
         Public Property Description As String = ""
-        Public Property Enabled As Boolean = True
     End Class
 
     Public Class RadioGroupItemCollection
@@ -62,7 +61,6 @@ Namespace DevExpress.XtraEditors.Repository
         ''' <summary>CheckEdits of one parent with the same RadioGroupIndex (0 or more) keep exactly one checked.</summary>
         Public Property RadioGroupIndex As Integer = -1
         Public ReadOnly Property CheckBoxOptions As New XC.CheckBoxOptions
-        Public Property GlyphAlignment As Utils.HorzAlignment
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New CheckEdit()
@@ -269,7 +267,7 @@ Namespace DevExpress.XtraEditors
                 _panel.RowStyles.Add(New RowStyle(SizeType.Percent, 100.0F / rows))
             Next
             For i = 0 To items.Count - 1
-                Dim rb As New RadioButton With {.Text = items(i).Description, .Enabled = items(i).Enabled AndAlso Not Properties.ReadOnly,
+                Dim rb As New RadioButton With {.Text = items(i).Description, .Enabled = Not Properties.ReadOnly,
                     .Checked = (i = _selectedIndex), .Tag = i, .AutoSize = True, .Anchor = AnchorStyles.Left}
                 AddHandler rb.CheckedChanged, Sub(s, e)
                                                   If Not _building AndAlso CType(s, RadioButton).Checked Then SelectedIndex = CInt(CType(s, Control).Tag)

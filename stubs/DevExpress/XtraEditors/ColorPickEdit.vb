@@ -8,7 +8,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class ColorDialogOptions
         Public Property AllowTransparency As Boolean = True
-        Public Property ShowTabs As Boolean = True
     End Class
 
     Public Class RepositoryItemColorPickEdit

@@ -95,7 +95,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Items As New XC.ComboBoxItemCollection
-        Public Property DropDownRows As Integer = 7
         ''' <summary>The image lists (WinForms ImageList) the items' ImageIndex points into.</summary>
         Public Property SmallImages As Object
         Public Property LargeImages As Object
@@ -170,7 +169,6 @@ Namespace DevExpress.XtraEditors
         Private _lastIndex As Integer = -1
 
         Public Event SelectedIndexChanged As EventHandler
-        Public Event SelectedValueChanged As EventHandler
 
         Public Sub New()
             AddHandler Box.MouseDown, Sub()
@@ -258,7 +256,6 @@ Namespace DevExpress.XtraEditors
             If i <> _lastIndex Then
                 _lastIndex = i
                 RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-                RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
             End If
         End Sub
 
@@ -294,7 +291,7 @@ Namespace DevExpress.XtraEditors
                 _list.Items.Add(EntryText(i))
             Next
             _list.SelectedIndex = SelectedIndex
-            _list.Height = _list.ItemHeight * Math.Max(1, Math.Min(EntryCount, Properties.DropDownRows)) + 2
+            _list.Height = _list.ItemHeight * Math.Max(1, Math.Min(EntryCount, 7)) + 2
             _list.Width = Width
         End Sub
 
@@ -407,11 +404,6 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Function EntryText(i As Integer) As String
             Return Convert.ToString(RepositoryItemLookUpEdit.GetMember(Properties.GetRows()(i), Properties.DisplayMember))
-        End Function
-
-        Public Function GetSelectedDataRow() As Object
-            Dim i = SelectedIndex
-            Return If(i >= 0, Properties.GetRows()(i), Nothing)
         End Function
     End Class
 

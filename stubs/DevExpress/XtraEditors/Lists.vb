@@ -148,7 +148,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemButtonEdit
 
         Public Property Client As Object
-        Public Property FindDelay As Integer = 500
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New SearchControl()
@@ -221,7 +220,7 @@ Namespace DevExpress.XtraEditors
                                     End Sub
             AddHandler Box.TextChanged, Sub()
                                             _timer.Stop()
-                                            _timer.Interval = Math.Max(1, Properties.FindDelay)
+                                            _timer.Interval = 300
                                             _timer.Start()
                                         End Sub
         End Sub

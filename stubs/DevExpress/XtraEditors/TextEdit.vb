@@ -43,9 +43,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property MaskSettings As New Mask.MaskSettings
-        Public Property MaxLength As Integer
-        Public Property NullText As String = ""
-        Public Property PasswordChar As Char
 
         Public Property EditMask As String
             Get
@@ -95,9 +92,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItemTextEdit
-
-        Public Property WordWrap As Boolean = True
-        Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New MemoEdit()
@@ -149,8 +143,6 @@ Namespace DevExpress.XtraEditors
             End If
             Box.BorderStyle = If(p.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder, BorderStyle.None, BorderStyle.Fixed3D)
             Box.ReadOnly = p.ReadOnly
-            If p.MaxLength > 0 Then Box.MaxLength = p.MaxLength
-            If p.PasswordChar <> Nothing Then Box.PasswordChar = p.PasswordChar
             If Not Box.Focused Then ShowEditValue(EditValue)
         End Sub
 
@@ -199,24 +191,6 @@ Namespace DevExpress.XtraEditors
             Box.SelectAll()
         End Sub
 
-        Public Property SelectionStart As Integer
-            Get
-                Return Box.SelectionStart
-            End Get
-            Set(value As Integer)
-                Box.SelectionStart = value
-            End Set
-        End Property
-
-        Public Property SelectionLength As Integer
-            Get
-                Return Box.SelectionLength
-            End Get
-            Set(value As Integer)
-                Box.SelectionLength = value
-            End Set
-        End Property
-
     End Class
 
     ''' <summary>A multi-line text editor.</summary>
@@ -226,6 +200,7 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             Box.Multiline = True
             Box.AcceptsReturn = True
+            Box.ScrollBars = ScrollBars.Vertical
             Size = New Size(100, 96)
         End Sub
 
@@ -237,22 +212,6 @@ Namespace DevExpress.XtraEditors
             Get
                 Return CType(MyBase.Properties, RepositoryItemMemoEdit)
             End Get
-        End Property
-
-        Protected Overrides Sub OnPropertiesChanged()
-            MyBase.OnPropertiesChanged()
-            If Box Is Nothing Then Return
-            Box.WordWrap = Properties.WordWrap
-            Box.ScrollBars = Properties.ScrollBars
-        End Sub
-
-        Public Property Lines As String()
-            Get
-                Return Box.Lines
-            End Get
-            Set(value As String())
-                Box.Lines = value
-            End Set
         End Property
     End Class
 

@@ -32,7 +32,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property AutoSize As Boolean = True
         Public Property AutoSizeMode As TrackBarAutoSizeMode
         Public Property SmallChangeUseMode As SmallChangeUseMode
-        Public Property ShowValueToolTip As Boolean
 
         Public Property Minimum As Integer
             Get
@@ -125,7 +124,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 100
-        Public Property ShowTitle As Boolean
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New ProgressBarControl()
@@ -141,13 +139,22 @@ Namespace DevExpress.XtraEditors
     Public Class TrackBarControl
         Inherits BaseEdit
 
-        Protected ReadOnly Bar As TrackBar
+        Protected ReadOnly Bar As WheelTrackBar
+
+        ''' <summary>A TrackBar that leaves the mouse wheel alone unless the settings allow it.</summary>
+        Protected Class WheelTrackBar
+            Inherits TrackBar
+            Public Property AllowMouseWheel As Boolean = True
+            Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+                If AllowMouseWheel Then MyBase.OnMouseWheel(e)
+            End Sub
+        End Class
         Private _syncing As Boolean
 
         Public Event ValueChanged As EventHandler
 
         Public Sub New()
-            Bar = New TrackBar With {.AutoSize = False}
+            Bar = New WheelTrackBar With {.AutoSize = False}
             HostControl(Bar)
             AddHandler Bar.ValueChanged, Sub()
                                              If Not _syncing Then TakeEditValue(PositionToValue(Bar.Value))
@@ -189,6 +196,7 @@ Namespace DevExpress.XtraEditors
             _syncing = True
             SetRange()
             Bar.TickStyle = Properties.TickStyle
+            Bar.AllowMouseWheel = Properties.AllowMouseWheel
             Bar.Enabled = Not Properties.ReadOnly
             _syncing = False
             ShowEditValue(EditValue)
@@ -276,7 +284,7 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
-    ''' <summary>A progress bar (a WinForms ProgressBar); EditValue and Position are its position.</summary>
+    ''' <summary>A progress bar (a WinForms ProgressBar); EditValue is its position.</summary>
     Public Class ProgressBarControl
         Inherits BaseEdit
 
@@ -306,15 +314,6 @@ Namespace DevExpress.XtraEditors
             _bar.Maximum = Properties.Maximum
             ShowEditValue(EditValue)
         End Sub
-
-        Public Property Position As Integer
-            Get
-                Return If(EditValue Is Nothing OrElse TypeOf EditValue Is DBNull, Properties.Minimum, Convert.ToInt32(EditValue))
-            End Get
-            Set(value As Integer)
-                EditValue = value
-            End Set
-        End Property
 
         Protected Overrides Sub ShowEditValue(value As Object)
             If _bar Is Nothing Then Return

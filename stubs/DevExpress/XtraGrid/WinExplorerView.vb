@@ -126,8 +126,14 @@ Namespace DevExpress.XtraGrid.Views.WinExplorer
             Try
                 list.BeginUpdate()
                 list.Items.Clear()
-                list.View = If(isList, View.Tile, View.LargeIcon)
-                If isList Then list.TileSize = New Size(If(OptionsViewStyles.Content.ItemWidth > 0, OptionsViewStyles.Content.ItemWidth, 250), styleOptions.ImageSize.Height + 6)
+                list.View = If(isList, View.Details, View.LargeIcon)
+                list.Columns.Clear()
+                If isList Then
+                    ' One image-and-caption line per row.
+                    list.HeaderStyle = ColumnHeaderStyle.None
+                    list.FullRowSelect = True
+                    list.Columns.Add("", If(OptionsViewStyles.Content.ItemWidth > 0, OptionsViewStyles.Content.ItemWidth, 250))
+                End If
                 list.LargeImageList = images
                 list.SmallImageList = images
                 Dim imageCol = ImageColumn()
@@ -151,6 +157,7 @@ Namespace DevExpress.XtraGrid.Views.WinExplorer
             If rowHandle >= list.Items.Count Then Return
             _filling = True
             Try
+                list.SelectedItems.Clear()
                 list.Items(rowHandle).Selected = True
                 list.Items(rowHandle).Focused = True
                 list.EnsureVisible(rowHandle)

@@ -24,6 +24,8 @@ Namespace DevExpress.XtraLayout
             Public Collapsed As Boolean
             Public FixedWidth As Boolean
             Public FixedHeight As Boolean
+            ' A shown group's frame: its room is kept, but it neither stretches nor holds its content still.
+            Public Frame As Boolean
         End Structure
 
         Private _root As LayoutControlGroup
@@ -115,12 +117,13 @@ Namespace DevExpress.XtraLayout
                           .FixedHeight = (custom AndAlso item.MaxSize.Height > 0) OrElse r.Height <= 30})
             Next
             ' A hidden group gives up the room of its frame and caption as well.
-            For Each group In Descendants(_root).Where(Function(g) HasFrame(g) AndAlso g.IsCollapsed())
+            For Each group In Descendants(_root).Where(AddressOf HasFrame)
+                Dim collapsed = group.IsCollapsed()
                 Dim content = Rectangle.Empty
-                For Each leaf In Descendants(group).OfType(Of LayoutControlItem)().Where(Function(l) leafBounds.ContainsKey(l))
+                For Each leaf In Descendants(group).OfType(Of LayoutControlItem)().Where(Function(l) leafBounds.ContainsKey(l) AndAlso (collapsed OrElse Not l.IsCollapsed()))
                     content = If(content.IsEmpty, leafBounds(leaf), Rectangle.Union(content, leafBounds(leaf)))
                 Next
-                If Not content.IsEmpty Then spans.Add(New Span With {.Bounds = FrameBounds(group, content), .Collapsed = True})
+                If Not content.IsEmpty Then spans.Add(New Span With {.Bounds = FrameBounds(group, content), .Collapsed = collapsed, .Frame = Not collapsed})
             Next
             Return spans
         End Function
@@ -141,22 +144,24 @@ Namespace DevExpress.XtraLayout
             Dim stretch(n), empty(n) As Boolean
             Dim fixedTotal, stretchTotal As Double
             For k = 0 To n - 1
-                Dim visible = False, hidden = False, fixedHere = False
+                Dim visible = False, hidden = False, fixedHere = False, framed = False
                 For Each sp In spans
                     Dim lo = If(horizontal, sp.Bounds.Left, sp.Bounds.Top)
                     Dim hi = If(horizontal, sp.Bounds.Right, sp.Bounds.Bottom)
                     If lo > edges(k) OrElse hi < edges(k + 1) Then Continue For
                     If sp.Collapsed Then
                         hidden = True
+                    ElseIf sp.Frame Then
+                        framed = True
                     Else
                         visible = True
                         If If(horizontal, sp.FixedWidth, sp.FixedHeight) Then fixedHere = True
                     End If
                 Next
-                sizes(k) = If(hidden AndAlso Not visible, 0, edges(k + 1) - edges(k))
+                sizes(k) = If(hidden AndAlso Not visible AndAlso Not framed, 0, edges(k + 1) - edges(k))
                 stretch(k) = visible AndAlso Not fixedHere
                 If stretch(k) Then stretchTotal += sizes(k) Else fixedTotal += sizes(k)
-                empty(k) = Not visible AndAlso Not hidden
+                empty(k) = Not visible AndAlso Not hidden AndAlso Not framed
             Next
             ' Nothing may stretch: the widest empty stretch (an empty-space item, most likely) takes the room.
             If stretchTotal = 0 AndAlso target >= 0 Then
@@ -187,8 +192,9 @@ Namespace DevExpress.XtraLayout
             Try
                 Dim spans = BuildSpans()
                 Dim xe As List(Of Integer) = Nothing, ye As List(Of Integer) = Nothing
-                Dim xm = MapAxis(spans, True, ClientSize.Width, xe)
-                Dim ym = MapAxis(spans, False, ClientSize.Height, ye)
+                ' Not sized yet (ClientSize 0): the controls keep their design sizes.
+                Dim xm = MapAxis(spans, True, If(ClientSize.Width > 0, ClientSize.Width, -1), xe)
+                Dim ym = MapAxis(spans, False, If(ClientSize.Height > 0, ClientSize.Height, -1), ye)
                 For Each kv In _design
                     Dim item = kv.Key, r = kv.Value
                     Dim x = MapValue(xe, xm, r.Left), y = MapValue(ye, ym, r.Top)

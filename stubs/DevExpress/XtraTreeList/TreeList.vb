@@ -107,18 +107,26 @@ Namespace DevExpress.XtraTreeList
                     Dim column = If(e.ColumnIndex < 0, Nothing, TryCast(_grid.Columns(e.ColumnIndex).Tag, TreeListColumn))
                     RaiseEvent RowCellClick(Me, New RowCellClickEventArgs(e, Nodes(e.RowIndex), column))
                 End Sub
-            AddHandler _grid.CurrentCellDirtyStateChanged,
-                Sub()
-                    If _grid.IsCurrentCellDirty AndAlso TypeOf _grid.CurrentCell Is DataGridViewCheckBoxCell Then _grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-                End Sub
-            AddHandler _grid.CellValueChanged,
+            ' A check box takes its new value at once (not only when the cell is left).
+            AddHandler _grid.CellContentClick,
                 Sub(s, e)
-                    If _filling OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-                    Dim column = DirectCast(_grid.Columns(e.ColumnIndex).Tag, TreeListColumn)
-                    Dim value = _grid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
-                    Nodes(e.RowIndex).Store(column.AbsoluteIndex, value)
-                    RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(Nodes(e.RowIndex), column, value))
+                    If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not TypeOf _grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then Return
+                    _grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+                    TakeCellValue(e.RowIndex, e.ColumnIndex)
                 End Sub
+            AddHandler _grid.CellValueChanged, Sub(s, e) TakeCellValue(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        ''' <summary>The user changed a cell: the node takes the value and CellValueChanged is raised.</summary>
+        Private Sub TakeCellValue(rowIndex As Integer, columnIndex As Integer)
+            If _filling OrElse rowIndex < 0 OrElse columnIndex < 0 Then Return
+            Dim column = DirectCast(_grid.Columns(columnIndex).Tag, TreeListColumn)
+            Dim cell = _grid.Rows(rowIndex).Cells(columnIndex)
+            Dim value = If(TypeOf cell Is DataGridViewCheckBoxCell, cell.EditedFormattedValue, cell.Value)
+            Dim node = Nodes(rowIndex)
+            If Object.Equals(node.GetValue(column.AbsoluteIndex), value) Then Return
+            node.Store(column.AbsoluteIndex, value)
+            RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(node, column, value))
         End Sub
 
         Public ReadOnly Property Columns As TreeListColumnCollection
@@ -164,7 +172,10 @@ Namespace DevExpress.XtraTreeList
             EndUpdate()
         End Sub
 
-        ''' <summary>Builds the grid's columns (kind from the values) and rows again from the columns and nodes.</summary>
+        ''' <summary>
+        ''' Shows the columns and nodes: the grid's columns (their kind taken from the values) are made again
+        ''' when they change, the rows when their count changes; otherwise only changed cell values are put.
+        ''' </summary>
         Friend Sub RefreshRows()
             If _updateCount > 0 Then Return
             If _focused IsNot Nothing AndAlso _focused.TreeList IsNot Me Then FocusedNode = Nothing
@@ -173,36 +184,67 @@ Namespace DevExpress.XtraTreeList
                 _grid.RowHeadersVisible = OptionsView.ShowIndicator
                 _grid.ColumnHeadersVisible = OptionsView.ShowColumns
                 _grid.CellBorderStyle = If(OptionsView.ShowVertLines, DataGridViewCellBorderStyle.Single, DataGridViewCellBorderStyle.SingleHorizontal)
-                _grid.Rows.Clear()
-                _grid.Columns.Clear()
                 Dim shown = Columns.Where(Function(c) c.VisibleIndex >= 0).OrderBy(Function(c) c.VisibleIndex).ToList()
-                For Each c In shown
-                    Dim sample = Nodes.Select(Function(n) n.GetValue(c.AbsoluteIndex)).FirstOrDefault(Function(v) v IsNot Nothing)
-                    Dim col As DataGridViewColumn
-                    If TypeOf sample Is Image Then
-                        col = New DataGridViewImageColumn With {.ImageLayout = DataGridViewImageCellLayout.Zoom}
-                        col.DefaultCellStyle.NullValue = Nothing
-                    ElseIf TypeOf sample Is Boolean Then
-                        col = New DataGridViewCheckBoxColumn
-                    Else
-                        col = New DataGridViewTextBoxColumn
-                    End If
-                    col.HeaderText = c.Caption
-                    col.FillWeight = Math.Max(1, c.Width)
-                    col.SortMode = DataGridViewColumnSortMode.NotSortable
-                    col.ReadOnly = Not (OptionsBehavior.Editable AndAlso c.OptionsColumn.AllowEdit)
-                    col.Tag = c
-                    _grid.Columns.Add(col)
+                Dim kinds = shown.Select(Function(c) ColumnKind(Nodes.Select(Function(n) n.GetValue(c.AbsoluteIndex)).FirstOrDefault(Function(v) v IsNot Nothing))).ToList()
+                Dim sameColumns = _grid.Columns.Count = shown.Count AndAlso
+                    Enumerable.Range(0, shown.Count).All(Function(i) _grid.Columns(i).Tag Is shown(i) AndAlso _grid.Columns(i).GetType() Is kinds(i))
+                If Not sameColumns Then
+                    _grid.Rows.Clear()
+                    _grid.Columns.Clear()
+                    For i = 0 To shown.Count - 1
+                        Dim col = DirectCast(Activator.CreateInstance(kinds(i)), DataGridViewColumn)
+                        If TypeOf col Is DataGridViewImageColumn Then
+                            DirectCast(col, DataGridViewImageColumn).ImageLayout = DataGridViewImageCellLayout.Zoom
+                            col.DefaultCellStyle.NullValue = Nothing
+                        End If
+                        col.HeaderText = shown(i).Caption
+                        col.FillWeight = Math.Max(1, shown(i).Width)
+                        col.SortMode = DataGridViewColumnSortMode.NotSortable
+                        col.Tag = shown(i)
+                        _grid.Columns.Add(col)
+                    Next
+                End If
+                For i = 0 To shown.Count - 1
+                    _grid.Columns(i).ReadOnly = Not (OptionsBehavior.Editable AndAlso shown(i).OptionsColumn.AllowEdit)
                 Next
-                If shown.Count > 0 Then
-                    For Each n In Nodes
-                        _grid.Rows.Add(shown.Select(Function(c) n.GetValue(c.AbsoluteIndex)).ToArray())
+                If _grid.Rows.Count <> Nodes.Count Then
+                    _grid.Rows.Clear()
+                    If shown.Count > 0 Then
+                        For Each n In Nodes
+                            _grid.Rows.Add(shown.Select(Function(c) n.GetValue(c.AbsoluteIndex)).ToArray())
+                        Next
+                    End If
+                Else
+                    For r = 0 To Nodes.Count - 1
+                        For i = 0 To shown.Count - 1
+                            Dim v = Nodes(r).GetValue(shown(i).AbsoluteIndex)
+                            Dim cell = _grid.Rows(r).Cells(i)
+                            If Not Object.Equals(cell.Value, v) Then cell.Value = v
+                        Next
                     Next
                 End If
             Finally
                 _filling = False
             End Try
             ShowFocus()
+        End Sub
+
+        ''' <summary>An Image shows as a picture, a Boolean as a check box, anything else as text.</summary>
+        Private Shared Function ColumnKind(sample As Object) As Type
+            If TypeOf sample Is Image Then Return GetType(DataGridViewImageColumn)
+            If TypeOf sample Is Boolean Then Return GetType(DataGridViewCheckBoxColumn)
+            Return GetType(DataGridViewTextBoxColumn)
+        End Function
+
+        Protected Overrides Sub OnBackColorChanged(e As EventArgs)
+            MyBase.OnBackColorChanged(e)
+            _grid.BackgroundColor = BackColor
+            _grid.DefaultCellStyle.BackColor = BackColor
+        End Sub
+
+        Protected Overrides Sub OnForeColorChanged(e As EventArgs)
+            MyBase.OnForeColorChanged(e)
+            _grid.DefaultCellStyle.ForeColor = ForeColor
         End Sub
 
         Private Sub ShowFocus()
