@@ -17,6 +17,9 @@ Partial Class CanvasFullDesigner
         _Obj = Nothing
         _IsLoading = False
         InitializeComponent()
+        tbMainMenu.cvCanvas = Me
+        tbDrawBar.cvCanvas = Me
+        AddHandler CanvasShapes1.dgv01.ItemClick, AddressOf DgvShapes_ItemClick
         Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString(2)
         MultiSelectTools(False)
         SingleSelectTools(False)

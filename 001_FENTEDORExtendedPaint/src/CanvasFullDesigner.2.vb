@@ -18,7 +18,7 @@ Partial Public Class CanvasFullDesigner
     Public WithEvents cvPaint As CanvasBase
 
 #Region "Canvas Events"
-    Private Sub cvPaint_DragDrop(sender As Object, e As DragEventArgs)
+    Private Sub cvPaint_DragDrop(sender As Object, e As DragEventArgs) Handles cvPaint.DragDrop
         Try
             ' Elements are reached late-bound through Object. Files with other extensions are
             ' skipped. Any exception ends the loop, and the remaining dropped files are not added.
@@ -46,7 +46,7 @@ Partial Public Class CanvasFullDesigner
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub cvPaint_ZoomFactorChanged(sender As Object, e As EventArgs)
+    Private Sub cvPaint_ZoomFactorChanged(sender As Object, e As EventArgs) Handles cvPaint.ZoomFactorChanged
         ' ZoomFactor is a fraction shown as a percent, so 1.5 is shown as 150.
         tbZoomDev.EditValue = cvPaint.ZoomFactor * 100
     End Sub
@@ -331,7 +331,7 @@ Partial Public Class CanvasFullDesigner
 
 #Region "Layers"
 
-    Private Sub LstLayers_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub LstLayers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstLayers.SelectedIndexChanged
         Try
             If lstLayers.tlLayers.FocusedNode Is Nothing Then
                 cvPaint.UnselectCurrentAnotate()
@@ -374,7 +374,7 @@ Partial Public Class CanvasFullDesigner
         End Try
 
     End Sub
-    Sub LstLayers_CustomSelectionChanged()
+    Sub LstLayers_CustomSelectionChanged() Handles lstLayers.CustomSelectionChanged
         For i As Integer = 0 To lstLayers.tlLayers.Nodes.Count - 1 Step 1
             ' Column 5 holds the row's check flag. Row i is treated as gAnnotates(i), so both must
             ' have the same count and order.
@@ -400,7 +400,7 @@ Partial Public Class CanvasFullDesigner
         cvPaint.AssembleBitmap(False)
     End Sub
 
-    Private Sub LstLayers_ApplyLayerMask(sender As Object, e As EventArgs)
+    Private Sub LstLayers_ApplyLayerMask(sender As Object, e As EventArgs) Handles lstLayers.ApplyLayerMask
         ' A current layer is required here. A layer already serving as a mask cannot receive a
         ' mask itself.
         If cvPaint.CurrentAnnotator.IsUsedAsMask Then
@@ -416,13 +416,13 @@ Partial Public Class CanvasFullDesigner
         cvPaint.AssembleBitmap()
         _msk.Dispose()
     End Sub
-    Private Sub LstLayers_AddImageLayer(sender As Object, e As EventArgs)
+    Private Sub LstLayers_AddImageLayer(sender As Object, e As EventArgs) Handles lstLayers.AddImageLayer
         AddImage()
     End Sub
-    Private Sub LstLayers_AddTextLayer(sender As Object, e As EventArgs)
+    Private Sub LstLayers_AddTextLayer(sender As Object, e As EventArgs) Handles lstLayers.AddTextLayer
         AddText(Enums.eTextType.Normal)
     End Sub
-    Private Sub LstLayers_ChangeImage(sender As Object, e As EventArgs)
+    Private Sub LstLayers_ChangeImage(sender As Object, e As EventArgs) Handles lstLayers.ChangeImage
         Try
             If cvPaint.CurrentAnnotator IsNot Nothing Then
                 CvPaint_ChangeImage(cvPaint.CurrentAnnotator)
@@ -430,7 +430,7 @@ Partial Public Class CanvasFullDesigner
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub LstLayers_DuplicateLayer(sender As Object, e As EventArgs)
+    Private Sub LstLayers_DuplicateLayer(sender As Object, e As EventArgs) Handles lstLayers.DuplicateLayer
         Try
             If cvPaint.CurrentAnnotator IsNot Nothing Then
                 CvPaint_DuplicateLayer(cvPaint.CurrentAnnotator)
@@ -438,7 +438,7 @@ Partial Public Class CanvasFullDesigner
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub LstLayers_EditText(sender As Object, e As EventArgs)
+    Private Sub LstLayers_EditText(sender As Object, e As EventArgs) Handles lstLayers.EditText
         Try
             If cvPaint.CurrentAnnotator IsNot Nothing Then
                 CvPaint_EditTextContent()
@@ -446,7 +446,7 @@ Partial Public Class CanvasFullDesigner
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub LstLayers_DeleteLayer(sender As Object, e As EventArgs)
+    Private Sub LstLayers_DeleteLayer(sender As Object, e As EventArgs) Handles lstLayers.DeleteLayer
         Try
             cvPaint.DeleteAnnotation()
         Catch ex As Exception
@@ -526,7 +526,7 @@ Partial Public Class CanvasFullDesigner
 #End Region
 
 #Region "Properties"
-    Private Sub cvPaint_EditProperties(g As Annotater)
+    Private Sub cvPaint_EditProperties(g As Annotater) Handles cvPaint.EditProperties
         If g IsNot Nothing Then
             Dim fProp As New frmProperties
             fProp.Obj = g

@@ -15,7 +15,7 @@ Partial Public Class CanvasFullDesigner
     ''' Scroll is reset to 0 first, because Location is relative to the scrolled view. Without the
     ''' reset, the centring would be offset by the current scroll.
     ''' </summary>
-    Private Sub cvPaint_CanvasResize(w As Integer, h As Integer)
+    Private Sub cvPaint_CanvasResize(w As Integer, h As Integer) Handles cvPaint.CanvasResize
         If cvPaint.Image IsNot Nothing Then
             pnlCanvasContainer.HorizontalScroll.Value = 0
             pnlCanvasContainer.VerticalScroll.Value = 0
@@ -39,7 +39,7 @@ Partial Public Class CanvasFullDesigner
     ''' <summary>
     ''' Uses the same centring rule as cvPaint_CanvasResize, keeping the current canvas size.
     ''' </summary>
-    Private Sub pnlCanvasContainer_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub pnlCanvasContainer_SizeChanged(sender As Object, e As EventArgs) Handles pnlCanvasContainer.SizeChanged
         Try
             cvPaint.Location = New Point(CInt(Math.Max((pnlCanvasContainer.Width - cvPaint.Width) / 2.0, 15)), CInt(Math.Max((pnlCanvasContainer.Height - cvPaint.Height) / 2.0, 15)))
             lblTopLeftMargin.Location = New Point(cvPaint.Left + cvPaint.Width, cvPaint.Top + cvPaint.Height)
@@ -51,7 +51,7 @@ Partial Public Class CanvasFullDesigner
     ''' Only a click on the bare panel clears the selection. Both selection flags and SelectedList
     ''' are cleared together. Focus always goes back to the canvas.
     ''' </summary>
-    Private Sub pnlCanvasContainer_Click(sender As Object, e As EventArgs)
+    Private Sub pnlCanvasContainer_Click(sender As Object, e As EventArgs) Handles pnlCanvasContainer.Click
         If sender Is pnlCanvasContainer Then
             If cvPaint.IsProjectOpen Then
                 For i As Integer = 0 To cvPaint.gAnnotates.Count - 1
@@ -83,14 +83,14 @@ Partial Public Class CanvasFullDesigner
     ''' </summary>
     Private Sub ucProjectControl_ResizeProject()
         ResizeTheProject(Me)
-        cvPaint.ProjectDimensions.SetSizeInPx(cvPaint.Image.Size)
+        If cvPaint.Image IsNot Nothing Then cvPaint.ProjectDimensions.SetSizeInPx(cvPaint.Image.Size)
     End Sub
 
     ''' <summary>
     ''' Toolbar states are refreshed each time the canvas is shown or hidden. The background image
     ''' is only changed while the canvas is visible.
     ''' </summary>
-    Private Sub cvPaint_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub cvPaint_VisibleChanged(sender As Object, e As EventArgs) Handles cvPaint.VisibleChanged
         btnSave.Enabled = cvPaint.IsProjectOpen
         btnClose.Enabled = cvPaint.IsProjectOpen
         btnUndo.Enabled = cvPaint.NewHistoryController.HasUndo
@@ -104,35 +104,35 @@ Partial Public Class CanvasFullDesigner
         End If
     End Sub
 
-    Private Sub tbMainMenu_AboutMe()
+    Private Sub tbMainMenu_AboutMe() Handles tbMainMenu.AboutMe, btnAbout.ItemClick
         RaiseEvent AboutMe()
     End Sub
 
-    Private Sub tbMainMenu_Activate()
+    Private Sub tbMainMenu_Activate() Handles tbMainMenu.Activate, btnActivate.ItemClick
         RaiseEvent RunAct()
     End Sub
 
-    Private Sub tbMainMenu_Details()
+    Private Sub tbMainMenu_Details() Handles tbMainMenu.Details, btnLicenseDetails.ItemClick, btnDeactivate.ItemClick
         RaiseEvent Details()
     End Sub
 
-    Private Sub tbMainMenu_RunUpdate()
+    Private Sub tbMainMenu_RunUpdate() Handles tbMainMenu.RunUpdate, btnUpdate.ItemClick
         RaiseEvent RunUpdate()
     End Sub
 
-    Private Sub tbMainMenu_AddShape()
+    Private Sub tbMainMenu_AddShape() Handles tbMainMenu.AddShape
         RaiseEvent AddShape()
     End Sub
 
-    Private Sub tbMainMenu_CallOptions()
+    Private Sub tbMainMenu_CallOptions() Handles tbMainMenu.CallOptions
         RaiseEvent CallOptions()
     End Sub
 
-    Private Sub tbMainMenu_CloseApplication()
+    Private Sub tbMainMenu_CloseApplication() Handles tbMainMenu.CloseApplication
         RaiseEvent CloseApplication()
     End Sub
 
-    Private Sub chkLockTemplate_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkLockTemplate_CheckedChanged(sender As Object, e As EventArgs) Handles chkLockTemplate.CheckedChanged
         Try
             If cvPaint.HasCover Then cvPaint.CoverLayer().Locked = chkLockTemplate.Checked
             If cvPaint.HasBaseLayer Then cvPaint.BaseLayer().Locked = chkLockTemplate.Checked
@@ -236,7 +236,7 @@ Partial Public Class CanvasFullDesigner
     ''' chkTemplate_CheckedChanged also calls this with Nothing arguments. Only the focused row
     ''' matters, not the event data.
     ''' </summary>
-    Private Sub dgv00_ItemClick(sender As Object, e As DevExpress.XtraGrid.Views.WinExplorer.WinExplorerViewItemClickEventArgs)
+    Private Sub dgv00_ItemClick(sender As Object, e As DevExpress.XtraGrid.Views.WinExplorer.WinExplorerViewItemClickEventArgs) Handles dgv00.ItemClick
         Try
             If _IsLoading Then Exit Sub
             If dgv00.GetFocusedDataRow IsNot Nothing Then
@@ -493,7 +493,7 @@ Partial Public Class CanvasFullDesigner
     ''' Picking Transparent ends up as the pack's default colour. It becomes White here, and
     ''' FolderTemplate then swaps White, or an editor showing "White", for DefaultColor.
     ''' </summary>
-    Private Sub ceFolderColor_ColorChanged(sender As Object, e As EventArgs)
+    Private Sub ceFolderColor_ColorChanged(sender As Object, e As EventArgs) Handles ceFolderColor.ColorChanged
         Try
             If Not cvPaint.MakingChange Then
                 If ceFolderColor.Color = Color.Transparent Then ceFolderColor.Color = Color.White
@@ -506,7 +506,7 @@ Partial Public Class CanvasFullDesigner
         End Try
     End Sub
 
-    Private Sub ceBackColor_ColorChanged(sender As Object, e As EventArgs)
+    Private Sub ceBackColor_ColorChanged(sender As Object, e As EventArgs) Handles ceBackColor.ColorChanged
         Try
             If Not cvPaint.MakingChange Then
                 If ceBackColor.Color = Color.Transparent Then ceBackColor.Color = Color.White
@@ -523,7 +523,7 @@ Partial Public Class CanvasFullDesigner
     ''' Enabled follows the checkbox even while MakingChange is set. chkFHFolderIcon_CheckedChanged
     ''' runs on every change.
     ''' </summary>
-    Private Sub chkCustomBackColor_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkCustomBackColor_CheckedChanged(sender As Object, e As EventArgs) Handles chkCustomBackColor.CheckedChanged
         ceBackColor.Enabled = chkCustomBackColor.Checked
         If Not cvPaint.MakingChange Then
             If ceBackColor.Color = Color.Transparent Then ceBackColor.Color = Color.White
@@ -534,7 +534,7 @@ Partial Public Class CanvasFullDesigner
         chkFHFolderIcon_CheckedChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub tbDrawBar_AddShape()
+    Private Sub tbDrawBar_AddShape() Handles tbDrawBar.AddShape
         RaiseEvent AddShape()
     End Sub
 
@@ -544,12 +544,13 @@ Partial Public Class CanvasFullDesigner
     ''' </summary>
     Private Sub CanvasFullDesigner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MainCanvas = Me.cvPaint
+        LoadTools()
     End Sub
 
     ''' <summary>
     ''' One-shot timer: it stops itself before loading the property editors.
     ''' </summary>
-    Private Sub tmrControls_Tick(sender As Object, e As EventArgs)
+    Private Sub tmrControls_Tick(sender As Object, e As EventArgs) Handles tmrControls.Tick
         tmrControls.Stop()
         LoadPropertyEditors()
     End Sub
@@ -558,11 +559,11 @@ Partial Public Class CanvasFullDesigner
     ''' Writing the picker colour into the editor raises its ColorChanged, which rebuilds the
     ''' template.
     ''' </summary>
-    Private Sub cpColorF_SelectedColorChanged(sender As Object, e As EventArgs)
+    Private Sub cpColorF_SelectedColorChanged(sender As Object, e As EventArgs) Handles cpColorF.SelectedColorChanged
         ceFolderColor.Color = cpColorF.SelectedColor
     End Sub
 
-    Private Sub cpColorB_SelectedColorChanged(sender As Object, e As EventArgs)
+    Private Sub cpColorB_SelectedColorChanged(sender As Object, e As EventArgs) Handles cpColorB.SelectedColorChanged
         ceBackColor.Color = cpColorB.SelectedColor
     End Sub
 
@@ -570,7 +571,7 @@ Partial Public Class CanvasFullDesigner
     ''' Checking replays the template pick for the focused row. Unchecking clears the template name
     ''' and removes both base and cover before redrawing.
     ''' </summary>
-    Private Sub chkTemplate_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkTemplate_CheckedChanged(sender As Object, e As EventArgs) Handles chkTemplate.CheckedChanged
         Try
             If chkTemplate.Checked Then
                 btnSelectTemplate.Enabled = True

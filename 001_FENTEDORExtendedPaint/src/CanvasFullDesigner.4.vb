@@ -133,6 +133,9 @@ Partial Public Class CanvasFullDesigner
         ' back only when it closes with OK, so Cancel leaves the canvas unchanged.
         Dim frmoptions As New ucProject()
         frmoptions.CanvasControl = Me
+        AddHandler frmoptions.SaveAsPng, AddressOf ucProjectControl_SaveAsPng
+        AddHandler frmoptions.SaveAsPDF, AddressOf ucProjectControl_SaveAsPDF
+        AddHandler frmoptions.ResizeProject, AddressOf ucProjectControl_ResizeProject
         Dim dr As DialogResult
         frmoptions.ceDrawingArea.Color = Me.CanvasAreaColor
         frmoptions.ceCancvasBackColor.Color = Me.CanvasBackColor
@@ -145,7 +148,7 @@ Partial Public Class CanvasFullDesigner
             Me.CanvasTransparent = frmoptions.chkCanvasTransparent.Checked
         End If
     End Sub
-    Private Sub btnZoomIn_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomIn.ItemClick
+    Private Sub btnZoomIn_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomIn.ItemClick, btnZoomP5.ItemClick
         ' Zoom buttons do nothing while cvPaint is Nothing.
         If Me.cvPaint IsNot Nothing Then
             With Me.tbZoomDev
@@ -158,7 +161,7 @@ Partial Public Class CanvasFullDesigner
         End If
     End Sub
 
-    Private Sub btnZoomOut_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomOut.ItemClick
+    Private Sub btnZoomOut_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomOut.ItemClick, btnZoomM5.ItemClick
         If Me.cvPaint IsNot Nothing Then
             With Me.tbZoomDev
                 ' Each click lowers the zoom by 5 points, for example 100 to 95. No lower limit is
@@ -168,12 +171,12 @@ Partial Public Class CanvasFullDesigner
 
         End If
     End Sub
-    Private Sub btnZoom100pc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoom100pc.ItemClick
+    Private Sub btnZoom100pc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoom100pc.ItemClick, btnZoom100C.ItemClick
         ' Sets the editor value to 100, the actual-size zoom.
         If Me.cvPaint IsNot Nothing Then Me.tbZoomDev.EditValue = 100
     End Sub
 
-    Private Sub btnZoomdFit_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomdFit.ItemClick
+    Private Sub btnZoomdFit_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomdFit.ItemClick, btnZoomFitS.ItemClick
         Me.ZoomFit
     End Sub
 
@@ -427,10 +430,10 @@ Partial Public Class CanvasFullDesigner
         cvPaint.AddAnnotation(Enums.ObjectModes.Triangle_1, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 100, Color.FromArgb(100, 100, 100))
     End Sub
 
-    Private Sub btnRightTriangleL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnRightTriangleL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRightTriangleL.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Triangle_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 100, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub btnRightTriangleRight_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnRightTriangleRight_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRightTriangleRight.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Triangle_3, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 100, Color.FromArgb(100, 100, 100))
     End Sub
     ''' <summary>
@@ -464,11 +467,11 @@ Partial Public Class CanvasFullDesigner
         cvPaint.AddAnnotation(Enums.ObjectModes.Trapezius_1, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
-    Private Sub btnTrapezoid_RL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnTrapezoid_RL_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTrapezoid_RL.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Trapezius_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
-    Private Sub btnTrapezoid_RR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnTrapezoid_RR_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTrapezoid_RR.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Trapezius_3, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
@@ -483,13 +486,13 @@ Partial Public Class CanvasFullDesigner
     Private Sub btnEllipse_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEllipse.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Ellipse, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub btnStar4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnStar4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStar4.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Star_4C, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
     Private Sub btnStar51_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStar51.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Star_5C1, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub btnStar52_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnStar52_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStar52.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Star_5C2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
@@ -497,11 +500,11 @@ Partial Public Class CanvasFullDesigner
     ''' The star handlers map to enum members by their code, not by their names: btnStar6 adds
     ''' Star_2 and btnStarCustom adds Star_3.
     ''' </summary>
-    Private Sub btnStar6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnStar6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStar6.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Star_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
-    Private Sub btnStarCustom_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnStarCustom_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStarCustom.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.Star_3, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
     Private Sub btnRating_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRating.ItemClick
@@ -517,40 +520,39 @@ Partial Public Class CanvasFullDesigner
     Private Sub btnPoint1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint1.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_01, "Point")
     End Sub
-    Private Sub btnPoint2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPoint2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint2.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_02, "Point")
     End Sub
-    Private Sub btnPoint3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPoint3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint3.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_03, "Point")
     End Sub
-    Private Sub btnPoint4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPoint4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint4.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_04, "Point")
     End Sub
-    Private Sub btnPoint5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPoint5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint5.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_05, "Point")
     End Sub
-    Private Sub btnPoint6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPoint6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPoint6.ItemClick
         cvPaint.AddSvgAnnotation(My.Resources.Point_06, "Point")
     End Sub
 
     Private Sub btnBalloon_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBalloonRec.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.BalloonRectangle, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub btnBalloonEllipse_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnBalloonEllipse_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBalloonEllipse.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.BalloonEllipse, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub btnBalloonCloud_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnBalloonCloud_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBalloonCloud.ItemClick
         cvPaint.AddAnnotation(Enums.ObjectModes.BalloonBubble, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
     ''' <summary>
-    ''' The numbering is crossed: btnBanner1 adds Banner_2 and btnBanner2 adds Banner_1. Keep this
-    ''' mapping if either button or enum member is renamed.
+    ''' btnBanner1 adds Banner_1 and btnBanner2 adds Banner_2, as the other bars' banner items do.
     ''' </summary>
     Private Sub btnBanner1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBanner1.ItemClick
-        cvPaint.AddAnnotation(Enums.ObjectModes.Banner_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 200, 30, Color.FromArgb(100, 100, 100))
-    End Sub
-    Private Sub btnBanner2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
         cvPaint.AddAnnotation(Enums.ObjectModes.Banner_1, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 200, 30, Color.FromArgb(100, 100, 100))
+    End Sub
+    Private Sub btnBanner2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBanner2.ItemClick
+        cvPaint.AddAnnotation(Enums.ObjectModes.Banner_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 200, 30, Color.FromArgb(100, 100, 100))
     End Sub
     Private Sub btnAddSvg_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAddSvg.ItemClick
         ' In the FIP view mode, adding a shape is left to the host through the AddShape event. In

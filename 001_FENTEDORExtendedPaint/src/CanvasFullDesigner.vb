@@ -106,6 +106,8 @@ Partial Public Class CanvasFullDesigner
         End Get
         Set(value As Enums.ViewModes)
             _ViewMode = value
+            tbMainMenu.ViewMode = value
+            tbDrawBar.ViewMode = value
             SetViewStyles()
             PrepareToolbar()
         End Set
@@ -550,29 +552,29 @@ Partial Public Class CanvasFullDesigner
     ''' A double-click creates a new document only when no project is open. It uses the default save
     ''' check.
     ''' </summary>
-    Private Sub pnlCanvasContainer_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub pnlCanvasContainer_DoubleClick(sender As Object, e As EventArgs) Handles pnlCanvasContainer.DoubleClick
         If Not cvPaint.IsProjectOpen Then
             NewDoc()
         End If
 
 
     End Sub
-    Private Sub CvPaint_CursorPosition(_x As Integer, _y As Integer)
+    Private Sub CvPaint_CursorPosition(_x As Integer, _y As Integer) Handles cvPaint.CursorPosition
         lblMousePosition.Caption = String.Format("X: {0}; Y: {1}",
                                                  Math.Round(CDec(_x), 2),
                                                  Math.Round(CDec(_y), 2))
 
     End Sub
 
-    Private Sub CvPaint_AddImage()
+    Private Sub CvPaint_AddImage() Handles cvPaint.AddImage
         AddImage()
     End Sub
 
-    Private Sub CvPaint_AddText()
+    Private Sub CvPaint_AddText() Handles cvPaint.AddText
         AddText(Enums.eTextType.Normal)
     End Sub
 
-    Private Sub CvPaint_ChangeImage(_obj As Annotater)
+    Private Sub CvPaint_ChangeImage(_obj As Annotater) Handles cvPaint.ChangeImage
         mduCodes.ChangeImage(Me, _obj)
     End Sub
 #Region "Set Background"

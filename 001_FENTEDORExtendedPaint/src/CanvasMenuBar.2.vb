@@ -115,22 +115,22 @@ Partial Public Class CanvasMenuBar
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.Star_3, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
-    Private Sub mnuSpeechRect_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSpeechRect_Click(sender As Object, e As EventArgs) Handles mnuSpeechRect.Click
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.BalloonRectangle, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub mnuSpeechEllipse_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSpeechEllipse_Click(sender As Object, e As EventArgs) Handles mnuSpeechEllipse.Click
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.BalloonEllipse, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub mnuSpeechBalloon_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSpeechBalloon_Click(sender As Object, e As EventArgs) Handles mnuSpeechBalloon.Click
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.BalloonBubble, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 
 #Region "SCG"
-    Private Sub mnuBannerType_1_Click(sender As Object, e As EventArgs)
+    Private Sub mnuBannerType_1_Click(sender As Object, e As EventArgs) Handles mnuBannerType_1.Click
         ' Banners are given a long, flat size of 200 by 30.
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.Banner_1, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 200, 30, Color.FromArgb(100, 100, 100))
     End Sub
-    Private Sub mnuBannerType_2_Click(sender As Object, e As EventArgs)
+    Private Sub mnuBannerType_2_Click(sender As Object, e As EventArgs) Handles mnuBannerType_2.Click
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.Banner_2, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 200, 30, Color.FromArgb(100, 100, 100))
     End Sub
 
@@ -388,7 +388,7 @@ Partial Public Class CanvasMenuBar
         System.Diagnostics.Process.Start("https://www.paintvendor.example")
     End Sub
 
-    Private Sub btnZoomIn_Click(sender As Object, e As EventArgs)
+    Private Sub btnZoomIn_Click(sender As Object, e As EventArgs) Handles btnZoomIn.Click
         If cvCanvas IsNot Nothing Then
             If cvCanvas.cvPaint IsNot Nothing Then
                 With cvCanvas.tbZoomDev
@@ -400,7 +400,7 @@ Partial Public Class CanvasMenuBar
         End If
     End Sub
 
-    Private Sub btnZoomOut_Click(sender As Object, e As EventArgs)
+    Private Sub btnZoomOut_Click(sender As Object, e As EventArgs) Handles btnZoomOut.Click
         If cvCanvas IsNot Nothing Then
             If cvCanvas.cvPaint IsNot Nothing Then
                 With cvCanvas.tbZoomDev
@@ -409,7 +409,7 @@ Partial Public Class CanvasMenuBar
             End If
         End If
     End Sub
-    Private Sub btnZoom100_Click(sender As Object, e As EventArgs)
+    Private Sub btnZoom100_Click(sender As Object, e As EventArgs) Handles btnZoom100.Click, Zoom100ToolStripMenuItem.Click
         If cvCanvas IsNot Nothing Then
             If cvCanvas.cvPaint IsNot Nothing Then
                 ' This sets the zoom straight to 100, whatever the current value is.
@@ -417,7 +417,7 @@ Partial Public Class CanvasMenuBar
             End If
         End If
     End Sub
-    Private Sub btnZoomFit_Click(sender As Object, e As EventArgs)
+    Private Sub btnZoomFit_Click(sender As Object, e As EventArgs) Handles btnZoomFit.Click, ZoomFirToolStripMenuItem.Click
         If cvCanvas IsNot Nothing Then
             If cvCanvas.cvPaint IsNot Nothing Then
                 cvCanvas.ZoomFit()
@@ -433,7 +433,7 @@ Partial Public Class CanvasMenuBar
         CheckMenuStatus()
     End Sub
 
-    Private Sub RestoreOriginalSizeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RestoreOriginalSizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RestoreOriginalSizeToolStripMenuItem.Click
 
         Try
             If cvCanvas.cvPaint.CurrentAnnotator IsNot Nothing Then
@@ -448,7 +448,7 @@ Partial Public Class CanvasMenuBar
         End Try
     End Sub
 
-    Private Sub RatingProgressToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RatingProgressToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RatingProgressToolStripMenuItem.Click
         cvCanvas.cvPaint.AddAnnotation(Enums.ObjectModes.Rating, Color.FromArgb(38, 38, 38), 1, Drawing2D.DashStyle.Solid, 100, 65, Color.FromArgb(100, 100, 100))
     End Sub
 

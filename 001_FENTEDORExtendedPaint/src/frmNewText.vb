@@ -8,7 +8,7 @@ Public Class frmNewText
     End Sub
 
 
-    Private Sub TxtText_RightToLeftChanged(sender As Object, e As EventArgs)
+    Private Sub TxtText_RightToLeftChanged(sender As Object, e As EventArgs) Handles txtText.RightToLeftChanged
         ' Only changes made while the editor has focus update the checkbox.
         If txtText.Focused Then
             If txtText.RightToLeft = RightToLeft.Yes Then

@@ -135,7 +135,7 @@ Public Class ucPolylineProperties
     Private Sub ceFillColor_ColorChanged(sender As Object, e As EventArgs) Handles ceFillColor.ColorChanged
         If _Loading Then Return
         If CurrentShape Is Nothing Then Return
-        CurrentShape.BackColor = ceFillColor.Color
+        CurrentShape.ShapeFillColor = ceFillColor.Color
     End Sub
 
     Private Sub cpFillColor_SelectedColorChanged(sender As Object, e As EventArgs) Handles cpFillColor.SelectedColorChanged

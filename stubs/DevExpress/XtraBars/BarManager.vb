@@ -69,6 +69,22 @@ Namespace DevExpress.XtraBars
         Public Sub New(key As Keys)
             MyBase.New(key)
         End Sub
+
+        ''' <summary>The keys as a menu shows them, e.g. "Ctrl+N" or "Ctrl++".</summary>
+        Public Overrides Function ToString() As String
+            If Key = Keys.None Then Return ""
+            Dim code = Key And Keys.KeyCode
+            Dim name As String
+            Select Case code
+                Case Keys.D0 To Keys.D9 : name = CStr(code - Keys.D0)
+                Case Keys.Oemplus : name = "+"
+                Case Keys.OemMinus : name = "-"
+                Case Keys.OemOpenBrackets : name = "["
+                Case Keys.OemCloseBrackets : name = "]"
+                Case Else : name = New KeysConverter().ConvertToString(code)
+            End Select
+            Return If((Key And Keys.Control) <> 0, "Ctrl+", "") & If((Key And Keys.Shift) <> 0, "Shift+", "") & If((Key And Keys.Alt) <> 0, "Alt+", "") & name
+        End Function
     End Class
 
     Public Class ItemClickEventArgs
@@ -205,12 +221,19 @@ Namespace DevExpress.XtraBars
         ''' <summary>The ToolStrip showing the bar while it is built.</summary>
         Friend Strip As ToolStrip
 
-        Friend Function CreateStrip(isMainMenu As Boolean) As ToolStrip
+        ''' <summary>Makes the ToolStrip. A horizontal tool bar wraps its links onto more rows (its links
+        ''' show captions where the glyphs can't be drawn); the status bar keeps one row so that its
+        ''' right-aligned links stay at the right.</summary>
+        Friend Function CreateStrip(isMainMenu As Boolean, isStatusBar As Boolean) As ToolStrip
             Dim vertical = DockStyle = BarDockStyle.Left OrElse DockStyle = BarDockStyle.Right
             Dim s As ToolStrip = If(isMainMenu, New MenuStrip(), New ToolStrip())
             s.GripStyle = ToolStripGripStyle.Hidden
             s.Text = Text
-            If vertical Then s.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+            If vertical Then
+                s.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+            ElseIf Not isStatusBar Then
+                s.LayoutStyle = ToolStripLayoutStyle.Flow
+            End If
             If OptionsBar.MinHeight > 0 AndAlso Not vertical Then s.MinimumSize = New Size(0, OptionsBar.MinHeight)
             LinksInfo.Fill(s.Items, LinksPersistInfo, If(isMainMenu, LinkPlace.MainMenu, LinkPlace.ToolBar))
             Strip = s
@@ -431,7 +454,7 @@ Namespace DevExpress.XtraBars
                 End Select
                 Dim dock = DockControls.FirstOrDefault(Function(d) d.Dock = side)
                 If dock Is Nothing Then Continue For
-                dock.AddStrip(b.CreateStrip(b Is _mainMenu))
+                dock.AddStrip(b.CreateStrip(b Is _mainMenu, b Is StatusBar))
             Next
             For Each d In DockControls
                 d.UpdateSize()
