@@ -22,8 +22,10 @@ Public Class frmMain
         Size = New Size(1400, 900)
         StartPosition = FormStartPosition.CenterScreen
         Designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill}
+        ' Set even when no argument names a mode: the setter shows and hides the mode's tools.
         Dim mode As Enums.ViewModes
-        If args.Length > 0 AndAlso [Enum].TryParse(args(0), True, mode) Then Designer.ViewMode = mode
+        If args.Length = 0 OrElse Not [Enum].TryParse(args(0), True, mode) Then mode = Designer.ViewMode
+        Designer.ViewMode = mode
         ' DocumentDefaultSize stays empty (Settings holds no size), so File > New asks in its dialog.
         With Designer
             .ShapesPath = Path.Combine(ProgramFolder, "smcc.db")

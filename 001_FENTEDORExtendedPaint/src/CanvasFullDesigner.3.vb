@@ -19,11 +19,9 @@ Partial Public Class CanvasFullDesigner
         If cvPaint.Image IsNot Nothing Then
             pnlCanvasContainer.HorizontalScroll.Value = 0
             pnlCanvasContainer.VerticalScroll.Value = 0
-            cvPaint.Width = w
-            cvPaint.Height = h
             ' Centres the canvas with at least 15 px of margin. Example: container 800 wide and
             ' canvas 500 gives x = 150; a canvas 900 wide gives max(-50, 15) = 15.
-            cvPaint.Location = New Point(CInt(Math.Max((pnlCanvasContainer.Width - w) / 2.0, 15)), CInt(Math.Max((pnlCanvasContainer.Height - h) / 2.0, 15)))
+            cvPaint.Bounds = New Rectangle(CInt(Math.Max((pnlCanvasContainer.Width - w) / 2.0, 15)), CInt(Math.Max((pnlCanvasContainer.Height - h) / 2.0, 15)), w, h)
             ' The label is kept at the canvas's bottom-right corner, so it moves with the canvas
             ' on every resize.
             lblTopLeftMargin.Location = New Point(cvPaint.Left + w, cvPaint.Top + h)

@@ -17,7 +17,7 @@ Partial Public Class CanvasFullDesigner
         cvPaint.Redo()
     End Sub
 
-    ''' <summary>Undo and Redo follow the history (an edit, an undo or a redo).</summary>
+    ''' <summary>The menus and tool bars follow the history (an edit, an undo or a redo).</summary>
     Private Sub CvPaint_HistoryChanged() Handles cvPaint.HistoryChanged
         RefreshMenus()
     End Sub
@@ -154,7 +154,7 @@ Partial Public Class CanvasFullDesigner
     End Sub
 
     ''' <summary>The Vectors, Quotes and Help items whose work the old menu bar's twin items do.</summary>
-    Private Sub btnExportSVG_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnExportSVG.ItemClick, btnAddQuote.ItemClick, btnAddCover.ItemClick, btnManual.ItemClick, btnVideoTutorial.ItemClick, btnTELVALIN.ItemClick, btnGraphicDesigner.ItemClick, btnTemplates.ItemClick
+    Private Sub TwinItem_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnExportSVG.ItemClick, btnAddQuote.ItemClick, btnAddCover.ItemClick, btnManual.ItemClick, btnVideoTutorial.ItemClick, btnTELVALIN.ItemClick, btnGraphicDesigner.ItemClick, btnTemplates.ItemClick
         With tbMainMenu
             Dim twins As New Dictionary(Of BarItem, ToolStripItem) From {
                 {btnExportSVG, .mnuExportSvg}, {btnAddQuote, .btnAddQuotes}, {btnAddCover, .btnAddDarkCover},
@@ -164,8 +164,13 @@ Partial Public Class CanvasFullDesigner
         End With
     End Sub
 
+    ''' <summary>The current layer takes the project's size and place; its handles and boxes follow.</summary>
     Private Sub btnFitToProject_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnFitToProject.ItemClick
-        If cvPaint.CurrentAnnotator IsNot Nothing Then FitImageToProject()
+        If cvPaint.CurrentAnnotator Is Nothing Then Exit Sub
+        FitImageToProject()
+        cvPaint.SetPointsCurrent()
+        cvPaint.AssembleBitmap(False)
+        CvPaint_CheckProperties(cvPaint.CurrentAnnotator)
     End Sub
 
     Private Sub btnQuoteLeft_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnQuoteLeft.ItemClick

@@ -394,6 +394,8 @@ Public Module mduCodes
         If Not HasProject(cfd) Then Return False
         Dim cv As CanvasBase = cfd.cvPaint
         Using frm As New frmBarCode
+            ' A new code starts as simple text, as EditBarcode sets the type before showing the dialog.
+            frm.BarcodeType = Enums.BarcodeTypes.Text
             If frm.ShowDialog() <> DialogResult.OK Then Return False
             Dim img As Image = If(frm.pbPreview.Image, frm.Generate(frm.Barcode, CInt(Val(frm.cbPixels.Text))))
             If img Is Nothing Then Return False

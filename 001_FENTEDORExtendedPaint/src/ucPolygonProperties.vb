@@ -78,7 +78,7 @@ Public Class ucPolygonProperties
         _Loading = False
     End Sub
 
-    Private Sub TxtDistance_ItemClick(sender As Object, e As EventArgs) Handles txtDistance.ButtonClick
+    Private Sub TxtDistance_ItemClick(sender As Object, e As EventArgs)
         If ActiveCanvas.CurrentAnnotator IsNot Nothing Then
             ActiveCanvas.CurrentAnnotator.IsLoading = True
             ActiveCanvas.CurrentAnnotator.Distance = 5
