@@ -82,6 +82,11 @@ Partial Public Class CanvasFullDesigner
         ApplyLayerChange(g)
     End Sub
 
+    ''' <summary>The Tools bar's Align Mode: By Layer (0) or By Selection (1), kept by the canvas.</summary>
+    Private Sub bbiAlignType_EditValueChanged(sender As Object, e As EventArgs) Handles bbiAlignType.EditValueChanged
+        cvPaint.IsAlignBySlection = IsNumeric(bbiAlignType.EditValue) AndAlso CInt(bbiAlignType.EditValue) = 1
+    End Sub
+
     Private Sub chkRatio_CheckedChanged(sender As Object, e As ItemClickEventArgs) Handles chkRatio.CheckedChanged
         Dim g As Annotater = cvPaint.CurrentAnnotator
         If g Is Nothing OrElse g.KeepRatio = chkRatio.Checked Then Exit Sub
@@ -108,15 +113,19 @@ Partial Public Class CanvasFullDesigner
 
     ''' <summary>
     ''' One handler serves the File, Edit, Layers, Draw, Vectors and Quotes menus: the items follow
-    ''' the canvas (an open project, the selection, the clipboard and the history) when a menu opens.
+    ''' the canvas (an open project, the selection and the history) and the clipboard when a menu
+    ''' opens.
     ''' </summary>
     Private Sub mnuFile_Popup(sender As Object, e As EventArgs) Handles mnuFile.Popup, mnuEdit.Popup, mnuLayer.Popup, mnuDraw.Popup, mnuVector.Popup, mnuQuotes.Popup
         RefreshMenus()
+        btnPasteText.Enabled = cvPaint.IsProjectOpen AndAlso Clipboard.ContainsText()
+        btnPasteImageFromClipboard.Enabled = cvPaint.IsProjectOpen AndAlso cvPaint.CanPasteFromClipboard()
     End Sub
 
     ''' <summary>
     ''' Enables the menu items from the canvas state. Many of them are on the tool bars too, so this
-    ''' also runs when the history changes and when the canvas is sized (a new or opened project).
+    ''' also runs when the history changes and when the canvas is sized (a new or opened project);
+    ''' the clipboard is asked only when a menu opens.
     ''' </summary>
     Private Sub RefreshMenus()
         Dim isOpen As Boolean = cvPaint.IsProjectOpen
@@ -130,8 +139,6 @@ Partial Public Class CanvasFullDesigner
         btnUndo.Enabled = isOpen AndAlso cvPaint.CanUndo()
         btnRedo.Enabled = isOpen AndAlso cvPaint.CanRedo()
         btnCopyText.Enabled = cur IsNot Nothing AndAlso cur.CanPasteText()
-        btnPasteText.Enabled = isOpen AndAlso Clipboard.ContainsText()
-        btnPasteImageFromClipboard.Enabled = isOpen AndAlso cvPaint.CanPasteFromClipboard()
         btnSaveLayer.Enabled = cvPaint.CanSaveLayer()
         btnClearSelection.Enabled = cvPaint.CanClearSelection()
         btnRename.Enabled = cvPaint.CanRename()
@@ -214,10 +221,17 @@ Partial Public Class CanvasFullDesigner
 
 #Region "Folder template"
 
-    ''' <summary>Shows or hides the template list (the packs) in a drop-down under the button.</summary>
+    ''' <summary>
+    ''' Shows or hides the template list (the packs, in its zero-height row of the panel until now) in
+    ''' a drop-down under the button; a click on a pack applies it (dgv00_ItemClick).
+    ''' </summary>
     Private Sub btnSelectTemplate_Click(sender As Object, e As EventArgs) Handles btnSelectTemplate.Click
-        gcFolderIcon.Size = New Size(TableLayoutPanel3.Width, 320)
-        gcFolderIcon.Visible = True
+        If gcFolderIcon.Parent Is TableLayoutPanel3 Then
+            TableLayoutPanel3.Controls.Remove(gcFolderIcon)
+            gcFolderIcon.Dock = DockStyle.None
+            gcFolderIcon.Size = New Size(TableLayoutPanel3.Width, 320)
+            gcFolderIcon.Visible = True
+        End If
         popOptions.Parent = btnSelectTemplate
         popOptions.UserControl = gcFolderIcon
         popOptions.IsVisible = Not popOptions.IsVisible
