@@ -543,7 +543,7 @@ Partial Public Class Annotater
     Private Sub RenderSvg()
         Try
             Dim svg As String = If(_SvgObject Is Nothing, _Svg, _SvgObject.Apply(_Svg))
-            Dim doc As Global.Svg.SvgDocument = Global.Svg.SvgDocument.FromSvg(Of Global.Svg.SvgDocument)(svg)
+            Dim doc As Global.Svg.SvgDocument = GetSvgDoc(svg)
             Dim w As Single = Math.Max(1, ObjectWidth), h As Single = Math.Max(1, ObjectHeight)
             ' Unless Stretch is on, the drawing keeps its own proportions within the layer.
             Dim d As SizeF = doc.GetDimensions()
@@ -565,8 +565,8 @@ Partial Public Class Annotater
     ''' TransparentBackColor). Its natural size is kept for SetBarcodeSize.
     ''' </summary>
     Private Function BarcodeBitmap() As Bitmap
-        Dim bar As Color = Color.FromArgb(CInt(Math.Max(0, Math.Min(255, _BarcodeOpcity / 100 * 255))), _BackColor)
-        Dim back As Color = Color.FromArgb(CInt(Math.Max(0, Math.Min(255, _BarcodeBackOpacity / 100 * 255))), _BarcodeBackColor)
+        Dim bar As Color = Opacity(_BackColor, _BarcodeOpcity)
+        Dim back As Color = Opacity(_BarcodeBackColor, _BarcodeBackOpacity)
         If _BackColor = Color.Transparent Then bar = Color.FromArgb(0, bar)
         If _BarcodeBackColor = Color.Transparent OrElse _TransparentBackColor Then back = Color.FromArgb(0, back)
         If bar.A = 0 AndAlso back.A = 0 Then bar = Color.Black

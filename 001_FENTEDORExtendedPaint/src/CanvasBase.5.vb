@@ -182,7 +182,7 @@ Partial Public Class CanvasBase
                 ' to work from.
                 If IsMouseOver_Rotate(e.Location) Then
                     MouseRotating = True
-                    MovingAnnoID = CurrentAnnotator.ID : oldRot = CurrentAnnotator.RotateAngle : oldRec = CurrentAnnotator.Rect
+                    MovingAnnoID = CurrentAnnotator.ID : oldRot = CurrentAnnotator.RotateAngle
                     CurrentAnnotator.IsLoading = True
                     Cursor.Current = CurrentAnnotator.MakeCursor(eCursorType.Rot)
                     Exit Sub

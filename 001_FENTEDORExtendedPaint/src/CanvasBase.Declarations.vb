@@ -79,8 +79,8 @@ Partial Public Class CanvasBase
 #End Region
 
     ''' <summary>
-    ''' The layer being rotated, its angle and box when the drag began; MouseUp records the rotation
-    ''' for undo from them.
+    ''' The layer being rotated and its angle when the drag began; MouseUp records the rotation for
+    ''' undo from them. oldRec is only cleared there.
     ''' </summary>
     Private MovingAnnoID As String
     Private oldRot As Integer

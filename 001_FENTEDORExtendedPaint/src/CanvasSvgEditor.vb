@@ -10,7 +10,6 @@ Public Class CanvasSvgEditor
 
     Private _BaseCanvas As CanvasBase = Nothing
     Private _Obj As Annotater = Nothing
-    Private _IsCollapsable As Boolean = False
     Private _Loading As Boolean = False
 
     Public Property BaseCanvas() As CanvasBase
@@ -33,17 +32,8 @@ Public Class CanvasSvgEditor
         End Set
     End Property
 
-    ''' <summary>When set, a click on the title folds the colour list away and back.</summary>
-    Public Property IsCollapsable() As Boolean
-        Get
-            Return _IsCollapsable
-        End Get
-        Set(ByVal value As Boolean)
-            _IsCollapsable = value
-            lblTitle.Cursor = If(value, Cursors.Hand, Cursors.Default)
-            If Not value Then pnlColors.Visible = True
-        End Set
-    End Property
+    ''' <summary>Set by the designer (always False): the colour list stays open.</summary>
+    Public Property IsCollapsable As Boolean
 
     Private Sub LoadColors()
         _Loading = True
@@ -71,11 +61,7 @@ Public Class CanvasSvgEditor
     ''' <summary>An SVG colour value (#hex, a name or rgb()), or Empty when it can't be read.</summary>
     Private Shared Function SvgColor(ByVal value As String) As Color
         Try
-            If value.StartsWith("rgb", StringComparison.OrdinalIgnoreCase) Then
-                Dim p() As String = value.Substring(value.IndexOf("("c) + 1).TrimEnd(")"c).Split(","c)
-                Return Color.FromArgb(CInt(p(0)), CInt(p(1)), CInt(p(2)))
-            End If
-            Return ColorTranslator.FromHtml(value)
+            Return HexToColor(value)
         Catch ex As Exception
             Return Color.Empty
         End Try
@@ -92,10 +78,6 @@ Public Class CanvasSvgEditor
             _BaseCanvas.AssembleBitmap(False)
             _BaseCanvas.AddHistory()
         End If
-    End Sub
-
-    Private Sub lblTitle_Click(sender As Object, e As EventArgs) Handles lblTitle.Click
-        If _IsCollapsable Then pnlColors.Visible = Not pnlColors.Visible
     End Sub
 
 End Class

@@ -37,18 +37,6 @@ Public Class FastPix
         End Get
     End Property
 
-    Public ReadOnly Property Width As Integer
-        Get
-            Return _bmp.Width
-        End Get
-    End Property
-
-    Public ReadOnly Property Height As Integer
-        Get
-            Return _bmp.Height
-        End Get
-    End Property
-
     Private Function RowPtr(ByVal y As Integer) As IntPtr
         Return New IntPtr(_data.Scan0.ToInt64 + CLng(y) * _data.Stride)
     End Function

@@ -4,8 +4,7 @@
 ''' associated with it.
 ''' </summary>
 Public Module IconHelper
-    ''' <param name="checkDisk">True: a path that does not exist gives Nothing. False: it gives the
-    ''' generic application icon.</param>
+    ''' <param name="checkDisk">Not read (every caller passes False): a missing path gives the generic application icon.</param>
     Public Function GetIconFrom(ByVal path As String, ByVal size As IconSize, ByVal checkDisk As Boolean) As Icon
         Dim px As Integer
         Select Case size
@@ -18,8 +17,6 @@ Public Module IconHelper
         If IO.File.Exists(path) Then
             If path.EndsWith(".ico", StringComparison.OrdinalIgnoreCase) Then Return New Icon(path, px, px)
             source = Icon.ExtractAssociatedIcon(path)
-        ElseIf checkDisk Then
-            Return Nothing
         End If
         If source Is Nothing Then source = SystemIcons.Application
         Return New Icon(source, px, px)

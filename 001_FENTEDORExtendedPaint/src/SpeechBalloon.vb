@@ -135,12 +135,6 @@ Public Class SpeechBalloon
             g.Clip = oldClip
             outside.Dispose()
         End If
-        If Not String.IsNullOrEmpty(Text) Then
-            Using f As New Font(SystemFonts.DefaultFont.FontFamily, Math.Max(6.0F, CSng(Height / 6))), br As New SolidBrush(If(BorderColor.A > 0, BorderColor, Color.Black)),
-                  fmt As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
-                g.DrawString(Text, f, br, r, fmt)
-            End Using
-        End If
         whole.Dispose()
         For Each p In parts
             p.Dispose()

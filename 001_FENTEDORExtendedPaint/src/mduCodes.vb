@@ -30,7 +30,7 @@ Public Module mduCodes
     End Property
 
 #Region "Colours and fonts"
-    ''' <summary>"#RGB", "#RRGGBB" or "#AARRGGBB" as a colour; throws on text that is no hex colour.</summary>
+    ''' <summary>"#RGB", "#RRGGBB", "#AARRGGBB", rgb()/rgba() or a colour name as a colour; throws on anything else.</summary>
     Public Function HexToColor(_Hex As String) As Color
         Return Global.FENTEDOR.Colors.ColorHelper.HEXtoColor(_Hex)
     End Function

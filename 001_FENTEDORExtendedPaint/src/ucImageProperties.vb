@@ -6,7 +6,6 @@ Public Class ucImageProperties
 
     Private _CurrentShape As Annotater = Nothing
     Private _CanvasControl As CanvasFullDesigner = Nothing
-    Private _ActiveCanvas As CanvasBase = Nothing
 
 #Region "Properties"
 
@@ -37,16 +36,9 @@ Public Class ucImageProperties
     End Property
 
     ''' <summary>
-    ''' Sets or gets the active Canvas
+    ''' Sets or gets the active Canvas (the buttons work through CanvasControl.cvPaint)
     ''' </summary>
-    Public Property ActiveCanvas() As CanvasBase
-        Get
-            Return _ActiveCanvas
-        End Get
-        Set(ByVal value As CanvasBase)
-            _ActiveCanvas = value
-        End Set
-    End Property
+    Public Property ActiveCanvas As CanvasBase
 
 #End Region
 

@@ -1,8 +1,8 @@
 Imports System.ComponentModel
 
 ''' <summary>Shows UserControl in a drop-down under Parent while IsVisible is set: placed by
-''' HorizontalPlacement, at least MinWidth wide (-1: the control's width), fading in over
-''' AnimationSpeed milliseconds (0: at once), closing on a click elsewhere when AutoClose is set.</summary>
+''' HorizontalPlacement, at least MinWidth wide (-1: the control's width), closing on a click
+''' elsewhere when AutoClose is set. AnimationSpeed is kept; the designer sets 0 (no fade).</summary>
 Public Class Popup
     Inherits Component
 
@@ -44,16 +44,6 @@ Public Class Popup
         _dropDown.AutoClose = AutoClose
         Dim x = If(HorizontalPlacement = ePlacement.Left, 0,
                    If(HorizontalPlacement = ePlacement.Center, (Parent.Width - UserControl.Width) \ 2, Parent.Width - UserControl.Width))
-        If AnimationSpeed > 0 Then
-            _dropDown.Opacity = 0
-            Dim started = Environment.TickCount
-            Dim t As New Timer With {.Interval = 15}
-            AddHandler t.Tick, Sub()
-                                   _dropDown.Opacity = Math.Min(1, (Environment.TickCount - started) / AnimationSpeed)
-                                   If _dropDown.Opacity >= 1 Then t.Dispose()
-                               End Sub
-            t.Start()
-        End If
         _dropDown.Show(Parent, New Point(x, Parent.Height))
     End Sub
 

@@ -8,7 +8,7 @@ Public Class RepositoryItemPopupValueEdit
 
     Public Property PopupFormSize As Size = New Size(200, 150)
     Public Property PopupFormMinSize As Size
-    Public Property PopupSizeable As Boolean = True
+    Public Property PopupSizeable As Boolean
     Public Property ShowPopupCloseButton As Boolean = True
 End Class
 
@@ -57,29 +57,12 @@ Public MustInherit Class PopupValueEdit
         panel.Controls.Add(content)
         If p.ShowPopupCloseButton Then
             Dim close As New Button With {.Text = "Close", .Dock = DockStyle.Bottom}
-            AddHandler close.Click, Sub() ClosePopup()
+            AddHandler close.Click, Sub() _popup.Close()
             panel.Controls.Add(close)
-        End If
-        If p.PopupSizeable Then
-            ' A grip in the bottom right corner: dragging it resizes the popup.
-            Dim grip As New Label With {.Text = "◢", .AutoSize = True, .Cursor = Cursors.SizeNWSE, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-            grip.Location = New Point(panel.Width - grip.PreferredWidth, panel.Height - grip.PreferredHeight)
-            AddHandler grip.MouseMove, Sub(s, e)
-                                           If e.Button <> MouseButtons.Left Then Return
-                                           Dim pt = panel.PointToClient(grip.PointToScreen(e.Location))
-                                           panel.Size = New Size(Math.Max(pt.X, 20), Math.Max(pt.Y, 20))
-                                           _popup.Items(0).Size = panel.Size
-                                       End Sub
-            panel.Controls.Add(grip)
-            grip.BringToFront()
         End If
         _popup = New ToolStripDropDown With {.Padding = Padding.Empty}
         _popup.Items.Add(New ToolStripControlHost(panel) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = panel.Size})
         _popup.Show(Me, New Point(0, Height))
-    End Sub
-
-    Private Sub ClosePopup()
-        _popup?.Close()
     End Sub
 
     Protected Overrides Sub Dispose(disposing As Boolean)

@@ -100,4 +100,82 @@ Namespace Global.FENTEDOR.ColorPicker
         End Function
     End Class
 
+    ''' <summary>What ColorBox and VerticalColorSlider share: the colour state, the channel shown
+    ''' (DrawStyle), the cached picture and picking by clicking or dragging.</summary>
+    Public MustInherit Class ChannelControl
+        Inherits Control
+
+        Public Enum eDrawStyle
+            HueChannel
+            SaturationChannel
+            LightnessChannel
+            RedChannel
+            GreenChannel
+            BlueChannel
+        End Enum
+
+        Friend State As New ChannelState
+        Friend Picture As Bitmap
+        Private _style As eDrawStyle = eDrawStyle.HueChannel
+
+        Public Sub New()
+            DoubleBuffered = True
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
+        End Sub
+
+        Public Property DrawStyle As eDrawStyle
+            Get
+                Return _style
+            End Get
+            Set(value As eDrawStyle)
+                _style = value
+                Redraw()
+            End Set
+        End Property
+
+        Public Property cbHSL As HSL
+            Get
+                Return State.Hsl.Copy()
+            End Get
+            Set(value As HSL)
+                State.SetHsl(value)
+                Redraw()
+            End Set
+        End Property
+
+        Protected Sub SetRgb(value As Color)
+            State.SetRgb(value)
+            Redraw()
+        End Sub
+
+        Protected Sub Redraw()
+            Picture?.Dispose()
+            Picture = Nothing
+            Invalidate()
+        End Sub
+
+        ''' <summary>Takes the colour at the mouse point; the other channels stay, so only the marker moves.</summary>
+        Protected MustOverride Sub Pick(pt As Point)
+
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Redraw()
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If e.Button = MouseButtons.Left Then Pick(e.Location)
+        End Sub
+
+        Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
+            If e.Button = MouseButtons.Left Then Pick(e.Location)
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then Picture?.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
 End Namespace

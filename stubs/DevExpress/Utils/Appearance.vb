@@ -18,32 +18,22 @@ Namespace DevExpress.Utils
 
     Public Enum VertAlignment
         [Default]
-        Top
         Center
-        Bottom
     End Enum
 
     Public Enum ToolTipAnchor
         [Default]
-        BarItemLink
-        [Object]
-        Cursor
     End Enum
 
     Public Enum Locations
         [Default]
         Top
-        Bottom
-        Left
-        Right
     End Enum
 
     Public Enum GroupStyle
         [Default]
         Title
         Light
-        Card
-        Inherited
     End Enum
 
     ''' <summary>Which appearance values are taken instead of the parent's.</summary>
@@ -119,12 +109,9 @@ Namespace DevExpress.Utils
         Inherits AppearanceObject
     End Class
 
-    ''' <summary>Appearance of an item in its states (normal, hovered, pressed, disabled).</summary>
+    ''' <summary>Appearance of an item in its normal state.</summary>
     Public Class StateAppearances
         Public ReadOnly Property Normal As New AppearanceObject
-        Public ReadOnly Property Hovered As New AppearanceObject
-        Public ReadOnly Property Pressed As New AppearanceObject
-        Public ReadOnly Property Disabled As New AppearanceObject
     End Class
 
     ''' <summary>A key combination that runs a command.</summary>

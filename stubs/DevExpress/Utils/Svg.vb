@@ -4,8 +4,8 @@ Imports System.Globalization
 
 Namespace DevExpress.Utils.Svg
 
-    ''' <summary>An SVG document kept as its text. A .resx entry of this type may hold the SVG text (or its
-    ''' UTF-8 bytes): the converter below makes the image from it.</summary>
+    ''' <summary>An SVG document kept as its text. A .resx entry of this type holds the SVG text: the
+    ''' converter below makes the image from it.</summary>
     <Serializable, TypeConverter(GetType(SvgImageConverter))>
     Public Class SvgImage
         Public Sub New()
@@ -15,32 +15,18 @@ Namespace DevExpress.Utils.Svg
             Me.SvgText = svgText
         End Sub
         Public ReadOnly Property SvgText As String
-
-        Public Overrides Function ToString() As String
-            Return SvgText
-        End Function
     End Class
 
     Public Class SvgImageConverter
         Inherits TypeConverter
 
         Public Overrides Function CanConvertFrom(context As ITypeDescriptorContext, sourceType As Type) As Boolean
-            Return sourceType Is GetType(String) OrElse sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+            Return sourceType Is GetType(String) OrElse MyBase.CanConvertFrom(context, sourceType)
         End Function
 
         Public Overrides Function ConvertFrom(context As ITypeDescriptorContext, culture As CultureInfo, value As Object) As Object
             If TypeOf value Is String Then Return New SvgImage(CStr(value))
-            If TypeOf value Is Byte() Then Return New SvgImage(Text.Encoding.UTF8.GetString(CType(value, Byte())))
             Return MyBase.ConvertFrom(context, culture, value)
-        End Function
-
-        Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
-            Return destinationType Is GetType(String) OrElse MyBase.CanConvertTo(context, destinationType)
-        End Function
-
-        Public Overrides Function ConvertTo(context As ITypeDescriptorContext, culture As CultureInfo, value As Object, destinationType As Type) As Object
-            If destinationType Is GetType(String) AndAlso TypeOf value Is SvgImage Then Return CType(value, SvgImage).SvgText
-            Return MyBase.ConvertTo(context, culture, value, destinationType)
         End Function
     End Class
 

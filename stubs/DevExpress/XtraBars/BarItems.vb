@@ -172,48 +172,8 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Public Enum BarButtonStyle
-        [Default]
-        Check
-        DropDown
-        CheckDropDown
-    End Enum
-
     Public Class BarButtonItem
         Inherits BarItem
-
-        Private _down As Boolean
-
-        Public Property ButtonStyle As BarButtonStyle
-
-        ''' <summary>The pressed state of a Check-style button.</summary>
-        Public Property Down As Boolean
-            Get
-                Return _down
-            End Get
-            Set(value As Boolean)
-                _down = value
-                UpdateViews()
-            End Set
-        End Property
-
-        Protected Friend Overrides Sub OnClick()
-            If ButtonStyle = BarButtonStyle.Check OrElse ButtonStyle = BarButtonStyle.CheckDropDown Then Down = Not _down
-            MyBase.OnClick()
-        End Sub
-
-        Friend Overrides Sub UpdateView(v As ToolStripItem)
-            MyBase.UpdateView(v)
-            SetViewChecked(v, _down)
-        End Sub
-
-        Friend Shared Sub SetViewChecked(v As ToolStripItem, value As Boolean)
-            If TypeOf v Is ToolStripMenuItem Then
-                DirectCast(v, ToolStripMenuItem).Checked = value
-            ElseIf TypeOf v Is ToolStripButton Then
-                DirectCast(v, ToolStripButton).Checked = value
-            End If
-        End Sub
     End Class
 
     Public Class BarCheckItem
@@ -244,7 +204,11 @@ Namespace DevExpress.XtraBars
 
         Friend Overrides Sub UpdateView(v As ToolStripItem)
             MyBase.UpdateView(v)
-            BarButtonItem.SetViewChecked(v, _checked)
+            If TypeOf v Is ToolStripMenuItem Then
+                DirectCast(v, ToolStripMenuItem).Checked = _checked
+            ElseIf TypeOf v Is ToolStripButton Then
+                DirectCast(v, ToolStripButton).Checked = _checked
+            End If
         End Sub
     End Class
 

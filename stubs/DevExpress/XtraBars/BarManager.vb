@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress WinForms control suite, which can't be had here: the bar manager, its bars, dock controls, links and popup menu.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
@@ -9,7 +8,6 @@ Namespace DevExpress.XtraBars
     Public Enum BarItemVisibility
         Always
         Never
-        OnlyInCustomizing
         OnlyInRuntime
     End Enum
 
@@ -22,7 +20,6 @@ Namespace DevExpress.XtraBars
 
     Public Enum BarItemLinkAlignment
         [Default]
-        Left
         Right
     End Enum
 
@@ -32,34 +29,26 @@ Namespace DevExpress.XtraBars
         Top
         Right
         Bottom
-        Standalone
     End Enum
 
     <Flags>
     Public Enum BarCanDockStyle
         None = 0
-        Floating = 1
         Left = 2
         Top = 4
-        Right = 8
         Bottom = 16
-        Standalone = 32
         All = 63
     End Enum
 
     Public Enum CheckBoxVisibility
         None
         BeforeText
-        AfterText
     End Enum
 
     ''' <summary>Which settings of a link are its own rather than its item's.</summary>
     <Flags>
     Public Enum BarLinkUserDefines
         None = 0
-        Caption = 1
-        Glyph = 2
-        PaintStyle = 4
         Width = 8
     End Enum
 
@@ -119,40 +108,9 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Width As Integer
     End Class
 
-    ''' <summary>The links of a bar, sub-menu or popup menu; Changed is raised once per change.</summary>
+    ''' <summary>The links of a bar, sub-menu or popup menu.</summary>
     Public Class LinksInfo
-        Inherits Collection(Of LinkPersistInfo)
-
-        Private _adding As Boolean
-
-        Public Event Changed As EventHandler
-
-        Public Sub AddRange(links As LinkPersistInfo())
-            _adding = True
-            Try
-                For Each l In links
-                    Add(l)
-                Next
-            Finally
-                _adding = False
-            End Try
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As LinkPersistInfo)
-            MyBase.InsertItem(index, item)
-            If Not _adding Then RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
+        Inherits ItemList(Of LinkPersistInfo)
 
         ''' <summary>Adds a ToolStripItem (and group separator) for each link.</summary>
         Friend Shared Sub Fill(target As ToolStripItemCollection, links As IEnumerable(Of LinkPersistInfo), place As LinkPlace)
@@ -298,75 +256,6 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Public Class BarCollection
-        Inherits Collection(Of Bar)
-
-        Private ReadOnly _owner As BarManager
-
-        Friend Sub New(owner As BarManager)
-            _owner = owner
-        End Sub
-
-        Public Sub AddRange(bars As Bar())
-            For Each b In bars
-                Add(b)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As Bar)
-            MyBase.InsertItem(index, item)
-            item.Manager = _owner
-            _owner.Build()
-        End Sub
-    End Class
-
-    Public Class BarItems
-        Inherits Collection(Of BarItem)
-
-        Private ReadOnly _owner As BarManager
-
-        Friend Sub New(owner As BarManager)
-            _owner = owner
-        End Sub
-
-        Public Sub AddRange(items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
-            MyBase.InsertItem(index, item)
-            item.Manager = _owner
-        End Sub
-    End Class
-
-    Public Class BarDockControls
-        Inherits Collection(Of BarDockControl)
-
-        Private ReadOnly _owner As BarManager
-
-        Friend Sub New(owner As BarManager)
-            _owner = owner
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As BarDockControl)
-            MyBase.InsertItem(index, item)
-            If item.Manager IsNot _owner Then item.Manager = _owner
-            _owner.Build()
-        End Sub
-    End Class
-
-    Public Class RepositoryItemCollection
-        Inherits Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-    End Class
-
     ''' <summary>Owns the bar items and shows its bars in its dock controls. Clicks on any link raise
     ''' the item's ItemClick and then the manager's; item shortcuts work while the focus is in the
     ''' window of its Form.</summary>
@@ -382,9 +271,11 @@ Namespace DevExpress.XtraBars
         Public Event ItemClick As ItemClickEventHandler
 
         Public Sub New()
-            Bars = New BarCollection(Me)
-            Items = New BarItems(Me)
-            DockControls = New BarDockControls(Me)
+            Bars = New ItemList(Of Bar)(Sub(b) b.Manager = Me)
+            Items = New ItemList(Of BarItem)(Sub(i) i.Manager = Me)
+            DockControls = New ItemList(Of BarDockControl)(Sub(d) If d.Manager IsNot Me Then d.Manager = Me)
+            AddHandler Bars.Changed, Sub() Build()
+            AddHandler DockControls.Changed, Sub() Build()
         End Sub
 
         Public Sub New(container As IContainer)
@@ -392,10 +283,10 @@ Namespace DevExpress.XtraBars
             container?.Add(Me)
         End Sub
 
-        Public ReadOnly Property Bars As BarCollection
-        Public ReadOnly Property Items As BarItems
-        Public ReadOnly Property DockControls As BarDockControls
-        Public ReadOnly Property RepositoryItems As New RepositoryItemCollection
+        Public ReadOnly Property Bars As ItemList(Of Bar)
+        Public ReadOnly Property Items As ItemList(Of BarItem)
+        Public ReadOnly Property DockControls As ItemList(Of BarDockControl)
+        Public ReadOnly Property RepositoryItems As New ItemList(Of RepositoryItem)
         Public Property MaxItemId As Integer
         Public Property AllowGlyphSkinning As Boolean
         Public Property StatusBar As Bar

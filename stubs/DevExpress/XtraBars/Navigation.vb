@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress WinForms control suite, which can't be had here: the accordion side panel and the navigation frame with its pages.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -12,10 +11,7 @@ Namespace DevExpress.XtraBars.Navigation
 
     Public Enum ScrollBarMode
         [Default]
-        Auto
         Fixed
-        Hidden
-        Touch
     End Enum
 
     ''' <summary>The panel an accordion element shows under its header while expanded.</summary>
@@ -72,28 +68,6 @@ Namespace DevExpress.XtraBars.Navigation
         End Property
     End Class
 
-    Public Class AccordionControlElementCollection
-        Inherits Collection(Of AccordionControlElement)
-
-        Private ReadOnly _owner As AccordionControl
-
-        Friend Sub New(owner As AccordionControl)
-            _owner = owner
-        End Sub
-
-        Public Sub AddRange(elements As AccordionControlElement())
-            For Each el In elements
-                Add(el)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As AccordionControlElement)
-            MyBase.InsertItem(index, item)
-            item.Owner = _owner
-            _owner.ElementChanged(item)
-        End Sub
-    End Class
-
     Public Class AccordionControlAppearances
         Public ReadOnly Property Item As New StateAppearances
     End Class
@@ -122,11 +96,14 @@ Namespace DevExpress.XtraBars.Navigation
         Private _arranging As Boolean
 
         Public Sub New()
-            Elements = New AccordionControlElementCollection(Me)
+            Elements = New ItemList(Of AccordionControlElement)(Sub(el)
+                                                                    el.Owner = Me
+                                                                    ElementChanged(el)
+                                                                End Sub)
             AutoScroll = True
         End Sub
 
-        Public ReadOnly Property Elements As AccordionControlElementCollection
+        Public ReadOnly Property Elements As ItemList(Of AccordionControlElement)
         Public ReadOnly Property Appearance As New AccordionControlAppearances
         Public ReadOnly Property ContextButtonsOptions As New AccordionContextButtonOptions
         Public ReadOnly Property HtmlTemplates As New AccordionHtmlTemplates
@@ -204,28 +181,6 @@ Namespace DevExpress.XtraBars.Navigation
         Inherits NavigationPageBase
     End Class
 
-    Public Class NavigationPageCollection
-        Inherits Collection(Of NavigationPageBase)
-
-        Private ReadOnly _owner As NavigationFrame
-
-        Friend Sub New(owner As NavigationFrame)
-            _owner = owner
-        End Sub
-
-        Public Sub AddRange(pages As NavigationPageBase())
-            For Each p In pages
-                Add(p)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As NavigationPageBase)
-            MyBase.InsertItem(index, item)
-            If item.Parent IsNot _owner Then _owner.Controls.Add(item)
-            _owner.ShowSelected()
-        End Sub
-    End Class
-
     ''' <summary>Shows one of its pages (SelectedPage) filling the frame.</summary>
     Public Class NavigationFrame
         Inherits Panel
@@ -233,13 +188,14 @@ Namespace DevExpress.XtraBars.Navigation
 
         Private _selected As NavigationPageBase
 
-        Public Event SelectedPageChanged As EventHandler
-
         Public Sub New()
-            Pages = New NavigationPageCollection(Me)
+            Pages = New ItemList(Of NavigationPageBase)(Sub(p)
+                                                           If p.Parent IsNot Me Then Controls.Add(p)
+                                                           ShowSelected()
+                                                       End Sub)
         End Sub
 
-        Public ReadOnly Property Pages As NavigationPageCollection
+        Public ReadOnly Property Pages As ItemList(Of NavigationPageBase)
         Public Property AllowTransitionAnimation As DefaultBoolean = DefaultBoolean.Default
 
         Public Property SelectedPage As NavigationPageBase
@@ -250,7 +206,6 @@ Namespace DevExpress.XtraBars.Navigation
                 If value Is _selected Then Return
                 _selected = value
                 ShowSelected()
-                RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

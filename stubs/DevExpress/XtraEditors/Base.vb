@@ -7,13 +7,11 @@ Namespace DevExpress.XtraEditors
     Public Enum ImageLocation
         [Default]
         TopCenter
-        TopLeft
         TopRight
         MiddleCenter
         MiddleLeft
         MiddleRight
         BottomCenter
-        BottomLeft
         BottomRight
     End Enum
 
@@ -56,12 +54,6 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum BorderStyles
         [Default]
         NoBorder
-        Simple
-        Flat
-        HotFlat
-        UltraFlat
-        Style3D
-        Office2003
     End Enum
 
 End Namespace

@@ -8,31 +8,18 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum ButtonPredefines
         Glyph
         Close
-        Right
-        Left
-        Up
-        Down
         OK
         Plus
-        Minus
         Redo
-        Undo
         Delete
         Search
         Clear
-        Separator
         Combo
-        SpinUp
-        SpinDown
-        SpinRight
-        SpinLeft
-        DropDown
         Ellipsis
     End Enum
 
     Public Enum TextEditStyles
         Standard
-        HideTextEditor
         DisableTextEditor
     End Enum
 
@@ -60,9 +47,7 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Width = width
             Me.Enabled = enabled
             Me.Visible = visible
-            Me.IsLeft = isLeft
             If imageOptions IsNot Nothing Then Me.ImageOptions = imageOptions
-            Me.Shortcut = If(shortcut, KeyShortcut.Empty)
             If appearance IsNot Nothing Then Me.Appearance = appearance
             Me.ToolTip = toolTip
             Me.Tag = tag
@@ -73,9 +58,7 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Width As Integer = -1
         Public Property Enabled As Boolean = True
         Public Property Visible As Boolean = True
-        Public Property IsLeft As Boolean
         Public Property ImageOptions As New EditorButtonImageOptions
-        Public Property Shortcut As KeyShortcut = KeyShortcut.Empty
         Public Property Appearance As AppearanceObject = New SerializableAppearanceObject
         Public Property ToolTip As String = ""
         Public Property Tag As Object
@@ -91,18 +74,13 @@ Namespace DevExpress.XtraEditors.Controls
         Friend Function DisplayText() As String
             Select Case Kind
                 Case ButtonPredefines.Glyph : Return If(ImageOptions.Image Is Nothing, If(Caption, ""), "")
-                Case ButtonPredefines.Combo, ButtonPredefines.DropDown, ButtonPredefines.Down : Return ChrW(&H25BE)
-                Case ButtonPredefines.Up : Return ChrW(&H25B4)
+                Case ButtonPredefines.Combo : Return ChrW(&H25BE)
                 Case ButtonPredefines.Ellipsis : Return "..."
                 Case ButtonPredefines.Close, ButtonPredefines.Delete, ButtonPredefines.Clear : Return "x"
                 Case ButtonPredefines.Plus : Return "+"
-                Case ButtonPredefines.Minus : Return "-"
                 Case ButtonPredefines.OK : Return "OK"
                 Case ButtonPredefines.Redo : Return ChrW(&H21B7)
-                Case ButtonPredefines.Undo : Return ChrW(&H21B6)
                 Case ButtonPredefines.Search : Return ChrW(&H2315)
-                Case ButtonPredefines.Left, ButtonPredefines.SpinLeft : Return "<"
-                Case ButtonPredefines.Right, ButtonPredefines.SpinRight : Return ">"
                 Case Else : Return If(Caption, "")
             End Select
         End Function
@@ -138,12 +116,6 @@ Namespace DevExpress.XtraEditors.Controls
             MyBase.ClearItems()
             RaiseEvent CollectionChanged(Me, EventArgs.Empty)
         End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As EditorButton)
-            item.Collection = Me
-            MyBase.SetItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class ButtonPressedEventArgs
@@ -165,9 +137,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Private _textEditStyle As Controls.TextEditStyles
 
-        Public Event ButtonClick As Controls.ButtonPressedEventHandler
-        Public Event ButtonPressed As Controls.ButtonPressedEventHandler
-
         Public Sub New()
             AddHandler Buttons.CollectionChanged, Sub() OnPropertiesChanged()
         End Sub
@@ -185,11 +154,6 @@ Namespace DevExpress.XtraEditors.Repository
                 OnPropertiesChanged()
             End Set
         End Property
-
-        Friend Sub RaiseButtonEvents(sender As Object, e As Controls.ButtonPressedEventArgs)
-            RaiseEvent ButtonPressed(sender, e)
-            RaiseEvent ButtonClick(sender, e)
-        End Sub
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New ButtonEdit()
@@ -248,7 +212,6 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _tips As New ToolTip()
 
         Public Event ButtonClick As Controls.ButtonPressedEventHandler
-        Public Event ButtonPressed As Controls.ButtonPressedEventHandler
 
         Public Sub New()
             _strip = New FlowLayoutPanel With {.Dock = DockStyle.Right, .AutoSize = True, .WrapContents = False,
@@ -297,14 +260,12 @@ Namespace DevExpress.XtraEditors
             _strip.ResumeLayout()
         End Sub
 
-        ''' <summary>Presses a button as a click would: raises ButtonPressed and ButtonClick.</summary>
+        ''' <summary>Presses a button as a click would: the editor's own action, then ButtonClick.</summary>
         Public Sub PerformClick(button As Controls.EditorButton)
             If button Is Nothing OrElse Not button.Enabled OrElse Not Enabled Then Return
             Dim e As New Controls.ButtonPressedEventArgs(button)
             OnButtonPressed(e)
-            RaiseEvent ButtonPressed(Me, e)
             RaiseEvent ButtonClick(Me, e)
-            Properties.RaiseButtonEvents(Me, e)
         End Sub
 
         ''' <summary>What the editor itself does for a pressed button (opening a drop-down).</summary>

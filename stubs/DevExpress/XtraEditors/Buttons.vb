@@ -8,7 +8,6 @@ Namespace DevExpress.XtraEditors
     Public Enum LabelAutoSizeMode
         [Default]
         None
-        Horizontal
         Vertical
     End Enum
 

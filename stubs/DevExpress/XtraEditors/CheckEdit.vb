@@ -7,12 +7,9 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum CheckBoxStyle
         [Default]
-        CheckBox
         Radio
-        Custom
         SvgCheckBox1
         SvgRadio1
-        SvgToggle1
     End Enum
 
     Public Class CheckBoxOptions
@@ -28,15 +25,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
         Public Property Value As Object
         Public Property Description As String = ""
-    End Class
-
-    Public Class RadioGroupItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RadioGroupItem)
-        Public Sub AddRange(items As RadioGroupItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
     End Class
 
 End Namespace
@@ -71,24 +59,11 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
 
         Public Sub New()
-            AddHandler Items.CollectionChanged, Sub() OnPropertiesChanged()
+            AddHandler Items.Changed, Sub() OnPropertiesChanged()
         End Sub
 
-        Public ReadOnly Property Items As New ObservableRadioItems
+        Public ReadOnly Property Items As New Utils.ItemList(Of XC.RadioGroupItem)
         Public Property Columns As Integer
-
-        Public Class ObservableRadioItems
-            Inherits XC.RadioGroupItemCollection
-            Public Event CollectionChanged As EventHandler
-            Protected Overrides Sub InsertItem(index As Integer, item As XC.RadioGroupItem)
-                MyBase.InsertItem(index, item)
-                RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-            End Sub
-            Protected Overrides Sub RemoveItem(index As Integer)
-                MyBase.RemoveItem(index)
-                RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-            End Sub
-        End Class
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New RadioGroup()

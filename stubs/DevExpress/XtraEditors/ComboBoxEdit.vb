@@ -5,40 +5,6 @@ Imports XC = DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Controls
 
-    Public Class ComboBoxItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of Object)
-
-        Public Event CollectionChanged As EventHandler
-
-        Public Sub AddRange(items As IEnumerable)
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As Object)
-            MyBase.InsertItem(index, item)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Public Sub BeginUpdate()
-        End Sub
-
-        Public Sub EndUpdate()
-            RaiseEvent CollectionChanged(Me, EventArgs.Empty)
-        End Sub
-    End Class
-
     ''' <summary>An item of an ImageComboBoxEdit: the text shown, the value it stands for and its image's index.</summary>
     Public Class ImageComboBoxItem
         Public Sub New()
@@ -74,15 +40,6 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Visible As Boolean = True
     End Class
 
-    Public Class LookUpColumnInfoCollection
-        Inherits System.Collections.ObjectModel.Collection(Of LookUpColumnInfo)
-        Public Sub AddRange(columns As LookUpColumnInfo())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
-    End Class
-
 End Namespace
 
 Namespace DevExpress.XtraEditors.Repository
@@ -91,10 +48,10 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemPopupBase
 
         Public Sub New()
-            AddHandler Items.CollectionChanged, Sub() OnPropertiesChanged()
+            AddHandler Items.Changed, Sub() OnPropertiesChanged()
         End Sub
 
-        Public ReadOnly Property Items As New XC.ComboBoxItemCollection
+        Public ReadOnly Property Items As New Utils.ItemList(Of Object)
         ''' <summary>The image lists (WinForms ImageList) the items' ImageIndex points into.</summary>
         Public Property SmallImages As Object
         Public Property LargeImages As Object
@@ -125,7 +82,7 @@ Namespace DevExpress.XtraEditors.Repository
             TextEditStyle = XC.TextEditStyles.DisableTextEditor
         End Sub
 
-        Public ReadOnly Property Columns As New XC.LookUpColumnInfoCollection
+        Public ReadOnly Property Columns As New Utils.ItemList(Of XC.LookUpColumnInfo)
         Public Property DisplayMember As String = ""
         Public Property ValueMember As String = ""
 
@@ -279,7 +236,7 @@ Namespace DevExpress.XtraEditors
                                               SelectedIndex = _list.SelectedIndex
                                               ClosePopup()
                                           ElseIf e.KeyCode = Keys.Escape Then
-                                              CancelPopup()
+                                              ClosePopup()
                                           End If
                                       End Sub
             Return _list

@@ -8,17 +8,12 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum PictureSizeMode
         Clip
-        Stretch
         Zoom
-        StretchHorizontal
-        StretchVertical
         Squeeze
     End Enum
 
     Public Enum CameraMenuItemVisibility
         Auto
-        Always
-        Never
     End Enum
 
     ''' <summary>An item of an ImageListBoxControl: its text, value and image.</summary>

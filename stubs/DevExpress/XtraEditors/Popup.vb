@@ -38,9 +38,9 @@ Namespace DevExpress.XtraEditors
             Return Nothing
         End Function
 
-        ''' <summary>The button that opens the drop-down: the first Combo/DropDown button, else the first button.</summary>
+        ''' <summary>The button that opens the drop-down: the first Combo button, else the first button.</summary>
         Protected Function IsPopupButton(button As XC.EditorButton) As Boolean
-            Dim first = Properties.Buttons.FirstOrDefault(Function(b) b.Kind = XC.ButtonPredefines.Combo OrElse b.Kind = XC.ButtonPredefines.DropDown)
+            Dim first = Properties.Buttons.FirstOrDefault(Function(b) b.Kind = XC.ButtonPredefines.Combo)
             If first Is Nothing Then first = Properties.Buttons.FirstOrDefault()
             Return button Is first
         End Function
@@ -60,12 +60,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property IsPopupOpen As Boolean
             Get
                 Return _drop IsNot Nothing AndAlso _drop.Visible
-            End Get
-        End Property
-
-        Public ReadOnly Property PopupControl As Control
-            Get
-                Return _content
             End Get
         End Property
 
@@ -94,10 +88,6 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Sub ClosePopup()
-            If IsPopupOpen Then _drop.Close()
-        End Sub
-
-        Public Sub CancelPopup()
             If IsPopupOpen Then _drop.Close()
         End Sub
 

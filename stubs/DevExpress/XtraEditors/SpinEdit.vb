@@ -95,12 +95,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Function IsBuiltInButton(button As Controls.EditorButton) As Boolean
-            Select Case button.Kind
-                Case XC.ButtonPredefines.Combo, XC.ButtonPredefines.SpinUp, XC.ButtonPredefines.SpinDown,
-                     XC.ButtonPredefines.DropDown
-                    Return True
-            End Select
-            Return False
+            Return button.Kind = XC.ButtonPredefines.Combo
         End Function
 
         Public Property Value As Decimal

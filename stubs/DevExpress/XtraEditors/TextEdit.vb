@@ -187,10 +187,6 @@ Namespace DevExpress.XtraEditors
             e.Handled = True
         End Sub
 
-        Public Sub SelectAll()
-            Box.SelectAll()
-        End Sub
-
     End Class
 
     ''' <summary>A multi-line text editor.</summary>

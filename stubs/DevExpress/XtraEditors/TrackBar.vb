@@ -8,13 +8,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Enum TrackBarAutoSizeMode
         [Default]
         Both
-        None
     End Enum
 
     Public Enum SmallChangeUseMode
         ArrowKeys
         [Set]
-        ArrowKeysAndMouse
     End Enum
 
     Public Class RepositoryItemTrackBar

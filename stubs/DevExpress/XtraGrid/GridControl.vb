@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress WinForms control suite, which can't be had here: the grid control, its columns and the base of its views.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -15,7 +14,7 @@ Namespace DevExpress.XtraGrid
         Private _mainView As Views.Base.BaseView
         Private _dataSource As Object
 
-        Public ReadOnly Property ViewCollection As New ViewCollection
+        Public ReadOnly Property ViewCollection As New ItemList(Of Views.Base.BaseView)
 
         Public Property MainView As Views.Base.BaseView
             Get
@@ -60,16 +59,6 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
-    Public Class ViewCollection
-        Inherits Collection(Of Views.Base.BaseView)
-
-        Public Sub AddRange(views As Views.Base.BaseView())
-            For Each v In views
-                Add(v)
-            Next
-        End Sub
-    End Class
-
 End Namespace
 
 Namespace DevExpress.XtraGrid.Columns
@@ -97,32 +86,15 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property OptionsColumn As New OptionsColumn
     End Class
 
-    Public Class GridColumnCollection
-        Inherits Collection(Of GridColumn)
-
-        Public Sub AddRange(columns As GridColumn())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
-
-        ''' <summary>The visible columns in their display order.</summary>
-        Friend Function Shown() As List(Of GridColumn)
-            Return Me.Where(Function(c) c.Visible AndAlso c.VisibleIndex >= 0).OrderBy(Function(c) c.VisibleIndex).ToList()
-        End Function
-    End Class
-
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Base
 
     Public Class FocusedRowChangedEventArgs
         Inherits EventArgs
-        Public Sub New(prevFocusedRowHandle As Integer, focusedRowHandle As Integer)
-            Me.PrevFocusedRowHandle = prevFocusedRowHandle
+        Public Sub New(focusedRowHandle As Integer)
             Me.FocusedRowHandle = focusedRowHandle
         End Sub
-        Public ReadOnly Property PrevFocusedRowHandle As Integer
         Public ReadOnly Property FocusedRowHandle As Integer
     End Class
 
@@ -176,7 +148,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
 
-        Public ReadOnly Property Columns As New Columns.GridColumnCollection
+        Public ReadOnly Property Columns As New ItemList(Of Columns.GridColumn)
         Public ReadOnly Property OptionsBehavior As New ColumnViewOptionsBehavior
         Public ReadOnly Property OptionsMenu As New ViewOptionsMenu
 
@@ -204,11 +176,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Function GetFocusedDataRow() As DataRow
             Return GetDataRow(_focused)
-        End Function
-
-        Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
-            If rowHandle < 0 OrElse rowHandle >= Rows.Count Then Return Nothing
-            Return CellValue(Rows(rowHandle), fieldName)
         End Function
 
         ''' <summary>A field of a row: a DataRow column or a public property of an object.</summary>
@@ -261,9 +228,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>The focused row changed (by the user or the code): raises FocusedRowChanged.</summary>
         Protected Sub ChangeFocus(rowHandle As Integer)
             If rowHandle = _focused Then Return
-            Dim previous = _focused
             _focused = rowHandle
-            RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(previous, rowHandle))
+            RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(rowHandle))
         End Sub
     End Class
 

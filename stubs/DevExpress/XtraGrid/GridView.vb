@@ -48,7 +48,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 table.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
                 table.Rows.Clear()
                 table.Columns.Clear()
-                Dim shown = Columns.Shown()
+                Dim shown = Columns.Where(Function(c) c.Visible AndAlso c.VisibleIndex >= 0).OrderBy(Function(c) c.VisibleIndex).ToList()
                 For Each c In shown
                     Dim col As New DataGridViewTextBoxColumn With {.HeaderText = c.Caption, .FillWeight = Math.Max(1, c.Width), .SortMode = DataGridViewColumnSortMode.NotSortable}
                     If OptionsView.RowAutoHeight Then col.DefaultCellStyle.WrapMode = DataGridViewTriState.True

@@ -10,9 +10,7 @@ Namespace DevExpress.XtraGrid.Views.WinExplorer
         Large
         Medium
         Small
-        Tiles
         List
-        Content
     End Enum
 
     Public Class WinExplorerViewOptionsView
@@ -42,17 +40,10 @@ Namespace DevExpress.XtraGrid.Views.WinExplorer
 
     Public Class WinExplorerViewItemClickEventArgs
         Inherits EventArgs
-        Public Sub New(rowHandle As Integer)
-            Me.RowHandle = rowHandle
-        End Sub
-        Public ReadOnly Property RowHandle As Integer
     End Class
 
     Public Class WinExplorerViewItemDoubleClickEventArgs
         Inherits WinExplorerViewItemClickEventArgs
-        Public Sub New(rowHandle As Integer)
-            MyBase.New(rowHandle)
-        End Sub
     End Class
 
     Public Delegate Sub WinExplorerViewItemClickEventHandler(sender As Object, e As WinExplorerViewItemClickEventArgs)
@@ -84,14 +75,14 @@ Namespace DevExpress.XtraGrid.Views.WinExplorer
                     Dim hit = _list.GetItemAt(e.X, e.Y)
                     If hit Is Nothing Then Return
                     ChangeFocus(hit.Index)
-                    RaiseEvent ItemClick(Me, New WinExplorerViewItemClickEventArgs(hit.Index))
+                    RaiseEvent ItemClick(Me, New WinExplorerViewItemClickEventArgs())
                 End Sub
             AddHandler _list.MouseDoubleClick,
                 Sub(s, e)
                     Dim hit = _list.GetItemAt(e.X, e.Y)
                     If hit Is Nothing Then Return
                     ChangeFocus(hit.Index)
-                    RaiseEvent ItemDoubleClick(Me, New WinExplorerViewItemDoubleClickEventArgs(hit.Index))
+                    RaiseEvent ItemDoubleClick(Me, New WinExplorerViewItemDoubleClickEventArgs())
                 End Sub
             Return _list
         End Function

@@ -41,12 +41,16 @@ Namespace DevExpress.XtraLayout
         Private ReadOnly _shown As New Dictionary(Of LayoutControlItem, Boolean)
 
         Public Sub New()
-            HiddenItems = New LayoutItemCollection(Me)
+            HiddenItems = New ItemList(Of BaseLayoutItem)(Sub(i)
+                                                                    i.OwnerControl = Me
+                                                                    i.IsHiddenItem = True
+                                                                End Sub)
+            AddHandler HiddenItems.Changed, Sub() OnItemChanged()
             DoubleBuffered = True
             ResizeRedraw = True
         End Sub
 
-        Public ReadOnly Property HiddenItems As LayoutItemCollection
+        Public ReadOnly Property HiddenItems As ItemList(Of BaseLayoutItem)
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
         Public Property AllowCustomization As Boolean = True
 

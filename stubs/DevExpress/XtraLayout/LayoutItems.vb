@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress WinForms control suite, which can't be had here: the layout items (control items, groups, tabbed groups, empty space, separators).
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -9,7 +8,6 @@ Namespace DevExpress.XtraLayout.Utils
         Always
         Never
         OnlyInCustomization
-        OnlyInRuntime
     End Enum
 
     ''' <summary>Inner spacing of a layout item or group.</summary>
@@ -35,7 +33,6 @@ Namespace DevExpress.XtraLayout
 
     Public Enum SizeConstraintsType
         [Default]
-        SupportHorzAlignment
         Custom
     End Enum
 
@@ -112,40 +109,6 @@ Namespace DevExpress.XtraLayout
         End Sub
     End Class
 
-    ''' <summary>Items of a group, pages of a tabbed group or the layout's hidden items.</summary>
-    Public Class LayoutItemCollection
-        Inherits Collection(Of BaseLayoutItem)
-
-        Private ReadOnly _ownerItem As BaseLayoutItem
-        Private ReadOnly _ownerControl As LayoutControl
-
-        Friend Sub New(ownerItem As BaseLayoutItem)
-            _ownerItem = ownerItem
-        End Sub
-
-        Friend Sub New(ownerControl As LayoutControl)
-            _ownerControl = ownerControl
-        End Sub
-
-        Public Sub AddRange(items As BaseLayoutItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As BaseLayoutItem)
-            MyBase.InsertItem(index, item)
-            If _ownerControl IsNot Nothing Then
-                item.OwnerControl = _ownerControl
-                item.IsHiddenItem = True
-            Else
-                item.Parent = _ownerItem
-            End If
-            _ownerControl?.OnItemChanged()
-            _ownerItem?.Owner?.OnItemChanged()
-        End Sub
-    End Class
-
     ''' <summary>An item that holds a control, with a caption to its left or above.</summary>
     Public Class LayoutControlItem
         Inherits BaseLayoutItem
@@ -183,10 +146,11 @@ Namespace DevExpress.XtraLayout
         Inherits BaseLayoutItem
 
         Public Sub New()
-            Items = New LayoutItemCollection(Me)
+            Items = New ItemList(Of BaseLayoutItem)(Sub(i) i.Parent = Me)
+            AddHandler Items.Changed, Sub() OnChanged()
         End Sub
 
-        Public ReadOnly Property Items As LayoutItemCollection
+        Public ReadOnly Property Items As ItemList(Of BaseLayoutItem)
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DefaultBoolean
         Public Property GroupStyle As GroupStyle
@@ -199,10 +163,11 @@ Namespace DevExpress.XtraLayout
         Private _selected As LayoutControlGroup
 
         Public Sub New()
-            TabPages = New LayoutItemCollection(Me)
+            TabPages = New ItemList(Of BaseLayoutItem)(Sub(i) i.Parent = Me)
+            AddHandler TabPages.Changed, Sub() OnChanged()
         End Sub
 
-        Public ReadOnly Property TabPages As LayoutItemCollection
+        Public ReadOnly Property TabPages As ItemList(Of BaseLayoutItem)
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get

@@ -4,20 +4,17 @@ Namespace DevExpress.XtraRichEdit
 
     Public Enum RichEditViewType
         PrintLayout
-        Draft
         Simple
     End Enum
 
     Public Enum DocumentLayoutUnit
         Document
-        Twip
         Pixel
     End Enum
 
     Public Enum DocumentFormat
         Undefined
         PlainText
-        Rtf
     End Enum
 
     Public Class DocumentSaveOptions

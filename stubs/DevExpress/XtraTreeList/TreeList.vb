@@ -34,11 +34,9 @@ Namespace DevExpress.XtraTreeList
 
     Public Class FocusedNodeChangedEventArgs
         Inherits EventArgs
-        Public Sub New(oldNode As TreeListNode, node As TreeListNode)
-            Me.OldNode = oldNode
+        Public Sub New(node As TreeListNode)
             Me.Node = node
         End Sub
-        Public ReadOnly Property OldNode As TreeListNode
         Public ReadOnly Property Node As TreeListNode
     End Class
 
@@ -76,7 +74,8 @@ Namespace DevExpress.XtraTreeList
         Public Event CellValueChanged As CellValueChangedEventHandler
 
         Public Sub New()
-            Columns = New TreeListColumnCollection(Me)
+            Columns = New Utils.ItemList(Of TreeListColumn)(Sub(c) c.TreeList = Me)
+            AddHandler Columns.Changed, Sub() RefreshRows()
             Nodes = New TreeListNodes(Me)
             _grid = New DataGridView With {
                 .Dock = DockStyle.Fill, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
@@ -129,7 +128,7 @@ Namespace DevExpress.XtraTreeList
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(node, column, value))
         End Sub
 
-        Public ReadOnly Property Columns As TreeListColumnCollection
+        Public ReadOnly Property Columns As Utils.ItemList(Of TreeListColumn)
         Public ReadOnly Property Nodes As TreeListNodes
         Public ReadOnly Property OptionsView As New TreeListOptionsView
         Public ReadOnly Property OptionsBehavior As New TreeListOptionsBehavior
@@ -145,7 +144,7 @@ Namespace DevExpress.XtraTreeList
                 Dim old = _focused
                 _focused = value
                 ShowFocus()
-                If old IsNot value Then RaiseEvent FocusedNodeChanged(Me, New FocusedNodeChangedEventArgs(old, value))
+                If old IsNot value Then RaiseEvent FocusedNodeChanged(Me, New FocusedNodeChangedEventArgs(value))
             End Set
         End Property
 
@@ -324,30 +323,6 @@ Namespace DevExpress.XtraTreeList.Columns
                 End If
             End Set
         End Property
-    End Class
-
-    Public Class TreeListColumnCollection
-        Inherits Collection(Of TreeListColumn)
-
-        Private ReadOnly _owner As TreeList
-
-        Friend Sub New(owner As TreeList)
-            _owner = owner
-        End Sub
-
-        Public Sub AddRange(columns As TreeListColumn())
-            _owner.BeginUpdate()
-            For Each c In columns
-                Add(c)
-            Next
-            _owner.EndUpdate()
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, column As TreeListColumn)
-            MyBase.InsertItem(index, column)
-            column.TreeList = _owner
-            _owner.RefreshRows()
-        End Sub
     End Class
 
 End Namespace

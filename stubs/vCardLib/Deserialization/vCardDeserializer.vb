@@ -1,5 +1,5 @@
 ' Stand-in for vCardLib's deserializer: reads the cards of vCard text (2.1, 3.0 or 4.0 lines) into
-' the properties that the stand-in's vCard has; other properties are skipped.
+' the properties that the stand-in's vCard has (no TYPE parameters); other properties are skipped.
 Imports System.Text
 Imports vCardLib.Enums
 Imports vCardLib.Models
@@ -36,9 +36,9 @@ Namespace Deserialization
                     Case "ORG"
                         card.Organization = New Organization(Part(parts, 0), Part(parts, 1), Part(parts, 2))
                     Case "EMAIL"
-                        card.EmailAddresses.Add(New EmailAddress With {.Type = CType(Types(head, GetType(EmailAddressType)), EmailAddressType), .Value = String.Join(";", parts)})
+                        card.EmailAddresses.Add(New EmailAddress With {.Value = String.Join(";", parts)})
                     Case "TEL"
-                        card.PhoneNumbers.Add(New TelephoneNumber With {.Type = CType(Types(head, GetType(TelephoneNumberType)), TelephoneNumberType), .Value = String.Join(";", parts)})
+                        card.PhoneNumbers.Add(New TelephoneNumber With {.Value = String.Join(";", parts)})
                 End Select
             Next
             Return cards
@@ -68,18 +68,6 @@ Namespace Deserialization
             End While
             parts.Add(sb.ToString())
             Return parts
-        End Function
-
-        ''' <summary>The TYPE parameters (TYPE=a,b or the bare 2.1 form) that the enum names.</summary>
-        Private Shared Function Types(head As String(), enumType As Type) As Long
-            Dim result As Long = 0
-            For Each param In head.Skip(1)
-                For Each name In param.Substring(param.IndexOf("="c) + 1).Split(","c)
-                    Dim match As String = [Enum].GetNames(enumType).FirstOrDefault(Function(n) String.Equals(n, name.Trim(""""c), StringComparison.OrdinalIgnoreCase))
-                    If match IsNot Nothing Then result = result Or Convert.ToInt64([Enum].Parse(enumType, match))
-                Next
-            Next
-            Return result
         End Function
 
     End Class
