@@ -42,9 +42,28 @@ Partial Public Class Annotater
             ProxyImage = CType(_builtImage.Clone, Image)
             ProxyImageFinal = If(_ClipByCover, FinalBuiltImage(False), Nothing)
             _Redraw = False
+            RequestRepaint()
         Catch ex As Exception
             Debug.WriteLine("BuildImage: " & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A layer of the canvas that is rebuilt (a property panel changed it) asks the canvas for one
+    ''' repaint once the current work is done. RepaintCounter counts the requests of a batch of
+    ''' rebuilds, so one AssembleBitmap serves them all; an AssembleBitmap in between sets it back
+    ''' to 0 and the pending request is dropped.
+    ''' </summary>
+    Private Sub RequestRepaint()
+        Dim cv As CanvasBase = mduCodes.MainCanvas
+        If IsLoading OrElse cv Is Nothing OrElse Not cv.IsHandleCreated OrElse Not cv.gAnnotates.Contains(Me) Then Exit Sub
+        mduCodes.RepaintCounter += 1
+        If mduCodes.RepaintCounter > 1 Then Exit Sub
+        cv.BeginInvoke(New MethodInvoker(Sub()
+                                             If mduCodes.RepaintCounter = 0 Then Exit Sub
+                                             mduCodes.RepaintCounter = 0
+                                             cv.AssembleBitmap()
+                                         End Sub))
     End Sub
 
     ''' <summary>
