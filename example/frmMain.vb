@@ -47,8 +47,9 @@ Public Class frmMain
         Designer.LoadTemplates()
     End Sub
 
+    ''' <summary>File > Exit: the designer leaves the save question to its host.</summary>
     Private Sub Designer_CloseApplication() Handles Designer.CloseApplication
-        Close()
+        If Designer.CheckSave() <> DialogResult.Cancel Then Close()
     End Sub
 
     Private Sub Designer_RunAct() Handles Designer.RunAct

@@ -76,6 +76,7 @@ Partial Public Class CanvasBase
             Order(Nothing)
             RebuildAll()
             Order(CurrentAnnotator)
+            SetPointsCurrent()
             AssembleBitmap(False)
             AddHistory(ActionTypes.AddedNewLayer, LayerProperties.Index, CurrentAnnotator)
             RaiseEvent ObjectAdded(_tmpAnnotator)

@@ -787,6 +787,7 @@ Partial Public Class CanvasBase
 			' History is discarded so undo can't return to the previous document. The single base
 			' snapshot is added only after masks are refreshed.
 			Me.HistoryList.Clear()
+			Me.NewHistoryController.Clear()
 			Me.DeletedList.Clear()
 
 			For _i As Integer = 0 To gAnnotates.Count - 1

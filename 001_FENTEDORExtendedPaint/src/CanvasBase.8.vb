@@ -559,6 +559,7 @@ Partial Public Class CanvasBase
         _Points.Clear()
         gPath = New Drawing2D.GraphicsPath
         Me.Cursor = Cursors.Arrow
+        Selectable = True
         AssembleBitmap(False)
         RaiseEvent DrawModeChanged(False)
     End Sub

@@ -53,8 +53,9 @@ Partial Public Class CanvasBase
 
             gAnnotates.Insert(0, AP)
             UnselectCurrentAnotate()
-            gAnnotates(0).Selected = True
             CurrentAnnotator = gAnnotates(0)
+            AddToSelection(CurrentAnnotator)
+            gAnnotates(0).Selected = True
             RebuildCurrent()
             CurrentAnnotator.ObjectWidth += 1
             Order(CurrentAnnotator)
@@ -99,8 +100,9 @@ Partial Public Class CanvasBase
             End With
             gAnnotates.Insert(0, Acv)
             UnselectCurrentAnotate()
-            gAnnotates(0).Selected = True
             CurrentAnnotator = gAnnotates(0)
+            AddToSelection(CurrentAnnotator)
+            gAnnotates(0).Selected = True
             RebuildCurrent()
             CurrentAnnotator.ObjectWidth += 1
             Order(CurrentAnnotator)
@@ -123,6 +125,8 @@ Partial Public Class CanvasBase
             ' The bounds carry a 5 pixel margin and are 15 pixels wider and taller than the path.
             ' Object_X then subtracts another 5, so the layer starts 10 pixels before the leftmost
             ' path point.
+            ' The stroke was recorded in control pixels; the layer is placed in image pixels.
+            gPath.Transform(New Drawing2D.Matrix(1 / ZoomFactor, 0, 0, 1 / ZoomFactor, 0, 0))
             Dim bounds As RectangleF = AdjustPath(gPath)
 
             With ap
@@ -147,8 +151,9 @@ Partial Public Class CanvasBase
             gPath = New Drawing2D.GraphicsPath
             gAnnotates.Insert(0, ap)
             UnselectCurrentAnotate()
-            gAnnotates(0).Selected = True
             CurrentAnnotator = gAnnotates(0)
+            AddToSelection(CurrentAnnotator)
+            gAnnotates(0).Selected = True
             RebuildCurrent()
             CurrentAnnotator.ObjectWidth += 1
             Order(CurrentAnnotator)

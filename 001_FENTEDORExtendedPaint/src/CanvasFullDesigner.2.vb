@@ -238,6 +238,8 @@ Partial Public Class CanvasFullDesigner
                 cvPaint.CurrentAnnotator.KeepRatio = True
                 _restoreimg.Dispose()
             End If
+            cvPaint.SetPointsCurrent()
+            cvPaint.CheckProp(cvPaint.CurrentAnnotator)
         End If
     End Sub
 
@@ -496,7 +498,7 @@ Partial Public Class CanvasFullDesigner
                     .BarcodeOpacity = _bar.txtBar.Value
                     .BarcodeBackOpacity = _bar.txtBack.Value
 
-                    .IsLoading = True
+                    .IsLoading = False
                 End If
                 ' These steps run whether the dialog was confirmed or cancelled, so a cancel still
                 ' redraws and records history.

@@ -196,7 +196,7 @@ Partial Public Class CanvasFullDesigner
 
     Private Sub btnMerge_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMerge.ItemClick
         ' Merging needs at least two selected layers. With zero or one, the click does nothing.
-        If cvPaint.SelectedList.Count > 1 Then cvPaint.MergeLayer
+        If cvPaint.SelectedList.Count > 1 Then cvPaint.JoinLayers
     End Sub
 
     Private Sub btnDeleteLayers_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteLayers.ItemClick

@@ -441,10 +441,11 @@ Partial Public Class CanvasFullDesigner
     ''' cleared, so an empty new document does not trigger a save prompt.
     ''' </summary>
     Public Sub NewDoc(Optional CheckSave As Boolean = True)
-        mduCodes.CreateNewDoc(Me, CheckSave)
+        If Not mduCodes.CreateNewDoc(Me, CheckSave) Then Exit Sub
         ProjectTitle = "(Untitled)"
         cvPaint.IsDocSaved = True
         cvPaint.NewHistoryController.Clear()
+        cvPaint.NewHistoryController.Add(cvPaint.GetLayers(), cvPaint.Image)
     End Sub
     ''' <summary>
     ''' The size goes to both this control and the canvas before creation, so the new document is
@@ -453,10 +454,11 @@ Partial Public Class CanvasFullDesigner
     Public Sub NewDoc(BaseSize As Size, Optional CheckSave As Boolean = True)
         DocumentDefaultSize = BaseSize
         cvPaint.DocumentDefaultSize = BaseSize
-        mduCodes.CreateNewDoc(Me, CheckSave)
+        If Not mduCodes.CreateNewDoc(Me, CheckSave) Then Exit Sub
         ProjectTitle = "(Untitled)"
         cvPaint.IsDocSaved = True
         cvPaint.NewHistoryController.Clear()
+        cvPaint.NewHistoryController.Add(cvPaint.GetLayers(), cvPaint.Image)
     End Sub
 
     Public Sub RaiseOpenDoc()
@@ -475,8 +477,9 @@ Partial Public Class CanvasFullDesigner
     ''' </summary>
     Public Function CloseDoc() As Boolean
         If CheckSave() = DialogResult.Cancel Then Return False
-        DocumentPath = ""
+        cvPaint.UnselectCurrentAnotate()
         cvPaint.Image = Nothing
+        DocumentPath = ""
         cvPaint.gAnnotates.Clear()
         cvPaint.NewHistoryController.Clear()
         ' The layer list is reloaded and the bitmap reassembled after the clear, so the list and
@@ -484,6 +487,8 @@ Partial Public Class CanvasFullDesigner
         lstLayers.ReloadList()
         cvPaint.AssembleBitmap(False)
         cvPaint.Refresh()
+        GetProjectSize()
+        RefreshMenus()
         Return True
     End Function
     Public Sub SaveDoc()

@@ -112,9 +112,10 @@ Public Module mduCodes
     ''' <summary>
     ''' A new project: at the designer's DocumentDefaultSize when one is set, otherwise from
     ''' frmNewImageDev (a blank image of its size and colour, or the recent project it picked).
+    ''' True only when a blank project was started.
     ''' </summary>
-    Public Sub CreateNewDoc(cfd As CanvasFullDesigner, Optional _CheckSave As Boolean = True)
-        If _CheckSave AndAlso cfd.CheckSave() = DialogResult.Cancel Then Exit Sub
+    Public Function CreateNewDoc(cfd As CanvasFullDesigner, Optional _CheckSave As Boolean = True) As Boolean
+        If _CheckSave AndAlso cfd.CheckSave() = DialogResult.Cancel Then Return False
         Dim sz As Size = cfd.DocumentDefaultSize
         If sz.Width > 0 AndAlso sz.Height > 0 Then
             Dim bmp As New Bitmap(sz.Width, sz.Height)
@@ -124,17 +125,19 @@ Public Module mduCodes
                 End Using
             End If
             StartProject(cfd, bmp, New Dimensions With {.BaseUnit = Enums.DimensionUnits.px, .DPI = 96, .Width = sz.Width, .Height = sz.Height})
-            Exit Sub
+            Return True
         End If
         Using frm As New frmNewImageDev
-            If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
+            If frm.ShowDialog() <> DialogResult.OK Then Return False
             If frm.ProjectPath <> "" Then
                 OpenTheDocumentNoCheck(cfd, frm.ProjectPath, True)
             ElseIf frm.NewImage IsNot Nothing Then
                 StartProject(cfd, CType(frm.NewImage, Bitmap), frm._Dimensions)
+                Return True
             End If
         End Using
-    End Sub
+        Return False
+    End Function
 
     Private Sub StartProject(cfd As CanvasFullDesigner, _Image As Bitmap, _Dimensions As Dimensions)
         MainCanvas = cfd.cvPaint
@@ -439,7 +442,10 @@ Public Module mduCodes
         Dim cur As Annotater = cfd.cvPaint.CurrentAnnotator
         If cur IsNot Nothing AndAlso cur.CanPasteText() Then
             cur.Text = Clipboard.GetText()
+            cfd.cvPaint.Order(cur)
             cfd.cvPaint.AssembleBitmap(False)
+            cfd.cvPaint.RefreshList()
+            cfd.UcSimpleText1.CurrentShape = cur
         Else
             AddTheText(cfd, Clipboard.GetText())
         End If

@@ -214,6 +214,11 @@ Namespace DevExpress.XtraBars
 
         Private _manager As BarManager
 
+        ''' <summary>Takes no focus, so a click on the control it lies in focuses that control.</summary>
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+
         Public Property Manager As BarManager
             Get
                 Return _manager

@@ -174,6 +174,8 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnClick(e As EventArgs)
             If Not Properties.ReadOnly AndAlso Enabled Then
+                ' A click makes the box the active editor before its value changes.
+                If Not ContainsFocus Then Focus()
                 If Properties.RadioGroupIndex < 0 Then
                     Checked = Not Checked
                 Else

@@ -1,0 +1,89 @@
+Imports System.Reflection
+Imports NUnit.Framework
+Imports FENTEDOR.ExtendedPaint
+
+' The edit and layer jobs as the designer's menus run them: duplicate a layer, paste text into a
+' layer, merge the selected layers, give an image layer its original size back.
+<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+Public Class EditLayerJobsTests
+
+    Private host As Form
+    Private designer As CanvasFullDesigner
+
+    <SetUp>
+    Public Sub NewProject()
+        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
+        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
+        host = New Form With {.Size = New Size(1200, 800)}
+        host.Controls.Add(designer)
+        host.Show()
+        designer.NewDoc()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseHost()
+        host.Dispose()
+    End Sub
+
+    Private Shared Function Member(o As Object, name As String) As Object
+        Dim t As Type = o.GetType()
+        Const flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        While t IsNot Nothing
+            Dim f = t.GetField(name, flags)
+            If f IsNot Nothing Then Return f.GetValue(o)
+            Dim p = t.GetProperty(name, flags)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(name)
+    End Function
+
+    Private Sub AddRectangle()
+        CType(Member(designer, "btnRectangle"), DevExpress.XtraBars.BarItem).PerformClick()
+    End Sub
+
+    <Test>
+    Public Sub DuplicatedLayerCarriesTheSelectionFrame()
+        AddRectangle()
+        Dim cv = designer.cvPaint
+        Dim before = CType(Member(cv, "OuterRect"), RectangleF)
+        designer.DuplicateLayer()
+        Assert.AreEqual(2, cv.gAnnotates.Count)
+        Dim after = CType(Member(cv, "OuterRect"), RectangleF)
+        Assert.AreEqual(50 * cv.ZoomFactor, after.X - before.X, 0.5, "the frame stays on the source layer")
+        Assert.AreEqual(50 * cv.ZoomFactor, after.Y - before.Y, 0.5)
+    End Sub
+
+    <Test>
+    Public Sub PastedTextShowsInTheTextPanel()
+        AddRectangle()
+        Clipboard.SetText("Pasted words")
+        mduCodes.PasteText(designer)
+        Assert.AreEqual("Pasted words", designer.cvPaint.CurrentAnnotator.Text)
+        Assert.AreEqual("Pasted words", CType(Member(designer.UcSimpleText1, "txtText"), Control).Text)
+    End Sub
+
+    <Test>
+    Public Sub MergeButtonJoinsTheSelectedLayers()
+        AddRectangle()
+        CType(Member(designer, "btnEllipse"), DevExpress.XtraBars.BarItem).PerformClick()
+        CType(Member(designer, "btnSelectAll"), DevExpress.XtraBars.BarItem).PerformClick()
+        Assert.AreEqual(2, designer.cvPaint.SelectedList.Count)
+        CType(Member(designer, "btnMerge"), DevExpress.XtraBars.BarItem).PerformClick()
+        Assert.AreEqual(1, designer.cvPaint.gAnnotates.Count)
+    End Sub
+
+    <Test>
+    Public Sub RestoredImageSizeShowsInTheFrameAndSizeBoxes()
+        Dim cv = designer.cvPaint
+        cv.AddAnnotation(New Bitmap(120, 80), "picture")
+        cv.CurrentAnnotator.KeepRatio = False
+        cv.CurrentAnnotator.ObjectWidth = 200
+        cv.CheckProp(cv.CurrentAnnotator)
+        designer.RestoreOriginalSize()
+        Assert.AreEqual(120, cv.CurrentAnnotator.ObjectWidth, 0.5)
+        Assert.AreEqual(120.0, CDbl(CType(Member(designer, "txtW"), DevExpress.XtraBars.BarEditItem).EditValue), 0.5, "W box")
+        Assert.AreEqual((120 + 1) * cv.ZoomFactor + 12, CType(Member(cv, "OuterRect"), RectangleF).Width, 0.5, "selection frame")
+    End Sub
+
+End Class
