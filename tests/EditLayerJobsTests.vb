@@ -3,7 +3,7 @@ Imports NUnit.Framework
 Imports FENTEDOR.ExtendedPaint
 
 ' The edit and layer jobs as the designer's menus run them: duplicate a layer, paste text into a
-' layer, merge the selected layers, give an image layer its original size back.
+' layer, clear a layer's text, merge the selected layers, give an image layer its original size back.
 <TestFixture, Apartment(System.Threading.ApartmentState.STA)>
 Public Class EditLayerJobsTests
 
@@ -84,6 +84,15 @@ Public Class EditLayerJobsTests
         Assert.AreEqual(120, cv.CurrentAnnotator.ObjectWidth, 0.5)
         Assert.AreEqual(120.0, CDbl(CType(Member(designer, "txtW"), DevExpress.XtraBars.BarEditItem).EditValue), 0.5, "W box")
         Assert.AreEqual((120 + 1) * cv.ZoomFactor + 12, CType(Member(cv, "OuterRect"), RectangleF).Width, 0.5, "selection frame")
+    End Sub
+
+    <Test>
+    Public Sub ClearedTextShowsInTheTextPanel()
+        designer.AddText("Some words")
+        Dim cv = designer.cvPaint
+        cv.GetType().GetMethod("ClearTextToolStripMenuItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cv, {Nothing, EventArgs.Empty})
+        Assert.AreEqual("", cv.CurrentAnnotator.Text)
+        Assert.AreEqual("", CType(Member(designer.UcSimpleText1, "txtText"), Control).Text)
     End Sub
 
 End Class

@@ -427,7 +427,7 @@ Partial Public Class CanvasBase
 		Order(CurrentAnnotator)
 
 		AssembleBitmap(False)
-
+		RaiseEvent CheckProperties(CurrentAnnotator)
 
 	End Sub
 
