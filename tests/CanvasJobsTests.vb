@@ -5,26 +5,9 @@ Imports FENTEDOR.ExtendedPaint
 
 ' A CanvasFullDesigner under Xvfb doing the canvas's two main jobs: drawing layers into the final
 ' image, and saving a project and opening it again.
-<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class CanvasJobsTests
-
-    Private host As Form
-    Private designer As CanvasFullDesigner
-
-    <SetUp>
-    Public Sub NewProject()
-        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
-        host = New Form With {.Size = New Size(1200, 800)}
-        host.Controls.Add(designer)
-        host.Show()
-        designer.NewDoc()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseHost()
-        host.Dispose()
-    End Sub
+    Inherits DesignerFixture
 
     ''' <summary>Draw > Rectangle (moved to the top left) and a text (moved to the bottom right), as the designer adds them.</summary>
     Private Sub AddRectangleAndText()

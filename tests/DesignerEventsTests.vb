@@ -6,33 +6,15 @@ Imports FENTEDOR.ExtendedPaint
 ' The designer's own bar items and boxes, clicked and typed into as a user does, on a new project
 ' with one rectangle: undo and redo, the zoom slider and its items, the position, size and angle
 ' boxes of the Tools bar.
-<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class DesignerEventsTests
-
-    Private host As Form
-    Private designer As CanvasFullDesigner
+    Inherits DesignerFixture
 
     <SetUp>
-    Public Sub NewProjectWithARectangle()
-        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
-        host = New Form With {.Size = New Size(1200, 800)}
-        host.Controls.Add(designer)
-        host.Show()
-        Item("btnNew").PerformClick()
+    Public Sub AddARectangle()
         Item("btnRectangle").PerformClick()
         Assert.AreEqual(1, designer.cvPaint.gAnnotates.Count)
     End Sub
-
-    <TearDown>
-    Public Sub CloseHost()
-        host.Dispose()
-    End Sub
-
-    ''' <summary>A Friend bar item of the designer, found by its name.</summary>
-    Private Function Item(name As String) As BarItem
-        Return CType(GetType(CanvasFullDesigner).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(designer), BarItem)
-    End Function
 
     Private Function Box(name As String) As BarEditItem
         Return CType(Item(name), BarEditItem)

@@ -4,26 +4,9 @@ Imports FENTEDOR.ExtendedPaint
 
 ' The edit and layer jobs as the designer's menus run them: duplicate a layer, paste text into a
 ' layer, clear a layer's text, merge the selected layers, give an image layer its original size back.
-<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class EditLayerJobsTests
-
-    Private host As Form
-    Private designer As CanvasFullDesigner
-
-    <SetUp>
-    Public Sub NewProject()
-        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
-        host = New Form With {.Size = New Size(1200, 800)}
-        host.Controls.Add(designer)
-        host.Show()
-        designer.NewDoc()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseHost()
-        host.Dispose()
-    End Sub
+    Inherits DesignerFixture
 
     Private Shared Function Member(o As Object, name As String) As Object
         Dim t As Type = o.GetType()

@@ -5,26 +5,9 @@ Imports FENTEDOR.ExtendedPaint
 
 ' The drawing tools and their panels on a new project: a drawn polyline, a free-hand stroke at a
 ' zoom other than 100 %, a cancelled drawing, the rating panel's mode box and the QR code editor.
-<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class ObjectsJobsTests
-
-    Private host As Form
-    Private designer As CanvasFullDesigner
-
-    <SetUp>
-    Public Sub NewProject()
-        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
-        host = New Form With {.Size = New Size(1200, 800)}
-        host.Controls.Add(designer)
-        host.Show()
-        designer.NewDoc()
-    End Sub
-
-    <TearDown>
-    Public Sub CloseHost()
-        host.Dispose()
-    End Sub
+    Inherits DesignerFixture
 
     Private Function Member(name As String) As Object
         Return GetType(CanvasFullDesigner).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(designer)

@@ -7,32 +7,15 @@ Imports FENTEDOR.ExtendedPaint
 ' Project and history jobs as a user meets them: the first shape of a new project undone, an opened
 ' project's history, the status bar and menus after File > Close, and a click on the canvas taking
 ' the keyboard (its arrow keys, Esc and Delete).
-<TestFixture, Apartment(System.Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class ProjectJobsTests
-
-    Private host As Form
-    Private designer As CanvasFullDesigner
+    Inherits DesignerFixture
 
     <SetUp>
-    Public Sub NewProjectWithARectangle()
-        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
-        host = New Form With {.Size = New Size(1200, 800)}
-        host.Controls.Add(designer)
-        host.Show()
-        Item("btnNew").PerformClick()
+    Public Sub AddARectangle()
         Item("btnRectangle").PerformClick()
         Assert.AreEqual(1, designer.cvPaint.gAnnotates.Count)
     End Sub
-
-    <TearDown>
-    Public Sub CloseHost()
-        host.Dispose()
-    End Sub
-
-    Private Function Item(name As String) As BarItem
-        Return CType(GetType(CanvasFullDesigner).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(designer), BarItem)
-    End Function
 
     <Test>
     Public Sub FirstShapeOfANewProjectCanBeUndone()

@@ -1,0 +1,32 @@
+Imports NUnit.Framework
+Imports FENTEDOR.ExtendedPaint
+
+' The base of the tests that work on a CanvasFullDesigner hosted in a form under Xvfb, with a new
+' 400 x 300 project started as File > New starts it.
+<Apartment(System.Threading.ApartmentState.STA)>
+Public MustInherit Class DesignerFixture
+
+    Protected host As Form
+    Protected designer As CanvasFullDesigner
+
+    <SetUp>
+    Public Sub NewProject()
+        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
+        designer = New CanvasFullDesigner With {.Dock = DockStyle.Fill, .DocumentDefaultSize = New Size(400, 300)}
+        host = New Form With {.Size = New Size(1200, 800)}
+        host.Controls.Add(designer)
+        host.Show()
+        designer.NewDoc()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseHost()
+        host.Dispose()
+    End Sub
+
+    ''' <summary>A Friend bar item of the designer, found by its name.</summary>
+    Protected Function Item(name As String) As DevExpress.XtraBars.BarItem
+        Return CType(GetType(CanvasFullDesigner).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(designer), DevExpress.XtraBars.BarItem)
+    End Function
+
+End Class
