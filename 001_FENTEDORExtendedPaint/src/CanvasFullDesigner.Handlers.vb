@@ -254,8 +254,10 @@ Partial Public Class CanvasFullDesigner
             g.BuildImage(False)
         Next
         cvPaint.Order(cvPaint.CurrentAnnotator)
+        cvPaint.SetPointsCurrent()
         cvPaint.AssembleBitmap(False)
         cvPaint.AddHistory(ActionTypes.ChangeProperties)
+        If cvPaint.CurrentAnnotator IsNot Nothing Then cvPaint.CheckProp(cvPaint.CurrentAnnotator)
     End Sub
 
 #End Region

@@ -75,6 +75,7 @@ Public Class ucRichTextProperties
             CurrentShape.RtfText = txtText.RtfText
             CurrentShape.Text = txtText.Text
             CurrentShape.IsLoading = False
+            CurrentShape.BuildImage(False)
             ActiveCanvas.PreventPaint = False
             ActiveCanvas.AssembleBitmap(False)
             ActiveCanvas.AddHistory()
