@@ -70,10 +70,16 @@ Public Class frmMain
         MessageBox.Show(Me, "No update service is set up for this program.", "Check for updates")
     End Sub
 
+    ''' <summary>The menu bar's Options: frmOptions saves the settings on OK, and the designer takes their colours and grid.</summary>
     Private Sub Designer_CallOptions() Handles Designer.CallOptions
-        Using f As New ucProject With {.CanvasControl = Designer}
-            f.ShowDialog(Me)
+        Using f As New frmOptions
+            If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         End Using
+        With Designer
+            .CanvasAreaColor = mduCodes.Settings.DrawingAreaBackColor
+            .CanvasBackColor = mduCodes.Settings.CanvasBackColor
+            .CanvasTransparent = mduCodes.Settings.CanvasTransparentGrid
+        End With
     End Sub
 
     Private Sub Designer_OpenDocument() Handles Designer.OpenDocument

@@ -191,6 +191,8 @@ Partial Class CanvasFullDesigner
         btnResizeProject = New DevExpress.XtraBars.BarButtonItem()
         btnChangeBackground = New DevExpress.XtraBars.BarButtonItem()
         btnOptions = New DevExpress.XtraBars.BarButtonItem()
+        BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem()
+        BarButtonItem3 = New DevExpress.XtraBars.BarButtonItem()
         mnuView = New DevExpress.XtraBars.BarSubItem()
         btnZoomIn = New DevExpress.XtraBars.BarButtonItem()
         btnZoomOut = New DevExpress.XtraBars.BarButtonItem()

@@ -455,7 +455,7 @@ Partial Public Class CanvasFullDesigner
         End Try
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As EventArgs)
+    Private Sub BarButtonItem2_ItemClick(sender As Object, e As EventArgs) Handles BarButtonItem2.ItemClick
         Dim fbrowse As New FolderBrowserDialog
         fbrowse.SelectedPath = mduCodes.Settings.DefaultProjectPath
         If fbrowse.ShowDialog = DialogResult.OK Then
@@ -463,7 +463,7 @@ Partial Public Class CanvasFullDesigner
             mduCodes.Settings.SaveSettings()
         End If
     End Sub
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As EventArgs)
+    Private Sub BarButtonItem3_ItemClick(sender As Object, e As EventArgs) Handles BarButtonItem3.ItemClick
         If mduCodes.Settings.DefaultProjectPath IsNot Nothing Then
             Try
                 ' Starting a folder path opens it in the shell. Failures are ignored.

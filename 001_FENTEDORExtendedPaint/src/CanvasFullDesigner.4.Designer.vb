@@ -555,7 +555,7 @@ Partial Class CanvasFullDesigner
         Me.mnuEdit.Caption = "Edit"
         Me.mnuEdit.Id = 1
         Me.mnuEdit.ImageOptions.SvgImageSize = New System.Drawing.Size(20, 20)
-        Me.mnuEdit.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnUndo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnRedo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCopyText, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPasteText), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPasteImageFromClipboard, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSaveLayer), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSelectAll, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnClearSelection), New DevExpress.XtraBars.LinkPersistInfo(Me.btnResizeProject, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnChangeBackground), New DevExpress.XtraBars.LinkPersistInfo(Me.btnOptions, True)})
+        Me.mnuEdit.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnUndo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnRedo), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCopyText, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPasteText), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPasteImageFromClipboard, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSaveLayer), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSelectAll, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnClearSelection), New DevExpress.XtraBars.LinkPersistInfo(Me.btnResizeProject, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnChangeBackground), New DevExpress.XtraBars.LinkPersistInfo(Me.btnOptions, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem3)})
         Me.mnuEdit.Name = "mnuEdit"
         '
         'btnPasteImageFromClipboard
@@ -613,6 +613,18 @@ Partial Class CanvasFullDesigner
         Me.btnOptions.ImageOptions.SvgImage = CType(resources.GetObject("btnOptions.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.btnOptions.ImageOptions.SvgImageSize = New System.Drawing.Size(20, 20)
         Me.btnOptions.Name = "btnOptions"
+        '
+        'BarButtonItem2
+        '
+        Me.BarButtonItem2.Caption = "Default Project Folder ..."
+        Me.BarButtonItem2.Id = 213
+        Me.BarButtonItem2.Name = "BarButtonItem2"
+        '
+        'BarButtonItem3
+        '
+        Me.BarButtonItem3.Caption = "Open Project Folder"
+        Me.BarButtonItem3.Id = 214
+        Me.BarButtonItem3.Name = "BarButtonItem3"
         '
         'mnuView
         '

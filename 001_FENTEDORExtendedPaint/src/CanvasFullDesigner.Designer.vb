@@ -114,6 +114,8 @@ Partial Public Class CanvasFullDesigner
     Friend WithEvents btnResizeProject As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnChangeBackground As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnOptions As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnZoomIn As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnZoomOut As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnZoom100pc As DevExpress.XtraBars.BarButtonItem

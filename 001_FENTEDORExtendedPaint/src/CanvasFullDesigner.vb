@@ -414,11 +414,12 @@ Partial Public Class CanvasFullDesigner
         Dim res As New DialogResult
         If cvPaint.gAnnotates.Count > 0 And Not cvPaint.IsDocSaved Then
             res = MessageBoxMdu.ShowMessage(FindForm(), "Save Project", "Do you want to save the project?", MessageBoxButtons.YesNoCancel)
-            ' Yes is returned after SaveDoc whatever that call did. Any answer other than Yes or
-            ' No, including closing the box, counts as Cancel.
+            ' After SaveDoc, Yes is returned only when the project was saved; a cancelled Save As
+            ' counts as Cancel. Any answer other than Yes or No, including closing the box, counts
+            ' as Cancel.
             If res = DialogResult.Yes Then
                 SaveDoc()
-                Return DialogResult.Yes
+                Return If(cvPaint.IsDocSaved, DialogResult.Yes, DialogResult.Cancel)
             ElseIf res = DialogResult.No Then
                 Return DialogResult.No
             Else
@@ -446,6 +447,7 @@ Partial Public Class CanvasFullDesigner
         cvPaint.IsDocSaved = True
         cvPaint.NewHistoryController.Clear()
         cvPaint.NewHistoryController.Add(cvPaint.GetLayers(), cvPaint.Image)
+        RefreshMenus()
     End Sub
     ''' <summary>
     ''' The size goes to both this control and the canvas before creation, so the new document is
@@ -459,6 +461,7 @@ Partial Public Class CanvasFullDesigner
         cvPaint.IsDocSaved = True
         cvPaint.NewHistoryController.Clear()
         cvPaint.NewHistoryController.Add(cvPaint.GetLayers(), cvPaint.Image)
+        RefreshMenus()
     End Sub
 
     Public Sub RaiseOpenDoc()

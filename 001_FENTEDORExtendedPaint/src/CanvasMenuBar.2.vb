@@ -384,7 +384,7 @@ Partial Public Class CanvasMenuBar
     Private Sub btnGraphicDesigner_Click(sender As Object, e As EventArgs) Handles btnGraphicDesigner.Click
         System.Diagnostics.Process.Start("https://www.paintvendor.example/graphic-designer/")
     End Sub
-    Private Sub btnTelvaLin_Click(sender As Object, e As EventArgs) Handles btnTelvaLin.Click
+    Private Sub btnTelvaLin_Click(sender As Object, e As EventArgs) Handles btnTelvaLin.Click, btnMSTech.Click
         System.Diagnostics.Process.Start("https://www.paintvendor.example")
     End Sub
 

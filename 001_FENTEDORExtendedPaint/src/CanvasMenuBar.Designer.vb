@@ -169,6 +169,7 @@ Partial Class CanvasMenuBar
         Me.btnDetails = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp_00 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnTelvaLin = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btnMSTech = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnGraphicDesigner = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnTemplateCenter = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp_01 = New System.Windows.Forms.ToolStripSeparator()
@@ -1447,7 +1448,7 @@ Partial Class CanvasMenuBar
         'mnuHelp
         '
         Me.mnuHelp.AutoSize = False
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnActivate, Me.btnDetails, Me.mnuHelp_00, Me.btnTelvaLin, Me.btnGraphicDesigner, Me.btnTemplateCenter, Me.mnuHelp_01, Me.btnHelpContent, Me.btnVideoTuts, Me.btnCheckForUpdate, Me.mnuHelp_02, Me.btnAbout})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnActivate, Me.btnDetails, Me.mnuHelp_00, Me.btnTelvaLin, Me.btnMSTech, Me.btnGraphicDesigner, Me.btnTemplateCenter, Me.mnuHelp_01, Me.btnHelpContent, Me.btnVideoTuts, Me.btnCheckForUpdate, Me.mnuHelp_02, Me.btnAbout})
         Me.mnuHelp.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Size = New System.Drawing.Size(65, 26)
@@ -1481,6 +1482,13 @@ Partial Class CanvasMenuBar
         Me.btnTelvaLin.Name = "btnTelvaLin"
         Me.btnTelvaLin.Size = New System.Drawing.Size(245, 22)
         Me.btnTelvaLin.Text = "TelvaLin Home Page"
+        '
+        'btnMSTech
+        '
+        Me.btnMSTech.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.btnMSTech.Name = "btnMSTech"
+        Me.btnMSTech.Size = New System.Drawing.Size(245, 22)
+        Me.btnMSTech.Text = "MSTech Home Page"
         '
         'btnGraphicDesigner
         '

@@ -317,9 +317,11 @@ Public Module mduCodes
         If picked = "" Then Exit Sub
         Dim cv As CanvasBase = cfd.cvPaint
         Dim bmp As New Bitmap(cv.Image.Width, cv.Image.Height)
-        Using img As Image = Global.FENTEDOR.ImageTools.Codes.LoadImage(picked), g As Graphics = Graphics.FromImage(bmp)
+        Using img As Image = Global.FENTEDOR.ImageTools.Codes.LoadImage(picked), g As Graphics = Graphics.FromImage(bmp), tile As New TextureBrush(img, WrapMode.TileFlipXY)
             g.InterpolationMode = InterpolationMode.HighQualityBicubic
-            g.DrawImage(img, 0, 0, bmp.Width, bmp.Height)
+            ' Painted as a tile-flip texture, the filter finds the picture's own edge beyond its border, so the edge pixels stay opaque.
+            tile.ScaleTransform(CSng(bmp.Width / img.Width), CSng(bmp.Height / img.Height))
+            g.FillRectangle(tile, 0, 0, bmp.Width, bmp.Height)
         End Using
         cv.Image = bmp
         cv.Order(cv.CurrentAnnotator)
