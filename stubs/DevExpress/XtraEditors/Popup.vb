@@ -18,6 +18,10 @@ Namespace DevExpress.XtraEditors
     Public Class PopupBaseEdit
         Inherits ButtonEdit
 
+        ''' <summary>
+        ''' Not disposed with the editor: Mono's message loop keeps the last shown drop-down as its
+        ''' keyboard capture after it closes, and a disposed one fails the program's next key or click.
+        ''' </summary>
         Private _drop As ToolStripDropDown
         Private _content As Control
 
@@ -98,11 +102,6 @@ Namespace DevExpress.XtraEditors
             End If
             Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
-
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso _drop IsNot Nothing Then _drop.Dispose()
-            MyBase.Dispose(disposing)
-        End Sub
     End Class
 
 End Namespace
