@@ -54,7 +54,7 @@ Partial Public Class Annotater
                     End If
                 End If
             Case eResizing.BothBL
-                If points(0).X - Me.Rect.X > 1 AndAlso points(0).Y - Me.Rect.Y > 0 Then
+                If Me.Rect.Right - points(0).X > 1 AndAlso points(0).Y - Me.Rect.Y > 0 Then
                     If _KeepRatio Or My.Computer.Keyboard.CtrlKeyDown Then
                         Dim pt1 = New Point(Me.Rect.Right, Me.Rect.Top)
                         Dim W As Single = Me.Rect.Width

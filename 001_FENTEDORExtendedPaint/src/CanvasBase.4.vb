@@ -595,6 +595,7 @@ Partial Public Class CanvasBase
                 If e.Modifiers = Keys.Control Then
                     _modifier = 5
                 End If
+                MakingChange = True
                 CurrentAnnotator.Object_X += _modifier
                 Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
                 _tmpUpdate.Add(CurrentAnnotator.ID)
@@ -607,6 +608,8 @@ Partial Public Class CanvasBase
                         _tmpUpdate.Add(SelectedList(i).ID)
                     End If
                 Next
+                MakingChange = False
+                AddHistory(ActionTypes.BatchChange_Move, LayerProperties.None, Nothing)
                 Order(Nothing)
                 Order(CurrentAnnotator)
                 SetSelectionRect()
@@ -619,6 +622,7 @@ Partial Public Class CanvasBase
                 If e.Modifiers = Keys.Control Then
                     _modifier = 5
                 End If
+                MakingChange = True
                 CurrentAnnotator.Object_X -= _modifier
                 Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
                 _tmpUpdate.Add(CurrentAnnotator.ID)
@@ -628,6 +632,8 @@ Partial Public Class CanvasBase
                         _tmpUpdate.Add(SelectedList(i).ID)
                     End If
                 Next
+                MakingChange = False
+                AddHistory(ActionTypes.BatchChange_Move, LayerProperties.None, Nothing)
                 Order(Nothing)
                 Order(CurrentAnnotator)
                 SetSelectionRect()
@@ -640,6 +646,7 @@ Partial Public Class CanvasBase
                 If e.Modifiers = Keys.Control Then
                     _modifier = 5
                 End If
+                MakingChange = True
                 CurrentAnnotator.Object_Y -= _modifier
                 Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
                 _tmpUpdate.Add(CurrentAnnotator.ID)
@@ -649,6 +656,8 @@ Partial Public Class CanvasBase
                         _tmpUpdate.Add(SelectedList(i).ID)
                     End If
                 Next
+                MakingChange = False
+                AddHistory(ActionTypes.BatchChange_Move, LayerProperties.None, Nothing)
                 Order(Nothing)
                 Order(CurrentAnnotator)
                 SetSelectionRect()
@@ -661,6 +670,7 @@ Partial Public Class CanvasBase
                 If e.Modifiers = Keys.Control Then
                     _modifier = 5
                 End If
+                MakingChange = True
                 CurrentAnnotator.Object_Y += _modifier
                 Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
                 _tmpUpdate.Add(CurrentAnnotator.ID)
@@ -670,6 +680,8 @@ Partial Public Class CanvasBase
                         _tmpUpdate.Add(SelectedList(i).ID)
                     End If
                 Next
+                MakingChange = False
+                AddHistory(ActionTypes.BatchChange_Move, LayerProperties.None, Nothing)
                 Order(Nothing)
                 Order(CurrentAnnotator)
                 SetSelectionRect()

@@ -108,7 +108,8 @@ Partial Public Class CanvasBase
                                         If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
                                 End Select
 
-                                SelectedList.Item(i).IsLoading = True
+                                SelectedList.Item(i).IsLoading = False
+                                SelectedList.Item(i).BuildImage(True)
                             Else
 
                             End If

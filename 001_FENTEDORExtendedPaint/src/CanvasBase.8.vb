@@ -193,6 +193,13 @@ Partial Public Class CanvasBase
         ' nothing moves and no history is added.
         If SelectedList.Count <= 1 Then Exit Sub
         Dim ActionList As New List(Of BatchItemMove)(0)
+        ' With Align Mode "By Selection" the reference edges are the bounds of the whole selection and
+        ' the current layer moves with the others; otherwise they are the current layer's.
+        Dim Ref As Annotater = If(IsAlignBySlection, Nothing, CurrentAnnotator)
+        Dim MinX As Single = If(IsAlignBySlection, SelectedList.Min(Function(a) a.MinX), CurrentAnnotator.MinX)
+        Dim MaxX As Single = If(IsAlignBySlection, SelectedList.Max(Function(a) a.MaxX), CurrentAnnotator.MaxX)
+        Dim MinY As Single = If(IsAlignBySlection, SelectedList.Min(Function(a) a.MinY), CurrentAnnotator.MinY)
+        Dim MaxY As Single = If(IsAlignBySlection, SelectedList.Max(Function(a) a.MaxY), CurrentAnnotator.MaxY)
         Select Case _Loc
             Case AnnotatorAlignments.Top
                 ' An exception anywhere in this block is swallowed, and the history, event and
@@ -202,12 +209,12 @@ Partial Public Class CanvasBase
                     ' the whole batch is recorded once, with every entry in ActionList.
                     MakingChange = True
                     For i As Integer = 0 To SelectedList.Count - 1
-                        If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                        If SelectedList.Item(i) IsNot Ref Then
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                             ' Adding the item's origin-to-bound offset puts its top bound on the
                             ' reference's top bound. Reference MinY 100 with item Object_Y 30 and
                             ' MinY 20 gives Object_Y 110, keeping the item's own 10 offset.
-                            SelectedList.Item(i).Object_Y = CurrentAnnotator.MinY + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
+                            SelectedList.Item(i).Object_Y = MinY + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                         End If
                     Next
@@ -223,9 +230,9 @@ Partial Public Class CanvasBase
                 Try
                     MakingChange = True
                     For i As Integer = 0 To SelectedList.Count - 1
-                        If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                        If SelectedList.Item(i) IsNot Ref Then
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
-                            SelectedList.Item(i).Object_X = CurrentAnnotator.MinX + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
+                            SelectedList.Item(i).Object_X = MinX + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                         End If
                     Next
@@ -241,11 +248,11 @@ Partial Public Class CanvasBase
                 Try
                     MakingChange = True
                     For i As Integer = 0 To SelectedList.Count - 1
-                        If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                        If SelectedList.Item(i) IsNot Ref Then
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                             ' The item's bottom bound meets the reference's MaxY. MaxY 300 with
                             ' item NewHeight 80, Object_Y 30 and MinY 20 gives 230.
-                            SelectedList.Item(i).Object_Y = CurrentAnnotator.MaxY - SelectedList.Item(i).NewHeight + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
+                            SelectedList.Item(i).Object_Y = MaxY - SelectedList.Item(i).NewHeight + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                         End If
                     Next
@@ -265,7 +272,7 @@ Partial Public Class CanvasBase
                         ' This loop has no reference check, so CurrentAnnotator is also reassigned
                         ' and added to ActionList. It keeps its position only when MaxX - NewWidth
                         ' equals its MinX.
-                        SelectedList.Item(i).Object_X = CurrentAnnotator.MaxX - SelectedList.Item(i).NewWidth + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
+                        SelectedList.Item(i).Object_X = MaxX - SelectedList.Item(i).NewWidth + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
 
                         ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                     Next
@@ -283,9 +290,9 @@ Partial Public Class CanvasBase
                     ' The midpoint is stored in an Integer, so VB rounds it to the nearest whole
                     ' number, with halves going to the even value. MinX 10 and MaxX 25 give 18,
                     ' while 10 and 23 give 16.
-                    Dim MedianX As Integer = ((CurrentAnnotator.MinX + CurrentAnnotator.MaxX) / 2)
+                    Dim MedianX As Integer = ((MinX + MaxX) / 2)
                     For i As Integer = 0 To SelectedList.Count - 1
-                        If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                        If SelectedList.Item(i) IsNot Ref Then
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                             ' Subtracting half of NewWidth centres the item's bounds on MedianX
                             ' rather than its origin.
@@ -303,9 +310,9 @@ Partial Public Class CanvasBase
             Case AnnotatorAlignments.Middle
                 If SelectedList.Count > 1 Then
                     MakingChange = True
-                    Dim MedianY As Integer = ((CurrentAnnotator.MinY + CurrentAnnotator.MaxY) / 2)
+                    Dim MedianY As Integer = ((MinY + MaxY) / 2)
                     For i As Integer = 0 To SelectedList.Count - 1
-                        If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                        If SelectedList.Item(i) IsNot Ref Then
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                             SelectedList.Item(i).Object_Y = MedianY + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY) - (SelectedList.Item(i).NewHeight / 2)
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
@@ -322,10 +329,10 @@ Partial Public Class CanvasBase
                 ' This case, like Center and Middle, is not inside a Try, so exceptions here reach
                 ' the caller.
                 MakingChange = True
-                Dim MedianX As Integer = ((CurrentAnnotator.MinX + CurrentAnnotator.MaxX) / 2)
-                Dim MedianY As Integer = ((CurrentAnnotator.MinY + CurrentAnnotator.MaxY) / 2)
+                Dim MedianX As Integer = ((MinX + MaxX) / 2)
+                Dim MedianY As Integer = ((MinY + MaxY) / 2)
                 For i As Integer = 0 To SelectedList.Count - 1
-                    If SelectedList.Item(i) IsNot CurrentAnnotator Then
+                    If SelectedList.Item(i) IsNot Ref Then
                         Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                         SelectedList.Item(i).Object_X = MedianX + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX) - (SelectedList.Item(i).NewWidth / 2)
                         SelectedList.Item(i).Object_Y = MedianY + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY) - (SelectedList.Item(i).NewHeight / 2)

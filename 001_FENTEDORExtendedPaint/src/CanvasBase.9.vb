@@ -219,9 +219,9 @@ Partial Public Class CanvasBase
     End Function
 
     Public Sub ConfirmAndCloseDrawing()
-        ' Closing needs more than 3 points, so at least 4. Path mode is checked separately because
-        ' it closes the GraphicsPath and does not use _Points.
-        If _Points.Count > 3 AndAlso Not CanvasDrawMode = DrawModes.Path Then
+        ' Closing needs at least 3 points. Path mode is checked separately because it closes the
+        ' GraphicsPath and does not use _Points.
+        If _Points.Count >= 3 AndAlso Not CanvasDrawMode = DrawModes.Path Then
             ' Arc mode has no close action.
             If CanvasDrawMode = DrawModes.Arc Then
             ElseIf CanvasDrawMode = DrawModes.Bezier Then

@@ -548,6 +548,8 @@ Partial Public Class CanvasFullDesigner
                 g.RotateAngle = Convert.ToInt32(fProp.txtAngle.Value)
                 g.KeepRatio = fProp.chkRatio.Checked
                 g.IsLoading = False
+                ' The double-click's trailing mouse-up must not take the new location for a drag.
+                g.BaseLocation = g.Rect.Location
             End If
             fProp.Dispose()
             ' A history entry is added even when the dialog is cancelled.

@@ -323,10 +323,20 @@ Namespace DevExpress.XtraBars
             End If
             If _edit IsNot Nothing Then
                 Dim ed = _edit.CreateEditor()
+                Dim typed As Boolean
                 ed.EditValue = _editValue
                 AddHandler ed.EditValueChanged, Sub()
-                                                    If Not _syncing Then EditValue = ed.EditValue
+                                                    If Not _syncing AndAlso Not typed Then EditValue = ed.EditValue
                                                 End Sub
+                ' A value typed with the keys is posted when Enter is pressed or the box loses focus, as
+                ' DevExpress posts an in-place bar editor's value; a pick or a spin button posts at once.
+                AddHandler ed.KeyDown, Sub(s, e)
+                                           typed = e.KeyCode <> Keys.Enter
+                                           If Not typed Then EditValue = ed.EditValue
+                                       End Sub
+                AddHandler ed.LostFocus, Sub()
+                                             If typed Then typed = False : EditValue = ed.EditValue
+                                         End Sub
                 AddHandler ed.Disposed, Sub() _editors.Remove(ed)
                 _editors.Add(ed)
                 panel.Editor = ed

@@ -100,7 +100,12 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso _drop IsNot Nothing Then _drop.Dispose()
+            ' Mono keeps a drop-down closed by code as its keyboard capture until a click outside it, and
+            ' then reads its Handle: Mono's own ToolStrip.KeyboardActive lets it go before it is disposed.
+            If disposing AndAlso _drop IsNot Nothing Then
+                GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.SetValue(_drop, False)
+                _drop.Dispose()
+            End If
             MyBase.Dispose(disposing)
         End Sub
     End Class
