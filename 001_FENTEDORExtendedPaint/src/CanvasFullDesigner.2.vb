@@ -522,6 +522,7 @@ Partial Public Class CanvasFullDesigner
             ' overridden.
             If cvPaint.CurrentAnnotator.IsLoading = False Then
                 cvPaint.CurrentAnnotator.SetBarcodeSize()
+                cvPaint.CheckProp(cvPaint.CurrentAnnotator)
             End If
         End If
     End Sub

@@ -458,12 +458,15 @@ Partial Public Class CanvasFullDesigner
                         End If
                     End If
                 End If
-                ' Whenever a row is focused, the canvas records its pack name and switches to
-                ' Template mode.
+                ' Whenever a row is focused, the canvas records its pack name and colours and
+                ' switches to Template mode.
                 Try
                     If dgv00.GetFocusedDataRow IsNot Nothing Then
                         cvPaint.Template = dgv00.GetFocusedDataRow("clmPackName")
                         cvPaint.ProjectMode = ProjectModes.Template
+                        cvPaint.BaseColor = ColorHelper.ColorToHEX(ceFolderColor.Color)
+                        cvPaint.CustomBackColor = ColorHelper.ColorToHEX(ceBackColor.Color)
+                        cvPaint.CustomColor = chkCustomBackColor.Checked
                     End If
                 Catch ex As Exception
 

@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports FENTEDOR.BaseTools
 
 ''' <summary>
-''' Dialog that builds a QR code from one of five content kinds. Barcode holds the raw field text
+''' Dialog that builds a QR code from one of five content kinds. Barcode holds the previewed content
 ''' only after OK, so a cancelled dialog leaves it unchanged.
 ''' </summary>
 Public Class frmBarCode
@@ -199,8 +199,7 @@ Public Class frmBarCode
             End If
         ElseIf rbType.SelectedIndex = 2 Then
             If Not txtEmail.Text Is Nothing AndAlso txtEmail.Text.ToString.Trim <> "" Then
-                ' The stored email omits "mailto:", and the stored phone below omits "tel:".
-                _Barcode = txtEmail.Text
+                _Barcode = "mailto:" & txtEmail.Text
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Else
@@ -209,7 +208,7 @@ Public Class frmBarCode
             'PHONE
         ElseIf rbType.SelectedIndex = 3 Then
             If Not txtPhone.Text Is Nothing AndAlso txtPhone.Text.ToString.Trim <> "" Then
-                _Barcode = txtPhone.Text
+                _Barcode = "tel:" & txtPhone.Text
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Else

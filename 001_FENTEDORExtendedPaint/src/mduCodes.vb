@@ -420,6 +420,7 @@ Public Module mduCodes
         cv.MakingChange = False
         cv.CurrentAnnotator.BuildImage(True)
         cv.Order(cv.CurrentAnnotator)
+        cfd.UcBarcodeProperties1.CurrentShape = cv.CurrentAnnotator
         cv.AddHistory()
         Return True
     End Function
