@@ -159,7 +159,7 @@ Partial Public Class CanvasBase
         End If
 
         If Not IsNothing(CurrentAnnotator) Then
-            If CurrentAnnotator.IsMouseOver_Object(ml) = True And My.Computer.Keyboard.ShiftKeyDown = False And My.Computer.Keyboard.CtrlKeyDown = False Then
+            If CurrentAnnotator.IsMouseOver_Object(ml) = True And My.Computer.Keyboard.ShiftKeyDown = False And My.Computer.Keyboard.CtrlKeyDown = False And My.Computer.Keyboard.AltKeyDown = False Then
                 MouseMoving = True
 
                 ' The grab offset keeps the clicked point under the cursor: MouseMove places the

@@ -576,7 +576,7 @@ Partial Public Class CanvasBase
     ''' <summary>
     ''' sender.tag is used as an index into gAnnotates. With Ctrl held and a current layer, the
     ''' clicked layer is added to the selection and the current layer stays. Otherwise the clicked
-    ''' layer replaces the current one.
+    ''' layer replaces the current one and the selection.
     ''' </summary>
     Public Sub SelectLayer(sender As Object, e As EventArgs)
         If My.Computer.Keyboard.CtrlKeyDown AndAlso CurrentAnnotator IsNot Nothing Then
@@ -591,6 +591,7 @@ Partial Public Class CanvasBase
                 If My.Computer.Keyboard.CtrlKeyDown = False Then SelectedList.Clear()
             End If
             CurrentAnnotator = gAnnotates.Item(sender.tag)
+            AddToSelection(CurrentAnnotator)
             CurrentAnnotator.Selected = True
             MouseMoving = True
             AssembleBitmap()

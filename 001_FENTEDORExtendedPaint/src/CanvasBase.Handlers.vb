@@ -15,8 +15,8 @@ Partial Public Class CanvasBase
 
     ''' <summary>
     ''' Restores the layers and image of the previous or next snapshot (HistoryItems does that), then
-    ''' drops the selection, which pointed at layers that are gone, and redraws and tells the layer
-    ''' list and the menus.
+    ''' drops the selection, which pointed at layers that are gone, and the selection flags the
+    ''' restored copies kept, and redraws and tells the layer list and the menus.
     ''' </summary>
     Private Sub ShowHistoryStep(back As Boolean)
         UnselectCurrentAnotate()
@@ -24,7 +24,7 @@ Partial Public Class CanvasBase
         If back Then NewHistoryController.Undo(Me) Else NewHistoryController.Redo(Me)
         ContrllingUndoRedo = False
         CurrentAnnotator = Nothing
-        SelectedList.Clear()
+        ClearCustomSelection()
         IsDocSaved = False
         RebuildAll()
         AssembleBitmap(False)

@@ -345,11 +345,10 @@ Partial Public Class CanvasFullDesigner
                 ' the current layer.
                 If lstLayers.SelectedIndex <> cvPaint.gAnnotates.IndexOf(cvPaint.CurrentAnnotator) Then
                     Dim Ind = lstLayers.SelectedIndex
-                    ' The selection is cleared again after unselecting, so the new layer starts as
-                    ' the only selected item.
-                    cvPaint.SelectedList.Clear()
-                    cvPaint.UnselectCurrentAnotate()
-                    cvPaint.SelectedList.Clear()
+                    ' The ticked layers stay selected (and their rows ticked), so the new layer
+                    ' joins them; without ticks it starts as the only selected item.
+                    cvPaint.CurrentAnnotator.Selected = False
+                    cvPaint.SelectedList.RemoveAll(Function(a) Not a.CustomSelected)
                     cvPaint.CurrentAnnotator = cvPaint.gAnnotates(Ind)
                     cvPaint.AddToSelection(cvPaint.gAnnotates(Ind))
                     cvPaint.CurrentAnnotator.Selected = True

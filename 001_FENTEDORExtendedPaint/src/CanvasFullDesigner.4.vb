@@ -85,9 +85,9 @@ Partial Public Class CanvasFullDesigner
     End Sub
 
     Private Sub btnPasteImageFromClipboard_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPasteImageFromClipboard.ItemClick
-        ' Any exception during the paste is discarded, so a failed clipboard read or annotation
-        ' build leaves the user with no message. When the clipboard holds no image, the click does
-        ' nothing.
+        ' Any exception during the paste is discarded (MakingChange is set back), so a failed
+        ' clipboard read or annotation build leaves the user with no message. When the clipboard
+        ' holds no image, the click does nothing.
         Try
             If Clipboard.ContainsImage Then
                 ' MakingChange stays True while the pasted image is added, built, redrawn and
@@ -104,6 +104,7 @@ Partial Public Class CanvasFullDesigner
 
             End If
         Catch ex As Exception
+            cvPaint.MakingChange = False
         End Try
     End Sub
     Private Sub btnSaveLayer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSaveLayer.ItemClick

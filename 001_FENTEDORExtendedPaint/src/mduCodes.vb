@@ -433,7 +433,7 @@ Public Module mduCodes
 
     Public Sub CopyText(cfd As CanvasFullDesigner)
         Dim cur As Annotater = cfd.cvPaint.CurrentAnnotator
-        If cur IsNot Nothing AndAlso cur.CanCopyText() Then Clipboard.SetText(cur.Text)
+        If cur IsNot Nothing AndAlso cur.CanCopyText() Then Clipboard.SetDataObject(cur.Text, True)
     End Sub
 
     ''' <summary>The clipboard text replaces the text of the selected layer when it takes text; otherwise it becomes a new text layer.</summary>
