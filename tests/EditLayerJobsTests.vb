@@ -40,7 +40,7 @@ Public Class EditLayerJobsTests
     <Test>
     Public Sub PastedTextShowsInTheTextPanel()
         AddRectangle()
-        Clipboard.SetText("Pasted words")
+        Clipboard.SetDataObject("Pasted words", True)
         mduCodes.PasteText(designer)
         Assert.AreEqual("Pasted words", designer.cvPaint.CurrentAnnotator.Text)
         Assert.AreEqual("Pasted words", CType(Member(designer.UcSimpleText1, "txtText"), Control).Text)
