@@ -13,11 +13,14 @@ Public Class RepositoryItemPopupValueEdit
 End Class
 
 ''' <summary>A box showing a value as text, whose buttons open a popup (the Content) to edit the value.
-''' While the popup is open the editor counts as focused, as the callers apply only focused changes.</summary>
+''' While the popup is open the editor counts as focused, as the callers apply only focused changes.
+''' The popup is a borderless form, closed by a click outside it: Mono's menu items take the top-level control of
+''' a box that gets a key for a Form.</summary>
 Public MustInherit Class PopupValueEdit
     Inherits ButtonEdit
+    Implements IMessageFilter
 
-    Private _popup As ToolStripDropDown
+    Private _popup As Form
 
     Public Sub New()
         Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
@@ -60,10 +63,20 @@ Public MustInherit Class PopupValueEdit
             AddHandler close.Click, Sub() _popup.Close()
             panel.Controls.Add(close)
         End If
-        _popup = New ToolStripDropDown With {.Padding = Padding.Empty}
-        _popup.Items.Add(New ToolStripControlHost(panel) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = panel.Size})
-        _popup.Show(Me, New Point(0, Height))
+        Dim at = PointToScreen(New Point(0, Height))
+        If at.Y + panel.Height > Screen.GetWorkingArea(Me).Bottom Then at.Y -= Height + panel.Height
+        _popup = New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual,
+                                .Location = at, .ClientSize = panel.Size}
+        _popup.Controls.Add(panel)
+        AddHandler _popup.Disposed, Sub() Application.RemoveMessageFilter(Me)
+        Application.AddMessageFilter(Me)
+        _popup.Show(FindForm())
     End Sub
+
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        If m.Msg = &H201 AndAlso Not _popup.Bounds.Contains(Cursor.Position) Then _popup.Close()
+        Return False
+    End Function
 
     Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing Then _popup?.Dispose()

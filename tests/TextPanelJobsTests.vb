@@ -1,0 +1,46 @@
+Imports System.Reflection
+Imports NUnit.Framework
+Imports FENTEDOR.ExtendedPaint
+
+' The text and property panels on a text layer: the margin popup, the Text Options group, letter
+' spacing, the case menu, rich text Apply, the rating panel's colours and the font box.
+<TestFixture>
+Public Class TextPanelJobsTests
+    Inherits DesignerFixture
+
+    Private Shared Function Member(o As Object, name As String) As Object
+        Dim t As Type = o.GetType()
+        Const flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        While t IsNot Nothing
+            Dim f = t.GetField(name, flags)
+            If f IsNot Nothing Then Return f.GetValue(o)
+            Dim p = t.GetProperty(name, flags)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(name)
+    End Function
+
+    Private Shared Function Find(Of T As Control)(c As Control) As T
+        If TypeOf c Is T Then Return CType(c, T)
+        For Each child As Control In c.Controls
+            Dim found = Find(Of T)(child)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    <Test>
+    Public Sub DigitTypedIntoTheMarginPopupSetsTheMargin()
+        designer.AddText("Hello World")
+        Dim margin = CType(Member(designer.UcSimpleText1, "txtMargin"), FENTEDOR.BaseTools.PaddingEditor)
+        margin.PerformClick(margin.Properties.Buttons(0))
+        Dim box = Find(Of NumericUpDown)(CType(Member(margin, "_popup"), Control))
+        Dim text = Find(Of TextBox)(box)
+        ' The key goes through the program's key processing (menu shortcuts) before the box gets it.
+        text.PreProcessMessage(Message.Create(text.Handle, &H100, New IntPtr(Keys.D8), IntPtr.Zero))
+        box.Text = "8"
+        Assert.AreEqual(8, designer.cvPaint.CurrentAnnotator.TextMargin.Left)
+    End Sub
+
+End Class
