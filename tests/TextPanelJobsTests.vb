@@ -43,4 +43,18 @@ Public Class TextPanelJobsTests
         Assert.AreEqual(8, designer.cvPaint.CurrentAnnotator.TextMargin.Left)
     End Sub
 
+    <Test>
+    Public Sub ExpandedTextOptionsShowAllOfThePanel()
+        designer.AddText("Hello World")
+        Dim group = CType(Member(designer, "gbText"), DevExpress.XtraBars.Navigation.AccordionControlElement)
+        group.Expanded = True
+        Application.DoEvents()
+        Dim panel = designer.UcSimpleText1
+        Dim outline = CType(Member(panel, "txtStrokeOpacity"), Control)
+        Dim bold = CType(Member(panel, "chkBold"), Control), color = CType(Member(panel, "ceColor"), Control)
+        Assert.LessOrEqual(group.ContentContainer.PointToClient(outline.PointToScreen(New Point(0, outline.Height))).Y, group.ContentContainer.Height, "the outline opacity box lies inside the group")
+        Assert.IsTrue(CType(Member(designer, "acSidebar"), ScrollableControl).VerticalScroll.Visible, "the side bar scrolls to what lies below it")
+        Assert.Less(color.Top - bold.Bottom, 50, "no blank band is kept for the hidden alignment and style rows")
+    End Sub
+
 End Class

@@ -14,9 +14,14 @@ Namespace DevExpress.XtraBars.Navigation
         Fixed
     End Enum
 
-    ''' <summary>The panel an accordion element shows under its header while expanded.</summary>
+    ''' <summary>The panel an accordion element shows under its header while expanded: its designed height at
+    ''' least, and all of the panel it holds.</summary>
     Public Class AccordionContentContainer
         Inherits Panel
+
+        Public Sub New()
+            AutoSize = True
+        End Sub
     End Class
 
     ''' <summary>An entry of an AccordionControl: a header that expands or collapses its ContentContainer.</summary>
@@ -141,7 +146,11 @@ Namespace DevExpress.XtraBars.Navigation
             If _arranging Then Return
             _arranging = True
             Try
-                Arrange()
+                ' Twice: the scroll bars follow the height just set, then the panels take the width the bars leave.
+                For i = 1 To 2
+                    Arrange()
+                    MyBase.OnLayout(levent)
+                Next
             Finally
                 _arranging = False
             End Try
@@ -149,7 +158,7 @@ Namespace DevExpress.XtraBars.Navigation
 
         Private Sub Arrange()
             Dim y = AutoScrollPosition.Y
-            Dim w = ClientSize.Width
+            Dim w = DisplayRectangle.Width
             For Each el In Elements
                 Dim header = _headers(el)
                 header.Visible = el.Visible

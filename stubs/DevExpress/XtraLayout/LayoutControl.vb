@@ -162,7 +162,7 @@ Namespace DevExpress.XtraLayout
                         If If(horizontal, sp.FixedWidth, sp.FixedHeight) Then fixedHere = True
                     End If
                 Next
-                sizes(k) = If(hidden AndAlso Not visible AndAlso Not framed, 0, edges(k + 1) - edges(k))
+                sizes(k) = If(hidden AndAlso Not visible, 0, edges(k + 1) - edges(k))
                 stretch(k) = visible AndAlso Not fixedHere
                 If stretch(k) Then stretchTotal += sizes(k) Else fixedTotal += sizes(k)
                 empty(k) = Not visible AndAlso Not hidden AndAlso Not framed
