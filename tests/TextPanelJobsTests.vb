@@ -57,4 +57,20 @@ Public Class TextPanelJobsTests
         Assert.Less(color.Top - bold.Bottom, 50, "no blank band is kept for the hidden alignment and style rows")
     End Sub
 
+    <Test>
+    Public Sub LetterSpacingSizesTheLayerToTheSpacedText()
+        designer.AddText("Hello World")
+        Dim layer = designer.cvPaint.CurrentAnnotator
+        CType(Member(designer, "gbText"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Dim spacing = CType(Member(designer.UcSimpleText1, "txtSpacing"), DevExpress.XtraEditors.SpinEdit)
+        spacing.Focus()
+        spacing.Value = 12
+        Assert.AreEqual(12, layer.TextCharSpacing)
+        Dim bmp = CType(layer.BuiltImage, Bitmap)
+        For y = 0 To bmp.Height - 1
+            Assert.AreEqual(0, bmp.GetPixel(0, y).A, "no letter is cut at the left edge")
+            Assert.AreEqual(0, bmp.GetPixel(bmp.Width - 1, y).A, "no letter is cut at the right edge")
+        Next
+    End Sub
+
 End Class

@@ -425,6 +425,7 @@ Partial Public Class Annotater
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
                 RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
+            AutoSize(0)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -582,6 +583,8 @@ Partial Public Class Annotater
                         Using bmp As New Bitmap(512, 512)
                             Using gr As Graphics = Graphics.FromImage(bmp)
                                 Dim textWidth As Single = gr.MeasureString(_Text, Font).Width
+                                ' The drawing puts TextCharSpacing between the letters of each line.
+                                textWidth += _TextCharSpacing * Math.Max(0, _Text.Replace(vbCr, "").Split(ControlChars.Lf).Max(Function(l) l.Length) - 1)
                                 Dim textHeight As Single = gr.MeasureString(Text, Font).Height
                                 ' With _mMax the text wraps at that width, and the height is
                                 ' measured for the wrapped lines.
