@@ -73,4 +73,18 @@ Public Class TextPanelJobsTests
         Next
     End Sub
 
+    <Test>
+    Public Sub UpperCaseFromTheStyleMenuRedrawsTheLayer()
+        designer.AddText("hello world")
+        Dim layer = designer.cvPaint.CurrentAnnotator
+        CType(Member(designer, "gbText"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Dim panel = designer.UcSimpleText1
+        ' Style (the memo takes the focus), then Upper Case.
+        CType(Member(panel, "btnStyle"), Button).PerformClick()
+        CType(Member(panel, "ContextMenuStrip1"), ContextMenuStrip).Close()
+        CType(Member(panel, "ToolStripMenuItem2"), ToolStripMenuItem).PerformClick()
+        Assert.AreEqual("HELLO WORLD", layer.Text)
+        Assert.AreEqual(CInt(Math.Ceiling(layer.ObjectWidth)), layer.BuiltImage.Width, "the picture is built again for the new text")
+    End Sub
+
 End Class

@@ -300,7 +300,8 @@ Namespace DevExpress.XtraEditors
             AddHandler inner.Click, Sub(s, e) OnClick(e)
             AddHandler inner.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler inner.GotFocus, Sub(s, e) ForwardFocus(True, e)
-            AddHandler inner.LostFocus, Sub(s, e) ForwardFocus(False, e)
+            ' Only when the focus leaves the editor, not when it goes from the control underneath to the editor.
+            AddHandler inner.LostFocus, Sub(s, e) If Not ContainsFocus Then ForwardFocus(False, e)
         End Sub
     End Class
 
