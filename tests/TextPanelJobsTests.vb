@@ -87,4 +87,35 @@ Public Class TextPanelJobsTests
         Assert.AreEqual(CInt(Math.Ceiling(layer.ObjectWidth)), layer.BuiltImage.Width, "the picture is built again for the new text")
     End Sub
 
+    <Test>
+    Public Sub AppliedRichTextGetsTheRoomItsTextIsDrawnIn()
+        Dim cv = designer.cvPaint
+        Using rtb As New RichTextBox With {.Text = "Hello"}
+            cv.AddAnnotationRTF("Hello", rtb.Rtf)
+        End Using
+        Dim layer = cv.CurrentAnnotator
+        CType(Member(designer, "gbRTF"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Application.DoEvents()
+        Dim panel = designer.UcRichTextProperties1
+        panel.ActiveCanvas = cv ' as the designer's property editors get it once loaded
+        Dim editor = CType(Member(panel, "txtText"), DevExpress.XtraRichEdit.RichEditControl)
+        ' The focus is in another window (as after the new text dialog), then a click into the box
+        ' (the left button pressed and released in it) puts the focus there.
+        Using other As New Form With {.ShowInTaskbar = False}
+            other.Show()
+            other.Focus()
+            Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+            wndProc.Invoke(editor, {Message.Create(editor.Handle, &H201, New IntPtr(1), New IntPtr(10 + (10 << 16)))})
+            wndProc.Invoke(editor, {Message.Create(editor.Handle, &H202, IntPtr.Zero, New IntPtr(10 + (10 << 16)))})
+            Assert.IsTrue(editor.Focused, "the first click goes into the box")
+        End Using
+        Using rtb As New RichTextBox With {.Text = "Applied rich text"}
+            editor.RtfText = rtb.Rtf
+        End Using
+        CType(Member(panel, "btnApply"), Button).PerformClick()
+        Using g = Graphics.FromImage(New Bitmap(1, 1))
+            Assert.GreaterOrEqual(layer.ObjectWidth, g.MeasureString("Applied rich text", layer.Font).Width, "the layer is as wide as the text drawn in its font")
+        End Using
+    End Sub
+
 End Class

@@ -84,6 +84,12 @@ Namespace DevExpress.XtraRichEdit
             MyBase.OnTextChanged(e)
             If Not _setting Then _rtfText = Nothing
         End Sub
+
+        ''' <summary>A click puts the focus in the box, as in the editor it stands in for.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not Focused Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
     End Class
 
 End Namespace
