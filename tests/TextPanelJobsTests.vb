@@ -118,4 +118,32 @@ Public Class TextPanelJobsTests
         End Using
     End Sub
 
+    <Test, Timeout(20000)>
+    Public Sub RatingColoursPickedInThePanelReachTheLayer()
+        CType(Member(designer, "btnRating"), DevExpress.XtraBars.BarItem).PerformClick()
+        Dim rating = designer.cvPaint.CurrentAnnotator
+        CType(Member(designer, "gbProgress"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Dim panel = CType(Member(designer, "ucProgress"), ucProgressEditor)
+        ' Progress colour: the drop-down's palette, its red cell (third of the first row) clicked.
+        Dim progress = CType(Member(panel, "ceProgress"), DevExpress.XtraEditors.ColorPickEdit)
+        progress.ShowPopup()
+        Dim palette = CType(Member(progress, "_content"), Control).Controls(1)
+        palette.GetType().GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(palette, {New MouseEventArgs(MouseButtons.Left, 1, 2 * 16 + 5, 5, 0)})
+        Assert.AreEqual(Color.Red.ToArgb(), rating.RatingColor.ToColor().ToArgb())
+        ' Back colour: its "..." button, blue taken in the colour dialog.
+        Dim back = CType(Member(panel, "ceBack"), DevExpress.XtraEditors.ColorPickEdit)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of DevExpress.XtraEditors.ColorPick.Picker.FrmColorPicker)().FirstOrDefault()
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               f.SelectedColor = Color.Blue
+                               f.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+        back.PerformClick(back.Properties.Buttons(1))
+        t.Dispose()
+        Assert.AreEqual(Color.Blue.ToArgb(), rating.RatingBackColor.ToColor().ToArgb())
+    End Sub
+
 End Class

@@ -264,8 +264,31 @@ Namespace DevExpress.XtraEditors
         Public Sub PerformClick(button As Controls.EditorButton)
             If button Is Nothing OrElse Not button.Enabled OrElse Not Enabled Then Return
             Dim e As New Controls.ButtonPressedEventArgs(button)
-            OnButtonPressed(e)
-            RaiseEvent ButtonClick(Me, e)
+            UserWork(Sub()
+                         OnButtonPressed(e)
+                         RaiseEvent ButtonClick(Me, e)
+                     End Sub)
+        End Sub
+
+        Private _working As Boolean
+
+        ''' <summary>As in DevExpress, the editor is active while the user works in it: focused, or through one of its
+        ''' buttons and the popup or dialog that it opens.</summary>
+        Public Overrides ReadOnly Property IsEditorActive As Boolean
+            Get
+                Return MyBase.IsEditorActive OrElse _working
+            End Get
+        End Property
+
+        ''' <summary>Runs what the user does through a button of the editor, its popup or dialog.</summary>
+        Protected Sub UserWork(work As Action)
+            Dim was = _working
+            _working = True
+            Try
+                work()
+            Finally
+                _working = was
+            End Try
         End Sub
 
         ''' <summary>What the editor itself does for a pressed button (opening a drop-down).</summary>

@@ -295,19 +295,19 @@ Namespace DevExpress.XtraEditors
             Dim auto As New Button With {.Text = "Automatic", .FlatStyle = FlatStyle.Flat, .Width = 193}
             AddHandler auto.Click, Sub()
                                        ClosePopup()
-                                       Color = Color.Empty
+                                       UserWork(Sub() Color = Color.Empty)
                                    End Sub
             Dim palette As New ColorPick.Picker.ColorPalette()
             AddHandler palette.ColorPicked, Sub(s, e)
                                                 ClosePopup()
-                                                Color = e.Color
+                                                UserWork(Sub() Color = e.Color)
                                             End Sub
             Dim more As New Button With {.Text = "More Colors...", .FlatStyle = FlatStyle.Flat, .Width = 193}
             AddHandler more.Click, Sub()
                                        ClosePopup()
                                        Using dlg As New ColorPick.Picker.FrmColorPicker(Properties)
                                            dlg.SelectedColor = If(Color.IsEmpty, Properties.AutomaticColor, Color)
-                                           If dlg.ShowDialog(FindForm()) = DialogResult.OK Then Color = dlg.SelectedColor
+                                           If dlg.ShowDialog(FindForm()) = DialogResult.OK Then UserWork(Sub() Color = dlg.SelectedColor)
                                        End Using
                                    End Sub
             flow.Controls.AddRange({auto, palette, more})
