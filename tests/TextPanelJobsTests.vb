@@ -146,4 +146,15 @@ Public Class TextPanelJobsTests
         Assert.AreEqual(Color.Blue.ToArgb(), rating.RatingBackColor.ToColor().ToArgb())
     End Sub
 
+    <Test>
+    Public Sub FontBoxShowsTheFontOfTheFirstTextLayerSelected()
+        designer.AddText("Hello World")
+        ' The Text Options group is opened after the layer is selected: the panel loads then.
+        CType(Member(designer, "gbText"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Application.DoEvents()
+        Dim font = CType(Member(designer.UcSimpleText1, "txtFont"), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.AreEqual(designer.cvPaint.CurrentAnnotator.Font.Name, font.Text)
+        CollectionAssert.AllItemsAreUnique(font.Properties.Items, "each font once in the list")
+    End Sub
+
 End Class

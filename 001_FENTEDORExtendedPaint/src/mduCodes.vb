@@ -41,7 +41,7 @@ Public Module mduCodes
 
     Public Function InstalledFonts() As List(Of String)
         Using fonts As New System.Drawing.Text.InstalledFontCollection()
-            Return fonts.Families.Select(Function(f) f.Name).ToList()
+            Return fonts.Families.Select(Function(f) f.Name).Distinct().ToList()
         End Using
     End Function
 #End Region

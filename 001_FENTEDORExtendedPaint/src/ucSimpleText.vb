@@ -304,6 +304,8 @@ Public Class ucSimpleText
         ' The font list is filled on Load. txtFont disables typing, so a name can only be picked
         ' from this list.
         txtFont.Properties.Items.AddRange(InstalledFonts.ToArray)
+        ' The panel can be filled before it loads (before this list is): its shape is shown again.
+        If CurrentShape IsNot Nothing Then SetValues()
     End Sub
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         ' Focusing the memo first means the change flows through TextChanged to the shape. Leaving
