@@ -10,18 +10,6 @@ Public Class CanvasEditingJobsTests
 
     Private Const All As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
-    Private Shared Function Member(o As Object, name As String) As Object
-        Dim t As Type = o.GetType()
-        While t IsNot Nothing
-            Dim f = t.GetField(name, All)
-            If f IsNot Nothing Then Return f.GetValue(o)
-            Dim p = t.GetProperty(name, All)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(name)
-    End Function
-
     ''' <summary>Raises a control's protected On... event method (OnMouseDown, OnKeyDown...).</summary>
     Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
         GetType(Control).GetMethod(name, All).Invoke(c, {e})

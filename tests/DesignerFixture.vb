@@ -29,4 +29,18 @@ Public MustInherit Class DesignerFixture
         Return CType(GetType(CanvasFullDesigner).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(designer), DevExpress.XtraBars.BarItem)
     End Function
 
+    ''' <summary>A field or property of an object, public or not, found by its name.</summary>
+    Protected Shared Function Member(o As Object, name As String) As Object
+        Dim t As Type = o.GetType()
+        Const flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        While t IsNot Nothing
+            Dim f = t.GetField(name, flags)
+            If f IsNot Nothing Then Return f.GetValue(o)
+            Dim p = t.GetProperty(name, flags)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(name)
+    End Function
+
 End Class

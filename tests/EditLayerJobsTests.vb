@@ -8,19 +8,6 @@ Imports FENTEDOR.ExtendedPaint
 Public Class EditLayerJobsTests
     Inherits DesignerFixture
 
-    Private Shared Function Member(o As Object, name As String) As Object
-        Dim t As Type = o.GetType()
-        Const flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-        While t IsNot Nothing
-            Dim f = t.GetField(name, flags)
-            If f IsNot Nothing Then Return f.GetValue(o)
-            Dim p = t.GetProperty(name, flags)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(name)
-    End Function
-
     Private Sub AddRectangle()
         CType(Member(designer, "btnRectangle"), DevExpress.XtraBars.BarItem).PerformClick()
     End Sub

@@ -9,10 +9,6 @@ Imports FENTEDOR.ExtendedPaint
 Public Class ObjectsJobsTests
     Inherits DesignerFixture
 
-    Private Function Member(name As String) As Object
-        Return GetType(CanvasFullDesigner).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(designer)
-    End Function
-
     <Test>
     Public Sub ConfirmedPolylineIsTheSelectedLayer()
         Dim cv = designer.cvPaint
@@ -50,11 +46,11 @@ Public Class ObjectsJobsTests
 
     <Test>
     Public Sub RatingModeBoxClickedSwitchesTheLayerToAProgressBar()
-        CType(Member("btnRating"), BarItem).PerformClick()
+        CType(Member(designer, "btnRating"), BarItem).PerformClick()
         Dim rating = designer.cvPaint.gAnnotates(0)
         Assert.IsTrue(rating.RatingMode)
-        CallByName(Member("gbProgress"), "Expanded", CallType.Let, True)
-        Dim panel = CType(Member("ucProgress"), ucProgressEditor)
+        CallByName(Member(designer, "gbProgress"), "Expanded", CallType.Let, True)
+        Dim panel = CType(Member(designer, "ucProgress"), ucProgressEditor)
         Dim chk = CType(GetType(ucProgressEditor).GetProperty("chkRatingMode", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), DevExpress.XtraEditors.CheckEdit)
         designer.cvPaint.Focus()
         Application.DoEvents()

@@ -9,19 +9,6 @@ Imports FENTEDOR.ExtendedPaint
 Public Class SelectionJobsTests
     Inherits DesignerFixture
 
-    Private Shared Function Member(o As Object, name As String) As Object
-        Dim t As Type = o.GetType()
-        Const flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-        While t IsNot Nothing
-            Dim f = t.GetField(name, flags)
-            If f IsNot Nothing Then Return f.GetValue(o)
-            Dim p = t.GetProperty(name, flags)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(name)
-    End Function
-
     ''' <summary>A left press and release at x, y of the control, as the window messages of the mouse.</summary>
     Private Shared Sub Click(c As Control, x As Integer, y As Integer)
         Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
