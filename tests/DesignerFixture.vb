@@ -43,4 +43,12 @@ Public MustInherit Class DesignerFixture
         Throw New MissingMemberException(name)
     End Function
 
+    ''' <summary>A left press and release at x, y of the control, as the window messages of the mouse.</summary>
+    Protected Shared Sub Click(c As Control, x As Integer, y As Integer)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each msg In {&H201, &H202}
+            wndProc.Invoke(c, {Message.Create(c.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(y << 16 Or x))})
+        Next
+    End Sub
+
 End Class

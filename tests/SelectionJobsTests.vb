@@ -9,14 +9,6 @@ Imports FENTEDOR.ExtendedPaint
 Public Class SelectionJobsTests
     Inherits DesignerFixture
 
-    ''' <summary>A left press and release at x, y of the control, as the window messages of the mouse.</summary>
-    Private Shared Sub Click(c As Control, x As Integer, y As Integer)
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For Each msg In {&H201, &H202}
-            wndProc.Invoke(c, {Message.Create(c.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(y << 16 Or x))})
-        Next
-    End Sub
-
     ''' <summary>Presses (or releases) the Alt key in the windowing system's key state.</summary>
     Private Shared Sub Alt(down As Boolean)
         Dim x11 = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11")

@@ -91,9 +91,7 @@ Public Class TextPanelJobsTests
         Using other As New Form With {.ShowInTaskbar = False}
             other.Show()
             other.Focus()
-            Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-            wndProc.Invoke(editor, {Message.Create(editor.Handle, &H201, New IntPtr(1), New IntPtr(10 + (10 << 16)))})
-            wndProc.Invoke(editor, {Message.Create(editor.Handle, &H202, IntPtr.Zero, New IntPtr(10 + (10 << 16)))})
+            Click(editor, 10, 10)
             Assert.IsTrue(editor.Focused, "the first click goes into the box")
         End Using
         Using rtb As New RichTextBox With {.Text = "Applied rich text"}
@@ -103,6 +101,8 @@ Public Class TextPanelJobsTests
         Using g = Graphics.FromImage(New Bitmap(1, 1))
             Assert.GreaterOrEqual(layer.ObjectWidth, g.MeasureString("Applied rich text", layer.Font).Width, "the layer is as wide as the text drawn in its font")
         End Using
+        Assert.AreEqual("Applied rich text", layer.Text.Trim())
+        Assert.AreEqual(CInt(Math.Ceiling(layer.ObjectWidth)), layer.BuiltImage.Width, "the picture is built at the layer's new size")
     End Sub
 
     <Test, Timeout(20000)>
