@@ -111,20 +111,23 @@ Public Class CanvasEditingJobsTests
     End Sub
 
     <Test>
-    Public Sub TypedToolsBarValueIsAppliedOnEnter()
+    Public Sub TypedToolsBarValueIsAppliedOnEnterOrTab()
         AddRectangleAndCircle(False)
         Dim cv = designer.cvPaint, circle = cv.CurrentAnnotator
-        Dim steps = CType(Member(cv, "NewHistoryController"), HistoryItems).CurrentIndex
         Dim box = CType(Member(Member(designer, "txtX"), "_editors"), IList).Cast(Of Control)().First().Controls.OfType(Of TextBox)().First()
-        box.SelectAll()
-        For Each ch In "150"
-            Raise(box, "OnKeyDown", New KeyEventArgs(CType(AscW(ch), Keys)))
-            box.SelectedText = ch
+        For Each key In {Keys.Enter, Keys.Tab}
+            Dim steps = CType(Member(cv, "NewHistoryController"), HistoryItems).CurrentIndex
+            Dim x = circle.MinX, typedX = If(key = Keys.Enter, "150", "120")
+            box.SelectAll()
+            For Each ch In typedX
+                Raise(box, "OnKeyDown", New KeyEventArgs(CType(AscW(ch), Keys)))
+                box.SelectedText = ch
+            Next
+            Assert.AreEqual(x, circle.MinX, 0.5, "not moved while typing")
+            Raise(box, "OnKeyDown", New KeyEventArgs(key))
+            Assert.AreEqual(CInt(typedX), circle.MinX, 0.5, "moved on " & key.ToString())
+            Assert.AreEqual(steps + 1, CType(Member(cv, "NewHistoryController"), HistoryItems).CurrentIndex, "one undo step")
         Next
-        Assert.AreEqual(250, circle.MinX, 0.5, "not moved while typing")
-        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Assert.AreEqual(150, circle.MinX, 0.5, "moved on Enter")
-        Assert.AreEqual(steps + 1, CType(Member(cv, "NewHistoryController"), HistoryItems).CurrentIndex, "one undo step")
     End Sub
 
     <Test, Timeout(20000)>

@@ -77,8 +77,9 @@ Public Class TextPanelJobsTests
     <Test>
     Public Sub AppliedRichTextGetsTheRoomItsTextIsDrawnIn()
         Dim cv = designer.cvPaint
-        Using rtb As New RichTextBox With {.Text = "Hello"}
-            cv.AddAnnotationRTF("Hello", rtb.Rtf)
+        ' The layer is wider than the text applied, so that text is laid out on one line.
+        Using rtb As New RichTextBox With {.Text = "Hello, this is the first rich text"}
+            cv.AddAnnotationRTF(rtb.Text, rtb.Rtf)
         End Using
         Dim layer = cv.CurrentAnnotator
         CType(Member(designer, "gbRTF"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
@@ -103,6 +104,30 @@ Public Class TextPanelJobsTests
         End Using
         Assert.AreEqual("Applied rich text", layer.Text.Trim())
         Assert.AreEqual(CInt(Math.Ceiling(layer.ObjectWidth)), layer.BuiltImage.Width, "the picture is built at the layer's new size")
+    End Sub
+
+    <Test, Timeout(20000)>
+    Public Sub LongRichTextWrapsWithinTheProject()
+        designer.NewDoc(New Size(800, 600), False)
+        Const text = "This is a rather long rich text sentence that goes on and on to show how wide the layer grows when applied"
+        ' The new-text dialog gets the text and OK as soon as it shows.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of frmNewText)().FirstOrDefault()
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               CType(Member(f, "txtText"), Control).Text = text
+                               f.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+        designer.AddText(Enums.eTextType.HTML)
+        t.Dispose()
+        Dim layer = designer.cvPaint.CurrentAnnotator
+        Assert.AreEqual(Enums.eTextType.HTML, layer.TextType)
+        Assert.That(layer.MinX >= 0 AndAlso layer.MinX + layer.ObjectWidth <= 800, "within the project: " & layer.Rect.ToString())
+        Using g = Graphics.FromImage(New Bitmap(1, 1))
+            Assert.GreaterOrEqual(layer.ObjectHeight, g.MeasureString(text, layer.Font, CInt(layer.ObjectWidth)).Height, "the wrapped lines fit")
+        End Using
     End Sub
 
     <Test, Timeout(20000)>

@@ -553,11 +553,24 @@ Partial Public Class Annotater
                         End Using
                     ElseIf _TextType = Enums.eTextType.HTML Then
                         Dim bmp As New Bitmap(50, 50)
+                        Dim maxWidth As Integer = 500
+                        ' The HTML layout width is the current rectangle width, capped at the
+                        ' canvas image width when there is an image. A zero-width rectangle falls
+                        ' back to 500.
+                        If Rect.Width > 0 Then
+                            If mduCodes.MainCanvas.Image IsNot Nothing Then
+                                maxWidth = CInt(Math.Min(Rect.Width, CSng(mduCodes.MainCanvas.Image.Width)))
+                            Else
+                                maxWidth = CInt(Rect.Width)
+                            End If
+                        Else
+                            maxWidth = 500
+                        End If
                         Dim gr As Graphics = Graphics.FromImage(bmp)
                         gr.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAliasGridFit
                         ' Rich text is drawn as the plain text of its RTF in the layer's font
-                        ' (PaintText), so that is what is measured.
-                        Dim htmlSize As SizeF = gr.MeasureString(RichText(), Font)
+                        ' (PaintText), so that is what is measured, wrapped at the layout width.
+                        Dim htmlSize As SizeF = gr.MeasureString(RichText(), Font, maxWidth)
                         ' The height adds the vertical margins plus a further 40 pixels. The width
                         ' adds the horizontal margins.
                         Rect = New RectangleF(Rect.X, Rect.Y, htmlSize.Width + TextMargin.Left + TextMargin.Right, htmlSize.Height + TextMargin.Top + TextMargin.Bottom + 40)

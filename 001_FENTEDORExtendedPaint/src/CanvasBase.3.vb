@@ -429,9 +429,9 @@ Partial Public Class CanvasBase
         If Not IsNothing(_Image) Then
             If Not IsNothing(CurrentAnnotator) Then CurrentAnnotator.Selected = False
             CurrentAnnotator = New Annotater(Text, New PointF(CSng(pt.X / ZoomFactor + _imageXY.X), CSng(pt.Y / ZoomFactor + _imageXY.Y)))
-            CurrentAnnotator.RtfText = Rtf
-            ' RTF content is tagged with TextType HTML here.
+            ' RTF content is tagged with TextType HTML here, before the RTF, so it is sized as rich text.
             CurrentAnnotator.TextType = Enums.eTextType.HTML
+            CurrentAnnotator.RtfText = Rtf
             gAnnotates.Insert(0, CurrentAnnotator)
             CurrentAnnotator.BaseLocation = pt
             AddHandler CurrentAnnotator.AnnotaterChanged, AddressOf AddHistory

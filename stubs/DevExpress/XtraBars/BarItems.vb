@@ -328,10 +328,10 @@ Namespace DevExpress.XtraBars
                 AddHandler ed.EditValueChanged, Sub()
                                                     If Not _syncing AndAlso Not typed Then EditValue = ed.EditValue
                                                 End Sub
-                ' A value typed with the keys is posted when Enter is pressed or the box loses focus, as
+                ' A value typed with the keys is posted when Enter or Tab is pressed or the box loses focus, as
                 ' DevExpress posts an in-place bar editor's value; a pick or a spin button posts at once.
                 AddHandler ed.KeyDown, Sub(s, e)
-                                           typed = e.KeyCode <> Keys.Enter
+                                           typed = e.KeyCode <> Keys.Enter AndAlso e.KeyCode <> Keys.Tab
                                            If Not typed Then EditValue = ed.EditValue
                                        End Sub
                 AddHandler ed.LostFocus, Sub()
