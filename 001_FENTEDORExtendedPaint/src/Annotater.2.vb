@@ -9,7 +9,7 @@ Partial Class Annotater
         _IsLoading = True
         Me.Text = name
         _ID = NewID()
-        Me.Rect = New RectangleF(startPoint.X - Me.Rect.Width / 2, startPoint.Y - Me.Rect.Height / 2, StartSize.Width, StartSize.Height)
+        Me.Rect = New RectangleF(startPoint.X - StartSize.Width / 2, startPoint.Y - StartSize.Height / 2, StartSize.Width, StartSize.Height)
         ' Text is centred both ways, and this is set before BuildImage(False) runs.
         sf.LineAlignment = StringAlignment.Center
         sf.Alignment = StringAlignment.Center
@@ -22,7 +22,7 @@ Partial Class Annotater
         _IsLoading = True
         Me.Text = name
         _ID = NewID()
-        Me.Rect = New RectangleF(startPoint.X - Me.Rect.Width / 2, startPoint.Y - Me.Rect.Height / 2, StartSize.Width, StartSize.Height)
+        Me.Rect = New RectangleF(startPoint.X - StartSize.Width / 2, startPoint.Y - StartSize.Height / 2, StartSize.Width, StartSize.Height)
         sf.LineAlignment = StringAlignment.Center
         sf.Alignment = StringAlignment.Center
         BuildImage(False)
@@ -155,7 +155,7 @@ Partial Class Annotater
         ' The picture is resized to StartSize itself rather than to the 200-pixel fit.
         Me.BackgroundImage = CType(ResizeImage(img, StartSize), System.Drawing.Bitmap)
         _ID = NewID()
-        Me.Rect = New RectangleF(startPoint.X - Me.Rect.Width / 2, startPoint.Y - Me.Rect.Height / 2, StartSize.Width, StartSize.Height)
+        Me.Rect = New RectangleF(startPoint.X - StartSize.Width / 2, startPoint.Y - StartSize.Height / 2, StartSize.Width, StartSize.Height)
         sf.LineAlignment = StringAlignment.Center
         sf.Alignment = StringAlignment.Center
         BuildImage(False)
