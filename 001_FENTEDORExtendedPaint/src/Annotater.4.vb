@@ -615,6 +615,7 @@ Partial Public Class Annotater
                 _Redraw = True
             End If
             _InnerShadow = value
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
