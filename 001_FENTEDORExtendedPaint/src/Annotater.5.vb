@@ -334,13 +334,17 @@ Partial Public Class Annotater
                                     ' Drawing it in white, then black offset 1 px, gives a light
                                     ' edge.
                                     tCursGraphic.ResetTransform()
-                                    tCursGraphic.DrawString(RotateAngle.ToString, New Font("Tahoma", 6, FontStyle.Bold), Brushes.White, New RectangleF(2, 2, 28, 28), sf)
-                                    tCursGraphic.DrawString(RotateAngle.ToString, New Font("Tahoma", 6, FontStyle.Bold), Brushes.Black, New RectangleF(1, 1, 28, 28), sf)
+                                    Using fCurs As New Font("Tahoma", 6, FontStyle.Bold)
+                                        tCursGraphic.DrawString(RotateAngle.ToString, fCurs, Brushes.White, New RectangleF(2, 2, 28, 28), sf)
+                                        tCursGraphic.DrawString(RotateAngle.ToString, fCurs, Brushes.Black, New RectangleF(1, 1, 28, 28), sf)
+                                    End Using
                             End Select
                         End Using
                     End Using
                 End Using
-                Return CreateCursor(CType(tCurs.Clone, Bitmap))
+                Using bmpCurs As Bitmap = CType(tCurs.Clone, Bitmap)
+                    Return CreateCursor(bmpCurs)
+                End Using
             End Using
         End Using
 
@@ -466,6 +470,7 @@ Partial Public Class Annotater
                 End If
 
                 If _MaskBMP IsNot Nothing Then
+                    isMasked = True
                     ' Only Replace and Xor apply a mask. Any other mode leaves the image unmasked
                     ' but still shadowed. Xor also sets SkipBuild on the mask layer.
                     If MaskStyle = Drawing2D.CombineMode.Replace Then
@@ -486,6 +491,7 @@ Partial Public Class Annotater
                             Color.FromArgb(CInt(_ShadowOpacity * 255 / 100), _ShadowColor),
                             New Point(_ShadowX, _ShadowY),
                             _BlurAmount)
+                    _ToMaskBMP.Dispose()
                     _ToMaskBMP = temp.Clone
 
                     temp.Dispose()
@@ -565,13 +571,13 @@ Partial Public Class Annotater
         pa.AddArc(re.X, re.Y, led, led, 180, 90)
 
         ' Top Right Corner    
-        pa.AddArc(re.Width - ret, re.Y, ret, ret, 270, 90)
+        pa.AddArc(re.Right - ret, re.Y, ret, ret, 270, 90)
 
         ' Bottom Right Corner    
-        pa.AddArc(re.Width - rer, re.Height - rer, rer, rer, 0, 90)
+        pa.AddArc(re.Right - rer, re.Bottom - rer, rer, rer, 0, 90)
 
         ' Bottom Left Corner    
-        pa.AddArc(re.X, re.Height - rel, rel, rel, 90, 90)
+        pa.AddArc(re.X, re.Bottom - rel, rel, rel, 90, 90)
 
         pa.CloseFigure()
         Return pa
@@ -588,13 +594,13 @@ Partial Public Class Annotater
         pa.AddArc(re.X, re.Y, led, led, 180, 90)
 
         ' Top Right Corner            
-        pa.AddArc(re.Width - ret, re.Y, ret, ret, 270, 90)
+        pa.AddArc(re.Right - ret, re.Y, ret, ret, 270, 90)
 
         ' Bottom Right Corner            
-        pa.AddArc(re.Width - rer, re.Height - rer, rer, rer, 0, 90)
+        pa.AddArc(re.Right - rer, re.Bottom - rer, rer, rer, 0, 90)
 
         ' Bottom Left Corner            
-        pa.AddArc(re.X, re.Height - rel, rel, rel, 90, 90)
+        pa.AddArc(re.X, re.Bottom - rel, rel, rel, 90, 90)
 
         pa.CloseFigure()
         Return pa
