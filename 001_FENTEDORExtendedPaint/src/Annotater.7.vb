@@ -76,7 +76,9 @@ Partial Public Class Annotater
                             Else
                                 _verifcColor = ShapeFillColor
                             End If
-                            _gfx.FillPath(New SolidBrush(_verifcColor), _path)
+                            Using _fillBrush As New SolidBrush(_verifcColor)
+                                _gfx.FillPath(_fillBrush, _path)
+                            End Using
                         End If
                         If _BorderColor <> Color.Transparent Then _gfx.DrawPath(_BorderPen, _path)
                     End Using
@@ -150,7 +152,9 @@ Partial Public Class Annotater
                         End If
                         ' FillPolygon and DrawPolygon close the outline themselves, so the first
                         ' point is not added again at the end.
-                        _gfx.FillPolygon(New SolidBrush(_verifcColor), _listOfPoints.ToArray)
+                        Using _fillBrush As New SolidBrush(_verifcColor)
+                            _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
+                        End Using
                     End If
                     If _BorderColor <> Color.Transparent Then _gfx.DrawPolygon(_BorderPen, _listOfPoints.ToArray)
                     _builtImage = _bitmap.Clone()
@@ -206,7 +210,9 @@ Partial Public Class Annotater
                         Else
                             _verifcColor = ShapeFillColor
                         End If
-                        _gfx.FillPolygon(New SolidBrush(_verifcColor), _listOfPoints.ToArray)
+                        Using _fillBrush As New SolidBrush(_verifcColor)
+                            _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
+                        End Using
                     End If
                     If _BorderColor <> Color.Transparent Then _gfx.DrawPolygon(_BorderPen, _listOfPoints.ToArray)
                     _builtImage = _bitmap.Clone()
@@ -261,7 +267,9 @@ Partial Public Class Annotater
                         Else
                             _verifcColor = ShapeFillColor
                         End If
-                        _gfx.FillPolygon(New SolidBrush(_verifcColor), _listOfPoints.ToArray)
+                        Using _fillBrush As New SolidBrush(_verifcColor)
+                            _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
+                        End Using
                     End If
                     If _BorderColor <> Color.Transparent Then _gfx.DrawPolygon(_BorderPen, _listOfPoints.ToArray)
                     _builtImage = _bitmap.Clone()
@@ -318,7 +326,9 @@ Partial Public Class Annotater
                         Else
                             _verifcColor = ShapeFillColor
                         End If
-                        _gfx.FillPolygon(New SolidBrush(_verifcColor), _listOfPoints.ToArray)
+                        Using _fillBrush As New SolidBrush(_verifcColor)
+                            _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
+                        End Using
                     End If
                     If _BorderColor <> Color.Transparent Then _gfx.DrawPolygon(_BorderPen, _listOfPoints.ToArray)
                     _builtImage = _bitmap.Clone()
@@ -396,7 +406,9 @@ Partial Public Class Annotater
                             Else
                                 _verifcColor = ShapeFillColor
                             End If
-                            _gfx.FillPath(New SolidBrush(_verifcColor), _path)
+                            Using _fillBrush As New SolidBrush(_verifcColor)
+                                _gfx.FillPath(_fillBrush, _path)
+                            End Using
                         End If
                         If _BorderColor <> Color.Transparent Then _gfx.DrawPath(_BorderPen, _path)
                     End Using
@@ -465,7 +477,9 @@ Partial Public Class Annotater
                             Else
                                 _verifcColor = ShapeFillColor
                             End If
-                            _gfx.FillPath(New SolidBrush(_verifcColor), _path)
+                            Using _fillBrush As New SolidBrush(_verifcColor)
+                                _gfx.FillPath(_fillBrush, _path)
+                            End Using
                         End If
                         If _BorderColor <> Color.Transparent Then _gfx.DrawPath(_BorderPen, _path)
 
@@ -515,7 +529,9 @@ Partial Public Class Annotater
                             Else
                                 _verifcColor = ShapeFillColor
                             End If
-                            _gfx.FillPath(New SolidBrush(_verifcColor), _path)
+                            Using _fillBrush As New SolidBrush(_verifcColor)
+                                _gfx.FillPath(_fillBrush, _path)
+                            End Using
                         End If
                         If _BorderColor <> Color.Transparent Then _gfx.DrawPath(_BorderPen, _path)
 
