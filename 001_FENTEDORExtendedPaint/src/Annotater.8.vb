@@ -88,6 +88,8 @@ Partial Public Class Annotater
                                 gfx.DrawImage(bImg, New Point((i * ObjectHeight) + (i * 2), 0))
                             End If
                         Next
+                        bImg.Dispose()
+                        fImg.Dispose()
                     Else
                         gfx.FillRectangle(New SolidBrush(RatingBackColor.ToColor()), 0, 0, ObjectWidth, ObjectHeight)
                         ' A value outside 0..100 leaves only the background fill and no label.
@@ -502,20 +504,34 @@ Partial Public Class Annotater
         If _MainImage Is Nothing Then
             Return Nothing
         End If
-        Dim tmpOverlay = doRecolorImage(Overlay(Color.Blue, CType(_MaskImage.Clone, Image)), Color.Black)
+        Dim maskClone As Image = CType(_MaskImage.Clone, Image)
+        Dim overlaid = Overlay(Color.Blue, maskClone)
+        maskClone.Dispose()
+        Dim tmpOverlay = doRecolorImage(overlaid, Color.Black)
+        If tmpOverlay IsNot overlaid Then overlaid.Dispose()
 
         tmpOverlay.Filters.AlphaMask(Color.Transparent, Color.Red)
 
         ' Pixels are removed where the prepared mask exactly equals Color.Transparent.
-        Return ApplyMask(New Bitmap(_MainImage), CType(tmpOverlay.Clone, Bitmap), Color.Transparent)
+        Using maskBmp As Bitmap = CType(tmpOverlay.Clone, Bitmap)
+            tmpOverlay.Dispose()
+            Return ApplyMask(New Bitmap(_MainImage), maskBmp, Color.Transparent)
+        End Using
     End Function
 
     ''' <summary>
     ''' Pixels of the main image are removed where the recoloured mask is exactly black.
     ''' </summary>
     Public Function SetMaskR(ByVal _MainImage As Image, ByVal _MaskImage As Image)
-        Dim tmpOverlay = doRecolorImage(Overlay(Color.Blue, CType(_MaskImage.Clone, Image)), Color.Black)
-        Return ApplyMask(New Bitmap(_MainImage), CType(tmpOverlay.Clone, Bitmap), Color.Black)
+        Dim maskClone As Image = CType(_MaskImage.Clone, Image)
+        Dim overlaid = Overlay(Color.Blue, maskClone)
+        maskClone.Dispose()
+        Dim tmpOverlay = doRecolorImage(overlaid, Color.Black)
+        If tmpOverlay IsNot overlaid Then overlaid.Dispose()
+        Using maskBmp As Bitmap = CType(tmpOverlay.Clone, Bitmap)
+            tmpOverlay.Dispose()
+            Return ApplyMask(New Bitmap(_MainImage), maskBmp, Color.Black)
+        End Using
     End Function
 
     ''' <summary>
@@ -577,9 +593,12 @@ Partial Public Class Annotater
             Dim tempWidth = Min(height, maskHeight)
             Dim tempHeight = Min(width, maskWidth)
 
-            For row = 0 To tempWidth - 1
-                For col = 0 To tempHeight - 1
-                    Dim index = row * width + col
+            For row = 0 To maskHeight - 1
+                For col = 0 To maskWidth - 1
+                    Dim imgRow = row + offset.Y
+                    Dim imgCol = col + offset.X
+                    If imgRow < 0 OrElse imgRow >= height OrElse imgCol < 0 OrElse imgCol >= width Then Continue For
+                    Dim index = imgRow * width + imgCol
                     Dim maskIdx = row * maskWidth + col
                     If pmask(maskIdx) = maskClrARG Then
                         pbuff(index) = trnspArgb
