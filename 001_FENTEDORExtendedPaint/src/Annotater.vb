@@ -243,7 +243,7 @@ Partial Public Class Annotater
                 ' by 40, margins are 2 and 2, and Rect.Height is 50, then widthInPixels = 214
                 ' and w = 214 * 50 / 40 = 267.5.
                 Dim w As Single = widthInPixels * Rect.Height / g.MeasureString(name, Font).Height
-                Rect = New RectangleF(startPoint.X - (Rect.Width / 2), startPoint.Y - (Rect.Height / 2), w, Rect.Height)
+                Rect = New RectangleF(startPoint.X - (w / 2), startPoint.Y - (Rect.Height / 2), w, Rect.Height)
             End Using
         Else
             Rect = New RectangleF(startPoint.X - (Rect.Width / 2), startPoint.Y - (Rect.Height / 2), Rect.Width, Rect.Height)
