@@ -144,7 +144,7 @@ Partial Public Class CanvasBase
             Try
                 Dim namedColor As Color = Color.FromName(_Str)
                 ' Only R, G and B are passed, so any alpha of the named colour is dropped.
-                Return mduCodes.RgbToHex(namedColor.R, namedColor.G, namedColor.B)
+                If namedColor.IsKnownColor Then Return mduCodes.RgbToHex(namedColor.R, namedColor.G, namedColor.B)
             Catch ex As Exception
             End Try
         End If
@@ -277,14 +277,15 @@ Partial Public Class CanvasBase
                 RaiseEvent ObjectAdded(CurrentAnnotator)
                 ResetAllHandlers(CurrentAnnotator)
                 CurrentAnnotator.IsLoading = False
+                ' This runs only after the new object is fully built, so the no-document message
+                ' and a swallowed exception record no history.
+                AddHistory(Enums.ActionTypes.AddedNewLayer, Enums.LayerProperties.Index, CurrentAnnotator)
             Else
                 MsgBox("To continue please create a new document.", MsgBoxStyle.OkOnly)
             End If
         Catch ex As Exception
+            MakingChange = False
         End Try
-        ' This runs after the Try on every path, including the no-document message and a swallowed
-        ' exception. In those cases CurrentAnnotator is whatever it held before the call.
-        AddHistory(Enums.ActionTypes.AddedNewLayer, Enums.LayerProperties.Index, CurrentAnnotator)
     End Sub
 
     Public Sub AddAnnotation(Text As String)
