@@ -394,7 +394,7 @@ Partial Public Class CanvasBase
 
     ''' <summary>
     ''' Saves the layer's built image as PNG. A cancelled dialog does nothing, and any error,
-    ''' including one with no current layer, is silently ignored.
+    ''' including one with no current layer, is reported in a message box.
     ''' </summary>
     Public Sub SaveLayerAsImage()
         Try
@@ -408,7 +408,7 @@ Partial Public Class CanvasBase
                 End If
             End With
         Catch ex As Exception
-
+            MessageBox.Show("The layer could not be saved: " & ex.Message)
         End Try
     End Sub
 
