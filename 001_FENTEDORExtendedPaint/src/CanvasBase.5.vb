@@ -448,7 +448,7 @@ Partial Public Class CanvasBase
         ' A press on empty space clears the whole selection and starts a pan. This is skipped
         ' while _Left is set by OnMouseLeave.
         If IsMouseOver = False Then
-            If e.X > Parent.Left And e.X < Parent.Right And e.Y > Parent.Top And e.Y < Parent.Bottom Then
+            If Parent.ClientRectangle.Contains(Parent.PointToClient(PointToScreen(e.Location))) Then
                 If Not _Left Then
                     UnselectCurrentAnotate()
                     If SelectedList Is Nothing Then
@@ -533,7 +533,9 @@ Partial Public Class CanvasBase
                 Select Case CanvasDrawMode
                     Case DrawModes.Curve
                         If _tp.Count < 2 Then Exit Sub
-                        e.Graphics.DrawCurve(New Pen(Color.Black, 2), _tp.ToArray())
+                        Using pn As New Pen(Color.Black, 2)
+                            e.Graphics.DrawCurve(pn, _tp.ToArray())
+                        End Using
                         Exit Select
                     Case DrawModes.Arc
 
@@ -547,11 +549,15 @@ Partial Public Class CanvasBase
                             ' last point is dropped from _tp for good and drawing is tried once
                             ' more. For example, 5 points fail and 4 draw one segment, but 6
                             ' points drop to 5 and draw nothing.
-                            e.Graphics.DrawBeziers(New Pen(Color.Black, 2), _tp.ToArray())
+                            Using pn As New Pen(Color.Black, 2)
+                                e.Graphics.DrawBeziers(pn, _tp.ToArray())
+                            End Using
                         Catch ex As Exception
                             Try
                                 _tp.RemoveAt(_tp.Count - 1)
-                                e.Graphics.DrawBeziers(New Pen(Color.Black, 2), _tp.ToArray())
+                                Using pn As New Pen(Color.Black, 2)
+                                    e.Graphics.DrawBeziers(pn, _tp.ToArray())
+                                End Using
 
                             Catch
 
@@ -560,10 +566,14 @@ Partial Public Class CanvasBase
                         End Try
                     Case DrawModes.Polyline
                         If _tp.Count < 2 Then Exit Sub
-                        e.Graphics.DrawLines(New Pen(Color.Black, 2), _tp.ToArray())
+                        Using pn As New Pen(Color.Black, 2)
+                            e.Graphics.DrawLines(pn, _tp.ToArray())
+                        End Using
                         Exit Select
                     Case DrawModes.Path
-                        e.Graphics.DrawPath(New Pen(Color.Black, 2), gPath)
+                        Using pn As New Pen(Color.Black, 2)
+                            e.Graphics.DrawPath(pn, gPath)
+                        End Using
                         Exit Select
                 End Select
             Else
