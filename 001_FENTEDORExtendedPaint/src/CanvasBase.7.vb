@@ -442,6 +442,8 @@ Partial Public Class CanvasBase
 				gAnnotates(_i).BackgroundImage = _img
 				UnselectCurrentAnotate()
 				AssembleBitmap(False)
+				MakingChange = False
+				AddHistory()
 				Exit Sub
 
 			End If
