@@ -119,6 +119,7 @@ Partial Public Class CanvasBase
             Dim cx As Integer = Image.Width
             Dim cy As Integer = Image.Height
             Dim bmp As Bitmap = New Bitmap(cx, cy)
+            bmp.Dispose()
 
             Dim ap As Annotater = New Annotater
 
@@ -325,6 +326,8 @@ Partial Public Class CanvasBase
                     End If
                 End If
             Next
+            Gx.Dispose()
+            Gy.Dispose()
         End If
     End Sub
 
