@@ -293,7 +293,7 @@ Partial Public Class CanvasBase
                     Case PixelFormat.Format1bppIndexed, PixelFormat.Format4bppIndexed, PixelFormat.Format8bppIndexed
                         _Image = New Bitmap(value.Width, value.Height)
                         Using g As Graphics = Graphics.FromImage(_Image)
-                            g.DrawImage(value, 0, 0)
+                            g.DrawImage(value, 0, 0, value.Width, value.Height)
                         End Using
                     Case Else
                         ' Other formats are stored by reference, so later changes the caller
