@@ -29,8 +29,8 @@ Partial Public Class CanvasFullDesigner
             ' With no image, the canvas takes the control size less 70 px on each axis.
             cvPaint.Width = Me.Width - 70
             cvPaint.Height = Me.Height - 70
-            cvPaint.Location = New Point(CInt(Math.Max((pnlCanvasContainer.Width - w) / 2.0, 15)), CInt(Math.Max((pnlCanvasContainer.Height - h) / 2.0, 15)))
-            lblTopLeftMargin.Location = New Point(cvPaint.Left + w, cvPaint.Top + h)
+            cvPaint.Location = New Point(CInt(Math.Max((pnlCanvasContainer.Width - cvPaint.Width) / 2.0, 15)), CInt(Math.Max((pnlCanvasContainer.Height - cvPaint.Height) / 2.0, 15)))
+            lblTopLeftMargin.Location = New Point(cvPaint.Left + cvPaint.Width, cvPaint.Top + cvPaint.Height)
         End If
     End Sub
 
@@ -486,7 +486,7 @@ Partial Public Class CanvasFullDesigner
 
             End If
         Catch ex As Exception
-
+            If cvPaint IsNot Nothing Then cvPaint.MakingChange = False
         End Try
     End Sub
 
