@@ -510,13 +510,14 @@ Partial Public Class CanvasFullDesigner
     ''' image.
     ''' </summary>
     Public Sub ResizeProject()
-        Dim xfrmResize As New frmResizeImage
+        Using xfrmResize As New frmResizeImage
         xfrmResize.Text = "Image Size"
         xfrmResize.Canvas = cvPaint
         If xfrmResize.ShowDialog = DialogResult.OK Then
             cvPaint.Image = xfrmResize.NewImage
             cvPaint.AssembleBitmap(False)
         End If
+        End Using
     End Sub
 
     Public Sub AddText(_Type As Enums.eTextType)
