@@ -228,7 +228,7 @@ Partial Public Class CanvasMenuBar
     End Sub
 
     Private Sub btnAddQuotes_Click(sender As Object, e As EventArgs) Handles btnAddQuotes.Click
-        Dim x = New frmQuotes
+        Using x As New frmQuotes
         If x.ShowDialog = DialogResult.OK Then
             With cvCanvas.cvPaint
 
@@ -286,6 +286,7 @@ Partial Public Class CanvasMenuBar
                 End If
             End With
         End If
+        End Using
     End Sub
     Private Sub btnAddDarkCover_Click(sender As Object, e As EventArgs) Handles btnAddDarkCover.Click
 
