@@ -44,14 +44,14 @@ Public Class CanvasShapes
             _Adp.Dispose()
 
             cbPacks.Properties.DataSource = _TbGroups
-            ' With no rows this throws, and the empty Catch leaves the list unbound.
+            ' With no rows this throws, and the Catch reports it and leaves the list unbound.
             cbPacks.EditValue = CStr(_TbGroups.Rows(0)(0))
 
             ' Called directly so shapes load even when the first pack equals the previous
             ' EditValue.
             cbPacks_SelectedIndexChanged(Nothing, Nothing)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -67,9 +67,9 @@ Public Class CanvasShapes
         Try
             If (_TbShapes IsNot Nothing) Then _TbShapes = New DataTable("tblShapes")
 
-            Dim _Adp As New SQLite.SQLiteDataAdapter("Select * From tblShapes Where clmPack Like @pack", _mCon)
-            ' Matches by substring: selecting "Arrows" also loads rows of "Arrows 2".
-            _Adp.SelectCommand.Parameters.AddWithValue("@pack", CStr("%" & cbPacks.EditValue & "%"))
+            Dim _Adp As New SQLite.SQLiteDataAdapter("Select * From tblShapes Where clmPack = @pack", _mCon)
+            ' Matches the selected pack name exactly.
+            _Adp.SelectCommand.Parameters.AddWithValue("@pack", CStr(cbPacks.EditValue))
             _Adp.Fill(_TbShapes)
             _Adp.Dispose()
 
