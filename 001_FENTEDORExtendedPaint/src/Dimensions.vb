@@ -46,8 +46,8 @@ Public Class Dimensions
             Case Enums.DimensionUnits.cm
                 Select Case _To
                     Case Enums.DimensionUnits.px
-                        Width = Math.Round(Width / 2.54 * 96, 2)
-                        Height = Math.Round(Height / 2.54 * 96, 2)
+                        Width = Math.Round(Width / 2.54 * 96, 0)
+                        Height = Math.Round(Height / 2.54 * 96, 0)
                         _BaseUnit = _To
                     Case Enums.DimensionUnits.in
                         Width = Math.Round(Width / 2.54, 2)
