@@ -108,16 +108,16 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), Decrypt(ObjD.clmDouble, objP.clmSerial), ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(IIf(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), Decrypt(ObjD.clmLayer_1, objP.clmSerial), ""))
-                    Me.Layer_2 = CType(IIf(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), Decrypt(ObjD.clmLayer_3, objP.clmSerial), ""))
-                    Me.Layer_4 = CType(IIf(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
                     Me.NormalSvg = Decrypt(ObjD.clmNormal, objP.clmSerial)
                     ' A null thumbnail column leaves the list Nothing. The Paint_Thumbnail
                     ' overloads take Nothing as "no placement" and skip that preview.
-                    Me.Thumbnail_1 = CType(IIf(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(IIf(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
+                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -132,14 +132,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), ObjD.clmDouble, ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(IIf(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), ObjD.clmLayer_1, ""))
-                    Me.Layer_2 = CType(IIf(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), ObjD.clmLayer_3, ""))
-                    Me.Layer_4 = CType(IIf(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
                     Me.NormalSvg = ObjD.clmNormal
-                    Me.Thumbnail_1 = CType(IIf(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(IIf(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
+                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -147,8 +147,8 @@ Public Class GetSvgDetails
                 End If
             Else
                 Dim tblD As DataTable = tblPacksDetails
-                ' This path always reads the first row of tblPacksDetails.
-                Dim ObjD As New SingleItem_IconDetails(CInt(tblD.Rows(0)(0)))
+                ' This path reads the details of the given icon id.
+                Dim ObjD As New SingleItem_IconDetails(_IconID)
                 If objP.clmSerial.Trim <> "" Then
                     'Create Object
                     Me.BackTexture = ObjD.clmBackMask
@@ -160,14 +160,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), Decrypt(ObjD.clmDouble, objP.clmSerial), ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(IIf(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), Decrypt(ObjD.clmLayer_1, objP.clmSerial), ""))
-                    Me.Layer_2 = CType(IIf(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), Decrypt(ObjD.clmLayer_3, objP.clmSerial), ""))
-                    Me.Layer_4 = CType(IIf(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
                     Me.NormalSvg = CStr(IIf(Not IsDBNull(ObjD.clmNormal), Decrypt(ObjD.clmNormal, objP.clmSerial), ""))
-                    Me.Thumbnail_1 = CType(IIf(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(IIf(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
+                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -182,14 +182,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), ObjD.clmDouble, ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(IIf(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), ObjD.clmLayer_1, ""))
-                    Me.Layer_2 = CType(IIf(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), ObjD.clmLayer_3, ""))
-                    Me.Layer_4 = CType(IIf(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
                     Me.NormalSvg = CStr(IIf(Not IsDBNull(ObjD.clmNormal), ObjD.clmNormal, ""))
-                    Me.Thumbnail_1 = CType(IIf(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(IIf(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
+                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -275,6 +275,7 @@ Public Class GetSvgDetails
     ''' intermediate thumbnail is disposed here.
     ''' </summary>
     Private Function CreateThumbnailUsingFile(_File As String, _Trans As List(Of PointF)) As Image
+        If _Trans.Count = 0 Then Return Nothing
         Dim Canvas As New Bitmap(512, 512)
         Dim Graph As Graphics = Graphics.FromImage(Canvas)
         Dim Thumb As Image = IconPainter.GetThumbnail(_File)
@@ -293,6 +294,7 @@ Public Class GetSvgDetails
     ''' Same as CreateThumbnailUsingFile, but takes an image instead of a file path.
     ''' </summary>
     Private Function CreateThumbnailUsingImage(_File As Image, _Trans As List(Of PointF)) As Image
+        If _Trans.Count = 0 Then Return Nothing
         Dim Canvas As New Bitmap(512, 512)
         Dim Graph As Graphics = Graphics.FromImage(Canvas)
         Dim Thumb As Image = IconPainter.GetThumbnail(_File)
@@ -306,6 +308,12 @@ Public Class GetSvgDetails
         Thumb.Dispose()
         Return Canvas
     End Function
+
+    Private Sub DrawAndDispose(_Graph As Graphics, _Img As Image)
+        If _Img Is Nothing Then Return
+        _Graph.DrawImage(_Img, 0, 0)
+        _Img.Dispose()
+    End Sub
 
     Private Function HasSubDir(_Path As String) As Boolean
         Dim lstFiles As ReadOnlyCollection(Of String) = FileIO.FileSystem.GetDirectories(_Path)
@@ -384,13 +392,13 @@ Public Class GetSvgDetails
             ' overloads take a fixed 512×512 source rectangle and so expect 512×512 layers.
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, Me.Layer_0.Width, Me.Layer_0.Height), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, Me.Layer_2.Width, Me.Layer_2.Height), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, Me.Layer_4.Width, Me.Layer_4.Height), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -406,14 +414,15 @@ Public Class GetSvgDetails
         If Me.Layer_0 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then
+            TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -429,18 +438,19 @@ Public Class GetSvgDetails
         If Me.Layer_0 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then
+            TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -452,18 +462,19 @@ Public Class GetSvgDetails
         If Me.Layer_0 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then
+            TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -475,18 +486,19 @@ Public Class GetSvgDetails
         If Me.Layer_0 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then
+            TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -498,17 +510,17 @@ Public Class GetSvgDetails
         If Me.Layer_0 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingFile(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -521,13 +533,13 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -537,13 +549,13 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -553,17 +565,17 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -572,17 +584,17 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -592,17 +604,17 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -611,17 +623,17 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _ColorBack, Me.VariablesBack), 512))
         If Me.Thumbnail_1 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_1, Me.Thumbnail_1)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Thumbnail_2 IsNot Nothing Then
             Dim Real_Thumb As Image = CreateThumbnailUsingImage(_Path_2, Me.Thumbnail_2)
-            If Real_Thumb IsNot Nothing Then TGraph.DrawImage(Real_Thumb, 0, 0)
+            If Real_Thumb IsNot Nothing Then DrawAndDispose(TGraph, Real_Thumb)
         End If
         If Me.Layer_2 IsNot Nothing Then TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         TGraph.Dispose()
         Return TBMP
@@ -698,9 +710,9 @@ Public Class GetSvgDetails
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         If UseNormalVariables Then
-            TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512), 0, 0)
+            DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.Variables), 512))
         Else
-            TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.VariablesBack), 512), 0, 0)
+            DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_1, _Color, Me.VariablesBack), 512))
         End If
         TGraph.Dispose()
         Return TBMP
@@ -718,6 +730,8 @@ Public Class GetSvgDetails
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
         If Me.Layer_0 IsNot Nothing Then TGraph.DrawImage(Me.Layer_0, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
+        TGraph.Dispose()
+        TBMP.Dispose()
         If UseNormalVariables Then
             Return ApplyColor(Me.Layer_1, _Color, Me.Variables)
         Else
@@ -734,7 +748,7 @@ Public Class GetSvgDetails
         If Me.Layer_2 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_2, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
-        TGraph.DrawImage(ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512), 0, 0)
+        DrawAndDispose(TGraph, ConvertSvgPng(ApplyColor(Me.Layer_3, _Color, Me.Variables), 512))
         If Me.Layer_4 IsNot Nothing Then
             TGraph.DrawImage(Me.Layer_4, New Rectangle(0, 0, 512, 512), New Rectangle(0, 0, 512, 512), GraphicsUnit.Pixel)
         End If
@@ -745,6 +759,8 @@ Public Class GetSvgDetails
     Function Paint_Front_Svg(_Color As Color) As String
         Dim TBMP As New Bitmap(512, 512)
         Dim TGraph As Graphics = Graphics.FromImage(TBMP)
+        TGraph.Dispose()
+        TBMP.Dispose()
         Return ApplyColor(Me.Layer_3, _Color, Me.Variables)
     End Function
 
