@@ -164,7 +164,7 @@ Public Class HistoryItems
 		If _Layers.Count > 0 Then
 			' Same list instance as the newest snapshot: only move to the end, with no new
 			' snapshot.
-			If _Layers.Last Is _itm Then
+			If _Layers.Last.Items Is _itm Then
 				CurrentIndex = _Layers.Count - 1
 				Exit Sub
 			End If
