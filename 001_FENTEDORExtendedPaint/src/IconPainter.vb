@@ -61,6 +61,7 @@ Public Module IconPainter
             Try
                 Dim fileData() As Byte = FileIO.FileSystem.ReadAllBytes(Path)
                 Dim ms As Image = Convertor.ImageFromByte(fileData)
+                Dim src As Image = ms
 
                 ' Pictures under 370 on both sides are only padded to a square, not scaled up.
                 ' If either side reaches 370, the picture is resized to fit 370.
@@ -77,6 +78,9 @@ Public Module IconPainter
                 ' drawn at 85,85.
                 gr.DrawImage(ms, CInt((370 - ms.Width) / 2), CInt((370 - ms.Height) / 2))
                 gr.DrawRectangle(New Pen(Color.LightGray, 2), New Rectangle(1, 1, 369, 369))
+                gr.Dispose()
+                If ms IsNot src Then src.Dispose()
+                ms.Dispose()
                 Return bmp
             Catch ex As Exception
                 Dim bmp As New Bitmap(370, 370)
@@ -103,16 +107,20 @@ Public Module IconPainter
                 ' If the visible part of the jumbo icon is under 128 pixels on either side,
                 ' the extra-large icon is used instead.
                 If test.Width < 128 Or test.Height < 128 Then
+                    ic.Dispose()
                     ic = IconHelper.GetIconFrom(Path, IconSize.ExtraLarge, False).ToBitmap
                 End If
 
+                Dim icSrc As Image = ic
                 ic = ImageTools.Resize.ResizeImage(ic, New Size(364, 364), True)
+                If ic IsNot icSrc Then icSrc.Dispose()
 
                 test.Dispose()
 
                 ' The icon is drawn at 2,2, just inside the 2-pixel border.
                 gr.DrawImage(ic, 2, 2)
                 ic.Dispose()
+                gr.Dispose()
                 Return bmp
             Catch ex As Exception
                 Dim bmp As New Bitmap(370, 370)
@@ -145,6 +153,8 @@ Public Module IconPainter
             gr.FillRectangle(Brushes.White, 0, 0, 370, 370)
             gr.DrawImage(ms, CInt((370 - ms.Width) / 2), CInt((370 - ms.Height) / 2))
             gr.DrawRectangle(New Pen(Color.LightGray, 2), New Rectangle(1, 1, 369, 369))
+            gr.Dispose()
+            If ms IsNot Path Then ms.Dispose()
             Return bmp
         Catch ex As Exception
             Dim bmp As New Bitmap(370, 370)
@@ -173,10 +183,9 @@ Public Module IconPainter
                 End If
             Next
         Next
-        ' The size is Max minus Min, so content in columns 10 to 20 gives a width of 10.
-        ' Content in a single column or row gives a zero size, and the Bitmap constructor
-        ' throws.
-        Dim trimmed As Bitmap = New Bitmap(Xs.Max - Xs.Min, ys.Max - ys.Min)
+        ' The size is Max minus Min plus one, so content in columns 10 to 20 gives a width of 11.
+        ' Content in a single column or row gives a size of one.
+        Dim trimmed As Bitmap = New Bitmap(Xs.Max - Xs.Min + 1, ys.Max - ys.Min + 1)
         Using g As Graphics = Graphics.FromImage(trimmed)
             g.DrawImage(original, New Rectangle(0, 0, trimmed.Width, trimmed.Height), New Rectangle(Xs.Min, ys.Min, trimmed.Width, trimmed.Height), GraphicsUnit.Pixel)
         End Using
@@ -197,12 +206,14 @@ Public Module IconPainter
             Dim g As Graphics = Graphics.FromImage(bmp)
             Dim offset As Double = (_SvgFile.Height - _SvgFile.Width) / 2.0
             g.DrawImage(_SvgFile, New RectangleF(offset, 0, _SvgFile.Width, _SvgFile.Height), New RectangleF(0, 0, _SvgFile.Width, _SvgFile.Height), GraphicsUnit.Pixel)
+            g.Dispose()
             _SvgFile = bmp
         ElseIf _SvgFile.Width > _SvgFile.Height Then
             Dim bmp As New Bitmap(_SvgFile.Width, _SvgFile.Width)
             Dim g As Graphics = Graphics.FromImage(bmp)
             Dim offset As Double = (_SvgFile.Width - _SvgFile.Height) / 2.0
             g.DrawImage(_SvgFile, New RectangleF(0, offset, _SvgFile.Width, _SvgFile.Height), New RectangleF(0, 0, _SvgFile.Width, _SvgFile.Height), GraphicsUnit.Pixel)
+            g.Dispose()
             _SvgFile = bmp
         End If
         Return _SvgFile
