@@ -19,16 +19,16 @@ Public Module ImageToolsExtended
                         Return svgDocument.Draw(_size.Width, _size.Width)
                     ElseIf svgDocument.GetDimensions().Height > svgDocument.GetDimensions().Width Then
                         Dim WidthL, HeightL, Proporcja As Double
-                        ' The longer side is always 512 pixels here, whatever _size asks. For
-                        ' example, 100x200 gives 256x512.
-                        HeightL = 512
-                        Proporcja = 512 / svgDocument.GetDimensions().Height
+                        ' The longer side becomes _size.Width, as for square drawings. For
+                        ' example, 100x200 at 512 gives 256x512.
+                        HeightL = _size.Width
+                        Proporcja = _size.Width / svgDocument.GetDimensions().Height
                         WidthL = svgDocument.GetDimensions().Width * Proporcja
                         Return svgDocument.Draw(CInt(WidthL), CInt(HeightL))
                     Else
                         Dim WidthL, HeightL, Proporcja As Double
-                        WidthL = 512
-                        Proporcja = 512 / svgDocument.GetDimensions().Width
+                        WidthL = _size.Width
+                        Proporcja = _size.Width / svgDocument.GetDimensions().Width
                         HeightL = svgDocument.GetDimensions().Height * Proporcja
                         Return svgDocument.Draw(CInt(WidthL), CInt(HeightL))
                     End If
