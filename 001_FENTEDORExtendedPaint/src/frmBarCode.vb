@@ -62,11 +62,11 @@ Public Class frmBarCode
                 Dim card As vCardLib.Models.vCard = cards.First
                 txtFirstName.Text = card.Name.Value.GivenName
                 txtLastName.Text = card.Name.Value.FamilyName
-                txtTitle.Text = card.Title
+                txtTitle.Text = card.Name.Value.HonorificPrefix
                 If card.EmailAddresses.Count > 0 Then txtvEmail.Text = card.EmailAddresses(0).Value
                 If card.PhoneNumbers.Count > 0 Then txtvPhone.Text = card.PhoneNumbers(0).Value
                 txtCompany.Text = card.Organization.Value.Name
-                ' Both title boxes get card.Title, because GenerateVCard writes only one title.
+                ' The job title is card.Title; the honorific is read back from the name above.
                 txtJobTitle.Text = card.Title
                 card = Nothing
         End Select
@@ -108,70 +108,76 @@ Public Class frmBarCode
     Public Function GenerateVCard() As String
         Dim card As vCardLib.Models.vCard = New vCardLib.Models.vCard(CType(2, vCardLib.Enums.vCardVersion))
         card.Title = txtTitle.Text
-        card.Name = New vCardLib.Models.Name(txtLastName.Text, txtFirstName.Text, "", "", "")
+        card.Name = New vCardLib.Models.Name(txtLastName.Text, txtFirstName.Text, "", txtTitle.Text, "")
         ' Empty fields are skipped so the card carries no blank entries. SetData reads back only
         ' the first email and the first phone.
         If txtvEmail.Text <> "" Then card.EmailAddresses.Add(New EmailAddress With {.Type = CType(1, vCardLib.Enums.EmailAddressType), .Value = txtvEmail.Text})
         If txtvPhone.Text <> "" Then card.PhoneNumbers.Add(New TelephoneNumber With {.Type = CType(512, vCardLib.Enums.TelephoneNumberType), .Value = txtvPhone.Text})
         card.Organization = New Organization(txtCompany.Text, "", "")
-        ' This overwrites the honorific set on card.Title above, so only the job title is
-        ' serialised.
+        ' This overwrites card.Title set above. The honorific is serialised as the name
+        ' prefix instead.
         card.Title = txtJobTitle.Text
         Return card.ToString
     End Function
     Private Sub frmBarCode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     End Sub
 
+    Private Sub SetPreview(ByVal img As Image)
+        Dim old As Image = pbPreview.Image
+        pbPreview.Image = img
+        If old IsNot Nothing AndAlso old IsNot img Then old.Dispose()
+    End Sub
+
     Private Sub txtContent_EditValueChanged(sender As Object, e As EventArgs) Handles txtContent.EditValueChanged
-        pbPreview.Image = Generate(txtContent.Text, CInt(Val(cbPixels.Text)))
+        SetPreview(Generate(txtContent.Text, CInt(Val(cbPixels.Text))))
     End Sub
 
     Private Sub txtUrl_EditValueChanged(sender As Object, e As EventArgs) Handles txtUrl.EditValueChanged
         ' An empty URL leaves the previous preview in place rather than clearing it.
         If txtUrl.Text <> "" Then
-            pbPreview.Image = Generate(txtUrl.Text, CInt(cbPixels.Text))
+            SetPreview(Generate(txtUrl.Text, CInt(cbPixels.Text)))
         End If
     End Sub
 
 
     Private Sub txtEmail_EditValueChanged(sender As Object, e As EventArgs) Handles txtEmail.EditValueChanged
         If txtEmail.Text <> "" Then
-            pbPreview.Image = Generate("mailto:" & txtEmail.Text, CInt(cbPixels.Text))
+            SetPreview(Generate("mailto:" & txtEmail.Text, CInt(cbPixels.Text)))
         End If
     End Sub
 
     Private Sub txtPhone_EditValueChanged(sender As Object, e As EventArgs) Handles txtPhone.EditValueChanged
         If txtPhone.Text <> "" Then
-            pbPreview.Image = Generate("tel:" & txtPhone.Text, CInt(cbPixels.Text))
+            SetPreview(Generate("tel:" & txtPhone.Text, CInt(cbPixels.Text)))
         End If
     End Sub
 
     Private Sub txtTitle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtTitle.SelectedIndexChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtFirstName_EditValueChanged(sender As Object, e As EventArgs) Handles txtFirstName.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtLastName_EditValueChanged(sender As Object, e As EventArgs) Handles txtLastName.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtvPhone_EditValueChanged(sender As Object, e As EventArgs) Handles txtvPhone.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtvEmail_EditValueChanged(sender As Object, e As EventArgs) Handles txtvEmail.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtCompany_EditValueChanged(sender As Object, e As EventArgs) Handles txtCompany.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub txtJobTitle_EditValueChanged(sender As Object, e As EventArgs) Handles txtJobTitle.EditValueChanged
-        pbPreview.Image = Generate(GenerateVCard(), CInt(cbPixels.Text))
+        SetPreview(Generate(GenerateVCard(), CInt(cbPixels.Text)))
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
