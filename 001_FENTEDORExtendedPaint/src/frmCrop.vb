@@ -94,9 +94,9 @@ Public Class frmCrop
             _P_2 = New Point
             pbImage.Invalidate()
         Else
-            ' This size test reads _Point_2 as last set by MouseMove, before e.Location is stored.
+            ' This size test measures from _Point_1 to the release point in e.Location.
             ' Drags under 50 px on either axis are dropped.
-            If Math.Abs(_Point_1.X - _Point_2.X) < 50 Or Math.Abs(_Point_1.Y - _Point_2.Y) < 50 Then
+            If Math.Abs(_Point_1.X - e.Location.X) < 50 Or Math.Abs(_Point_1.Y - e.Location.Y) < 50 Then
                 _MouseDown = False
                 _Point_1 = New Point
                 _Point_2 = New Point
@@ -125,6 +125,7 @@ Public Class frmCrop
                     _P_2.Y = _Point_1.Y
                 End If
                 g.DrawRectangle(Pens.Red, New Rectangle(_P_1.X, _P_1.Y, _P_2.X - _P_1.X, _P_2.Y - _P_1.Y))
+                g.Dispose()
             End If
         End If
     End Sub
@@ -152,6 +153,7 @@ Public Class frmCrop
                 _P_2.Y = _Point_1.Y
             End If
             g.DrawRectangle(Pens.Red, New Rectangle(_P_1.X, _P_1.Y, _P_2.X - _P_1.X, _P_2.Y - _P_1.Y))
+            g.Dispose()
         End If
     End Sub
 #End Region
@@ -161,11 +163,12 @@ Public Class frmCrop
             ' A width or height of zero or less makes Bitmap throw, which lands in the Catch
             ' below.
             Dim _newBmp As New Bitmap(_P_2.X - _P_1.X, _P_2.Y - _P_1.Y)
-            Dim g As Graphics = Graphics.FromImage(_newBmp)
+            Using g As Graphics = Graphics.FromImage(_newBmp)
 
             ' The source is the image now shown, so after an earlier crop this crops the cropped
             ' bitmap again.
             g.DrawImage(pbImage.Image, New Rectangle(0, 0, _newBmp.Width, _newBmp.Height), New Rectangle(_P_1.X, _P_1.Y, _P_2.X - _P_1.X, _P_2.Y - _P_1.Y), GraphicsUnit.Pixel)
+            End Using
 
             If _newBmp.Width > pbImage.Width Or _newBmp.Height > pbImage.Height Then
                 pbImage.SizeMode = PictureBoxSizeMode.Zoom
