@@ -26,17 +26,23 @@ Public Class frmMask
     End Property
 
     Public Function SetMask(ByVal _MainImage As Image, ByVal _MaskImage As Image)
-        Dim _NImg As Bitmap = doRecolorImage(Overlay(Color.Blue, _MaskImage.Clone), Color.Black)
-        ext_ImageFilters.Filters(_NImg).AlphaMask(Color.Transparent, Color.Red)
-        Return ApplyMask(New Bitmap(_MainImage), DirectCast(_NImg.Clone, Bitmap), Color.Transparent)
+        Using _Src As Image = DirectCast(_MaskImage.Clone, Image), _Ovl As Image = Overlay(Color.Blue, _Src), _NImg As Bitmap = doRecolorImage(_Ovl, Color.Black)
+            ext_ImageFilters.Filters(_NImg).AlphaMask(Color.Transparent, Color.Red)
+            Using _MaskCopy As Bitmap = DirectCast(_NImg.Clone, Bitmap)
+                Return ApplyMask(New Bitmap(_MainImage), _MaskCopy, Color.Transparent)
+            End Using
+        End Using
     End Function
     ''' <summary>
     ''' Image pixels under fully opaque mask pixels become transparent, which cuts the mask shape
     ''' out of the layer.
     ''' </summary>
     Public Function SetMaskR(ByVal _MainImage As Image, ByVal _MaskImage As Image)
-        Dim _NImg As Bitmap = doRecolorImage(Overlay(Color.Blue, _MaskImage.Clone), Color.Black)
-        Return ApplyMask(New Bitmap(_MainImage), DirectCast(_NImg.Clone, Bitmap), Color.Black)
+        Using _Src As Image = DirectCast(_MaskImage.Clone, Image), _Ovl As Image = Overlay(Color.Blue, _Src), _NImg As Bitmap = doRecolorImage(_Ovl, Color.Black)
+            Using _MaskCopy As Bitmap = DirectCast(_NImg.Clone, Bitmap)
+                Return ApplyMask(New Bitmap(_MainImage), _MaskCopy, Color.Black)
+            End Using
+        End Using
     End Function
 
     ''' <summary>
@@ -106,8 +112,9 @@ Public Class frmMask
 
     Public Function Overlay(ByVal _Color As Color, ByVal _builtImage As Image) As Image
         Dim curBmp As Bitmap = _builtImage.Clone
-        curBmp = doRecolorImage(curBmp, _Color)
-        Return curBmp
+        Dim recolored As Bitmap = doRecolorImage(curBmp, _Color)
+        curBmp.Dispose()
+        Return recolored
     End Function
 
     Private Sub frmMask_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -123,6 +130,7 @@ Public Class frmMask
         Try
             Dim imgMaskSource As Bitmap = MainCanvas.gAnnotates(lstLayers.SelectedIndex).FinalBuiltImage(False)
             Dim imgFinalMask As Bitmap = MainCanvas.CurrentAnnotator.FinalBuiltImage(False)
+            Dim imgBuilt As Bitmap = imgFinalMask
 
             If rbCover.Checked = True Then
                 imgFinalMask = SetMask(imgFinalMask, imgMaskSource)
@@ -130,7 +138,10 @@ Public Class frmMask
                 imgFinalMask = SetMaskR(imgFinalMask, imgMaskSource)
             End If
             imgMaskSource.Dispose()
+            imgBuilt.Dispose()
+            If pbMask.Image IsNot Nothing Then pbMask.Image.Dispose()
             pbMask.Image = imgFinalMask
+            If pbPreview.Image IsNot Nothing Then pbPreview.Image.Dispose()
             pbPreview.Image = MainCanvas.gAnnotates(lstLayers.SelectedIndex).BuiltImage.Clone
         Catch ex As Exception
             pbPreview.Image = Nothing
