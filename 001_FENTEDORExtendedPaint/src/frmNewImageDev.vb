@@ -172,7 +172,7 @@ Public Class frmNewImageDev
         pbBackColor.Color = Color.Transparent
     End Sub
 
-    Private Sub dgv00_KeyDown(sender As Object, e As KeyEventArgs) Handles dgv00.KeyDown
+    Private Sub dgv00_KeyDown(sender As Object, e As KeyEventArgs) Handles dgv00.KeyUp
         MakePreview()
 
     End Sub
@@ -339,7 +339,9 @@ Public Class frmNewImageDev
                 ' than Transparent was chosen.
                 If pbBackColor.Color <> Color.Transparent AndAlso pbBackColor.Text <> "Transparent" Then
                     Dim g As Graphics = Graphics.FromImage(b)
-                    g.FillRectangle(New SolidBrush(pbBackColor.Color), 0, 0, CInt(_Dimensions.SizeInPixels.Width), CInt(_Dimensions.SizeInPixels.Height))
+                    Using br As New SolidBrush(pbBackColor.Color)
+                        g.FillRectangle(br, 0, 0, CInt(_Dimensions.SizeInPixels.Width), CInt(_Dimensions.SizeInPixels.Height))
+                    End Using
                     g.Dispose()
                 End If
                 _Image = b
@@ -348,11 +350,15 @@ Public Class frmNewImageDev
                 ' already appears in the builder. The file is rewritten in full each time.
                 n.AppendLine(txtWidth.Value & ";" & txtHeight.Value & ";" & cbDimentionMode.Text)
                 For i As Integer = 0 To lstRecentSizes.ItemCount - 1
-                    If n.ToString.Contains(lstRecentSizes.Items(i).Description.Replace("Image Size", "").Trim) = False Then
+                    If (Environment.NewLine & n.ToString).Contains(Environment.NewLine & lstRecentSizes.Items(i).Description.Replace("Image Size", "").Trim & Environment.NewLine) = False Then
                         n.AppendLine(lstRecentSizes.Items(i).Description.Replace("Image Size", "").Trim)
                     End If
                 Next
-                FileIO.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\sizes.dll", n.ToString, False)
+                Try
+                    FileIO.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\sizes.dll", n.ToString, False)
+                Catch ex As Exception
+
+                End Try
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Else

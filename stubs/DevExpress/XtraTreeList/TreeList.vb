@@ -85,6 +85,7 @@ Namespace DevExpress.XtraTreeList
                 .BackgroundColor = SystemColors.Window, .BorderStyle = BorderStyle.FixedSingle}
             Controls.Add(_grid)
             AddHandler _grid.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler _grid.KeyUp, Sub(s, e) OnKeyUp(e)
             AddHandler _grid.Click, Sub(s, e) OnClick(e)
             AddHandler _grid.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler _grid.MouseDown, Sub(s, e) OnMouseDown(e)
