@@ -141,8 +141,8 @@ Public Class frmResizeImage
                     txtUnitHeight.Value = Canvas.ProjectDimensions.SetHeightWithRatio(CSng(txtUnitWidth.Value)).Height
                 End If
             End If
-        ElseIf sender Is txtHeight AndAlso txtUnitHeight.IsEditorActive Then
-            If txtUnitHeight.Value > 0 Then
+        ElseIf sender Is txtUnitHeight AndAlso txtUnitHeight.IsEditorActive Then
+            If txtUnitHeight.Value > 0 AndAlso chkRatio.Checked Then
                 txtUnitWidth.Value = Canvas.ProjectDimensions.SetWidthWithRatio(CSng(txtUnitHeight.Value)).Width
             End If
         End If
@@ -195,15 +195,16 @@ Public Class frmResizeImage
                 Dim nBmp As New Bitmap(NewSize.Width, NewSize.Height)
                 ' A new Bitmap starts fully transparent, so no fill is needed for Transparent.
                 If ceColor.Color <> Color.Transparent Then
-                    Dim g As Graphics = Graphics.FromImage(nBmp)
-                    g.FillRectangle(New SolidBrush(ceColor.Color), 0, 0, NewSize.Width, NewSize.Height)
-                    g.Dispose()
+                    Using g As Graphics = Graphics.FromImage(nBmp), br As New SolidBrush(ceColor.Color)
+                        g.FillRectangle(br, 0, 0, NewSize.Width, NewSize.Height)
+                    End Using
                 End If
                 _Image = nBmp
             End If
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Catch ex As Exception
+            FENTEDOR.BaseTools.MessageBoxMdu.ShowMessage(Me, Me.Text, ex.Message, MessageBoxButtons.OK)
 
         End Try
     End Sub
