@@ -151,6 +151,8 @@ Public Class ucBarcodeProperties
     End Sub
 
     Private Sub txtBackOpacity_EditValueChanged(sender As Object, e As EventArgs) Handles txtBackOpacity.EditValueChanged
+        If _Loading = True Then Exit Sub
+        If CurrentShape Is Nothing = True Then Exit Sub
         ' Only records while the spin edit has focus, so values set by SetValues add no history
         ' entry.
         If txtBackOpacity.Focused Then
