@@ -52,6 +52,8 @@ Public Class ucBorderProperties
                 txtThickness.Value = .BorderWidth
                 txtOpacity.Value = .BorderOpacity
                 txtRadius.Value = .Radius
+                ceColor.Color = .BorderColor
+                cpColor.SelectedColor = .BorderColor
                 ' Item values 0-4 sit at positions 0-4, and cbStyle_SelectedIndexChanged stores
                 ' SelectedIndex as BorderLine, so value and position must stay equal.
                 cbStyle.EditValue = Integer.Parse(.BorderLine)
