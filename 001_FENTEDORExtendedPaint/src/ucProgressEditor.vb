@@ -83,6 +83,7 @@ Public Class ucProgressEditor
                 .Properties.LargeChange = 20
                 ' Snaps down to a multiple of twenty, e.g. 57 becomes 40 and 100 stays 100.
                 .Value = Math.Floor(.Value / 20) * 20
+                If chkRatingMode.IsEditorActive AndAlso Not CurrentShape Is Nothing AndAlso CurrentShape.RatingPorgress <> .Value Then CurrentShape.RatingPorgress = .Value
             End With
 
         Else
