@@ -59,6 +59,9 @@ Public Class ucProject
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         ' Settings are saved first, then the same values are pushed to the canvas.
+        Settings.DrawingAreaBackColor = ceDrawingArea.Color
+        Settings.CanvasBackColor = ceCancvasBackColor.Color
+        Settings.CanvasTransparentGrid = chkCanvasTransparent.Checked
         Settings.SaveSettings()
         With CanvasControl
             .CanvasAreaColor = Settings.DrawingAreaBackColor
