@@ -79,6 +79,7 @@ Public Class ucRichTextProperties
             ActiveCanvas.PreventPaint = False
             ActiveCanvas.AssembleBitmap(False)
             ActiveCanvas.AddHistory()
+            txtText.Tag = txtText.RtfText
         Else
             MessageBoxMdu.ShowMessage(Me.FindForm, "No Changes", "No changes has been made to your text.", Windows.Forms.MessageBoxButtons.OK)
         End If
