@@ -44,8 +44,8 @@ Public Class ucSimpleText
             With CurrentShape
                 ' The memo only breaks lines on CR LF, so bare LF from the shape is widened. Tag
                 ' keeps this loaded text as the baseline for the history check on leave.
-                txtText.Text = .Text.Replace(vbLf, vbCrLf)
-                txtText.Tag = .Text.Replace(vbLf, vbCrLf)
+                txtText.Text = .Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+                txtText.Tag = .Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
                 txtFont.Text = .Font.Name
                 txtFontSize.Value = .Font.Size
                 txtFontStyle.FontStyle = .Font.Style
@@ -251,6 +251,7 @@ Public Class ucSimpleText
             ' when the text differs from what SetValues loaded. ActiveCanvas must be set by then.
             If txtText.Tag <> txtText.Text Then
                 ActiveCanvas.AddHistory()
+                txtText.Tag = txtText.Text
             End If
         End If
     End Sub
