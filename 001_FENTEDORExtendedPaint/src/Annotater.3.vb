@@ -24,7 +24,7 @@ Partial Public Class Annotater
         BackgroundImage = ResizeImage(img, StartSize)
         _ID = NewID()
         ' Setting Rect while IsResizing is None also runs SetCenter.
-        Rect = New RectangleF(startPoint.X - Rect.Width / 2, startPoint.Y - Rect.Height / 2, StartSize.Width, StartSize.Height)
+        Rect = New RectangleF(startPoint.X - StartSize.Width / 2, startPoint.Y - StartSize.Height / 2, StartSize.Width, StartSize.Height)
         sf.LineAlignment = StringAlignment.Center
         sf.Alignment = StringAlignment.Center
         BuildImage(False)
