@@ -473,12 +473,14 @@ Partial Public Class Annotater
                     isMasked = True
                     ' Only Replace and Xor apply a mask. Any other mode leaves the image unmasked
                     ' but still shadowed. Xor also sets SkipBuild on the mask layer.
+                    Dim _unmasked As Image = _ToMaskBMP
                     If MaskStyle = Drawing2D.CombineMode.Replace Then
                         _ToMaskBMP = SetMask(_ToMaskBMP, _MaskBMP)
                     ElseIf MaskStyle = Drawing2D.CombineMode.Xor Then
                         _ToMaskBMP = SetMaskR(_ToMaskBMP, _MaskBMP)
                         mduCodes.MainCanvas.GetLayerByID(MaskLayer).SkipBuild = True
                     End If
+                    If _ToMaskBMP IsNot _unmasked Then _unmasked.Dispose()
                 End If
 
 

@@ -487,8 +487,9 @@ Partial Public Class Annotater
     Public Function Overlay(ByVal _Color As Color, _builtImage As Image) As Image
         ' doRecolorImage receives a clone, never the image that was passed in.
         Dim tmpImg As Bitmap = CType(_builtImage.Clone, Bitmap)
-        tmpImg = doRecolorImage(tmpImg, _Color)
-        Return tmpImg
+        Dim recolored As Bitmap = doRecolorImage(tmpImg, _Color)
+        tmpImg.Dispose()
+        Return recolored
     End Function
 
 #End Region
