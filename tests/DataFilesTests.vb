@@ -81,6 +81,10 @@ Public Class DataFilesTests
             Dim parsed = vCardLib.Deserialization.vCardDeserializer.FromContent(text).Single()
             Assert.AreEqual("Babbage & Co;Ltd", parsed.Organization.Value.Name)
             Assert.AreEqual("Analyst, Engines", parsed.Title)
+            ' A title chosen in the Title box is the name's honorific, and comes back from it.
+            f.Controls.Find("txtTitle", True)(0).Text = "Dr."
+            f.SetData(f.GenerateVCard(), Enums.BarcodeTypes.vCard)
+            Assert.AreEqual(card.Replace("N:Lovelace;Ada;;;", "N:Lovelace;Ada;;Dr.;").Replace("FN:Ada", "FN:Dr. Ada"), f.GenerateVCard())
             Using qr = f.Generate(text, 3)
                 Assert.IsNotNull(qr)
                 ' 3 pixels a module, quiet zone included.

@@ -15,8 +15,8 @@ Public Class UnitsTests
         Assert.AreEqual(Enums.DimensionUnits.cm, d.BaseUnit)
         Assert.AreEqual(5.08F, d.Height, 0.001F)
         d.ChangeUnit(Enums.DimensionUnits.px)
-        Assert.AreEqual(100, d.Width, 0.5F)
-        Assert.AreEqual(192, d.Height, 0.5F)
+        Assert.AreEqual(100.0F, d.Width)
+        Assert.AreEqual(192.0F, d.Height)
     End Sub
 
     <Test>
