@@ -38,6 +38,27 @@ Public Class DataFilesTests
     End Sub
 
     <Test>
+    Public Sub ShapePackLoadsOnlyItsOwnShapesWhenAnotherPackNameContainsIt()
+        Dim db = IO.Path.Combine(IO.Path.GetTempPath(), "shp_" & Guid.NewGuid().ToString("N") & ".db")
+        IO.File.Copy("smcc.db", db)
+        Try
+            Using con As New System.Data.SQLite.SQLiteConnection("Data Source=" & db & ";Version=3"), cmd = con.CreateCommand()
+                con.Open()
+                cmd.CommandText = "Insert Into tblShapes (clmPack, clmTitle, clmData) Values ('Basic Shapes Extra', 'Hexagon', '<svg/>')"
+                cmd.ExecuteNonQuery()
+            End Using
+            Using c As New CanvasShapes()
+                c.LoadShapes(db)
+                CollectionAssert.AreEqual({"Rectangle", "Circle", "Triangle", "Star"}, Table(c, "dgv00").Rows.Cast(Of DataRow).Select(Function(r) r("clmTitle")))
+                CType(c.Controls.Find("cbPacks", True)(0), DevExpress.XtraEditors.LookUpEdit).EditValue = "Basic Shapes Extra"
+                CollectionAssert.AreEqual({"Hexagon"}, Table(c, "dgv00").Rows.Cast(Of DataRow).Select(Function(r) r("clmTitle")))
+            End Using
+        Finally
+            IO.File.Delete(db)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub QuotesAreChosenByTopicAndLanguage()
         Using f As New frmQuotes()
             f.Show()

@@ -57,6 +57,26 @@ Public Class EditLayerJobsTests
     End Sub
 
     <Test>
+    Public Sub BorderColourPickedInThePanelReachesEachSelectedLayer()
+        CType(Member(designer, "gbGeneral"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Dim border = CType(Member(designer.UcBorderProperties1, "ceColor"), DevExpress.XtraEditors.ColorPickEdit)
+        ' The drop-down's palette, its red cell (third of the first row) clicked.
+        Dim pickRed = Sub()
+                          border.ShowPopup()
+                          Dim palette = CType(Member(border, "_content"), Control).Controls(1)
+                          palette.GetType().GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(palette, {New MouseEventArgs(MouseButtons.Left, 1, 2 * 16 + 5, 5, 0)})
+                      End Sub
+        designer.AddText("First")
+        pickRed()
+        Assert.AreEqual(Color.Red.ToArgb(), designer.cvPaint.CurrentAnnotator.BorderColor.ToArgb())
+        designer.AddText("Second")
+        Dim second = designer.cvPaint.CurrentAnnotator
+        Assert.AreEqual(second.BorderColor.ToArgb(), border.Color.ToArgb(), "the panel shows the second layer's colour")
+        pickRed()
+        Assert.AreEqual(Color.Red.ToArgb(), second.BorderColor.ToArgb())
+    End Sub
+
+    <Test>
     Public Sub ClearedTextShowsInTheTextPanel()
         designer.AddText("Some words")
         Dim cv = designer.cvPaint

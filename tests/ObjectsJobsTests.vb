@@ -55,9 +55,18 @@ Public Class ObjectsJobsTests
         designer.cvPaint.Focus()
         Application.DoEvents()
         ' What the box does when it is clicked.
-        GetType(DevExpress.XtraEditors.CheckEdit).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chk, {EventArgs.Empty})
+        Dim clickBox = Sub() GetType(DevExpress.XtraEditors.CheckEdit).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chk, {EventArgs.Empty})
+        clickBox()
         Assert.IsFalse(chk.Checked)
         Assert.IsFalse(rating.RatingMode)
+        ' The bar moved to 57, then the box ticked again: the shape keeps the snapped value shown.
+        Dim bar = CType(Member(panel, "txtProgress"), DevExpress.XtraEditors.TrackBarControl)
+        bar.Focus()
+        bar.Value = 57
+        Assert.AreEqual(57, rating.RatingPorgress)
+        clickBox()
+        Assert.AreEqual(40, bar.Value)
+        Assert.AreEqual(40, rating.RatingPorgress)
     End Sub
 
     <Test, Timeout(20000)>

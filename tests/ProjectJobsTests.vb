@@ -51,6 +51,22 @@ Public Class ProjectJobsTests
         Assert.IsFalse(Item("btnUndo").Enabled)
     End Sub
 
+    <Test>
+    Public Sub UnitHeightTypedInTheResizeDialogKeepsTheRatioOnlyWhenAsked()
+        Using f As New frmResizeImage With {.Canvas = designer.cvPaint}
+            f.Show()
+            Dim unitHeight = CType(Member(f, "txtUnitHeight"), DevExpress.XtraEditors.SpinEdit)
+            Dim unitWidth = CType(Member(f, "txtUnitWidth"), DevExpress.XtraEditors.SpinEdit)
+            unitHeight.Focus()
+            unitHeight.Value = 150
+            Assert.AreEqual(200, unitWidth.Value, "400 x 300 kept in ratio")
+            CType(Member(f, "chkRatio"), DevExpress.XtraEditors.CheckEdit).Checked = False
+            unitHeight.Focus()
+            unitHeight.Value = 100
+            Assert.AreEqual(200, unitWidth.Value, "the width stays without Keep Ratio")
+        End Using
+    End Sub
+
     ''' <summary>A left click selects the clicked control with Select(True, True); the canvas must keep the focus itself.</summary>
     <Test>
     Public Sub ClickedCanvasKeepsTheFocus()

@@ -69,6 +69,15 @@ Public Class SelectionJobsTests
     End Sub
 
     <Test>
+    Public Sub ClickNearTheCanvasCornerClearsTheSelection()
+        Item("btnRectangle").PerformClick()
+        Dim cv = designer.cvPaint
+        Click(cv, 5, 5)
+        Assert.IsNull(cv.CurrentAnnotator)
+        Assert.IsEmpty(cv.SelectedList)
+    End Sub
+
+    <Test>
     Public Sub SelectLayerFromTheCanvasMenuSelectsIt()
         AddTwoShapes()
         Dim cv = designer.cvPaint

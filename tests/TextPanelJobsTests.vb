@@ -45,6 +45,18 @@ Public Class TextPanelJobsTests
     End Sub
 
     <Test>
+    Public Sub TextWithLineBreaksLoadsUnchangedIntoTheMemo()
+        designer.AddText("one" & vbCrLf & "two")
+        Dim layer = designer.cvPaint.CurrentAnnotator
+        CType(Member(designer, "gbText"), DevExpress.XtraBars.Navigation.AccordionControlElement).Expanded = True
+        Dim memo = CType(Member(designer.UcSimpleText1, "txtText"), DevExpress.XtraEditors.MemoEdit)
+        Assert.AreEqual(layer.Text, memo.Text)
+        memo.Focus()
+        memo.Text &= " three"
+        Assert.AreEqual("one" & vbCrLf & "two three", layer.Text)
+    End Sub
+
+    <Test>
     Public Sub LetterSpacingSizesTheLayerToTheSpacedText()
         designer.AddText("Hello World")
         Dim layer = designer.cvPaint.CurrentAnnotator
