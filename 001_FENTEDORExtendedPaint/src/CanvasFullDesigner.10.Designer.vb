@@ -1,4 +1,0 @@
-Partial Class CanvasFullDesigner
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class

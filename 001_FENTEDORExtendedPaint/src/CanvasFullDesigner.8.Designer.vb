@@ -1,6 +1,0 @@
-Imports DevExpress.XtraBars
-
-Partial Class CanvasFullDesigner
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class
