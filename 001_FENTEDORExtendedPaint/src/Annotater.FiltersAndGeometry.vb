@@ -425,15 +425,15 @@ Partial Public Class Annotater
     ''' A tie moves along Y, and zero on both moves nothing.
     ''' </summary>
     Public Function RectXY(ByVal X As Single, ByVal Y As Single, Optional ByVal Shift As Boolean = False) As Boolean
-        Dim rABS, gABS As Integer
+        Dim dx, dy As Integer
         Dim AddToUndo As Boolean
         AddToUndo = False
         If Shift Then
-            rABS = System.Math.Abs(_BaseLocation.X - X)
-            gABS = System.Math.Abs(_BaseLocation.Y - Y)
-            If rABS > gABS AndAlso Not rABS = 0 Then
+            dx = System.Math.Abs(_BaseLocation.X - X)
+            dy = System.Math.Abs(_BaseLocation.Y - Y)
+            If dx > dy AndAlso Not dx = 0 Then
                 Rect = New RectangleF(X, Object_Y, _Rect.Width, _Rect.Height)
-            ElseIf Not gABS = 0 Then
+            ElseIf Not dy = 0 Then
                 Rect = New RectangleF(Object_X, Y, _Rect.Width, _Rect.Height)
             End If
         Else

@@ -68,15 +68,15 @@ Partial Public Class Annotater
                         ' compares the name, so a zero-alpha colour made with FromArgb is still
                         ' filled.
                         If ShapeFillColor <> Color.Transparent Then
-                            Dim _verifcColor As Color
+                            Dim _fillColor As Color
                             ' Unlike the border, the fill keeps ShapeFillColor's own alpha at 100
                             ' and replaces it only for other values.
                             If BackOpacity <> 100 Then
-                                _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                             Else
-                                _verifcColor = ShapeFillColor
+                                _fillColor = ShapeFillColor
                             End If
-                            Using _fillBrush As New SolidBrush(_verifcColor)
+                            Using _fillBrush As New SolidBrush(_fillColor)
                                 _gfx.FillPath(_fillBrush, _path)
                             End Using
                         End If
@@ -119,8 +119,8 @@ Partial Public Class Annotater
                     ' non-square box and its tips reach the shorter edges. Example: a 200 × 150
                     ' box gives centre (100, 75), big radius 75, and small radius 37.5, which CInt
                     ' rounds to even, giving 38.
-                    Dim _radiousBig As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
-                    Dim _radioussmal As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
+                    Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
+                    Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
                     Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
                     ' Eleven steps give 22 candidate points. Step 10 passes 360°, and its points
                     ' repeat those of step 0 only when Ceiling rounds both to the same integers,
@@ -132,27 +132,27 @@ Partial Public Class Annotater
                             ' Contains drops them. The kept outline has tips at 0, 72, 144, 216
                             ' and 288° and notches at 36, 108, 180, 252 and 324°. Y grows
                             ' downward, so angles turn clockwise and the 0° tip points right.
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos((i + 1) * PI / 5))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin((i + 1) * PI / 5))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos(i * PI / 5))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin(i * PI / 5))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos((i + 1) * PI / 5))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin((i + 1) * PI / 5))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos(i * PI / 5))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin(i * PI / 5))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         Else
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos(i * PI / 5))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin(i * PI / 5))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos((i + 1) * PI / 5))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin((i + 1) * PI / 5))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos(i * PI / 5))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin(i * PI / 5))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos((i + 1) * PI / 5))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin((i + 1) * PI / 5))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         End If
                     Next
                     If ShapeFillColor <> Color.Transparent Then
-                        Dim _verifcColor As Color
+                        Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                         Else
-                            _verifcColor = ShapeFillColor
+                            _fillColor = ShapeFillColor
                         End If
                         ' FillPolygon and DrawPolygon close the outline themselves, so the first
                         ' point is not added again at the end.
-                        Using _fillBrush As New SolidBrush(_verifcColor)
+                        Using _fillBrush As New SolidBrush(_fillColor)
                             _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
                         End Using
                     End If
@@ -183,8 +183,8 @@ Partial Public Class Annotater
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
                     Dim _cx As Integer = CInt(ObjectWidth / 2)
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
-                    Dim _radiousBig As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
-                    Dim _radioussmal As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
+                    Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
+                    Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
                     Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
@@ -192,25 +192,25 @@ Partial Public Class Annotater
                             ' (right, down, left, up) and notches at 45, 135, 225 and 315°. Steps
                             ' from i = 8 on only revisit these angles, so eight points remain when
                             ' their rounded values match.
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos((i + 1) * PI / 4))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin((i + 1) * PI / 4))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos(i * PI / 4))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin(i * PI / 4))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos((i + 1) * PI / 4))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin((i + 1) * PI / 4))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos(i * PI / 4))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin(i * PI / 4))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         Else
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos(i * PI / 4))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin(i * PI / 4))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos((i + 1) * PI / 4))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin((i + 1) * PI / 4))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos(i * PI / 4))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin(i * PI / 4))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos((i + 1) * PI / 4))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin((i + 1) * PI / 4))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         End If
                     Next
                     If ShapeFillColor <> Color.Transparent Then
-                        Dim _verifcColor As Color
+                        Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                         Else
-                            _verifcColor = ShapeFillColor
+                            _fillColor = ShapeFillColor
                         End If
-                        Using _fillBrush As New SolidBrush(_verifcColor)
+                        Using _fillBrush As New SolidBrush(_fillColor)
                             _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
                         End Using
                     End If
@@ -241,33 +241,33 @@ Partial Public Class Annotater
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
                     Dim _cx As Integer = CInt(ObjectWidth / 2)
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
-                    Dim _radiousBig As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
-                    Dim _radioussmal As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
+                    Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
+                    Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
                     Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
                             ' With PI / 6 the step is 30° and the largest angle used is 330°, so
                             ' no step wraps around. This gives six tips at 0, 60, … 300° and six
                             ' notches at 30, 90, … 330°, twelve points in all.
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos((i + 1) * PI / 6))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin((i + 1) * PI / 6))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos(i * PI / 6))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin(i * PI / 6))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos((i + 1) * PI / 6))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin((i + 1) * PI / 6))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos(i * PI / 6))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin(i * PI / 6))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         Else
-                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_radiousBig * System.Math.Cos(i * PI / 6))), CSng(_cy + System.Math.Ceiling(_radiousBig * System.Math.Sin(i * PI / 6))))
-                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_radioussmal * System.Math.Cos((i + 1) * PI / 6))), CSng(_cy + System.Math.Ceiling(_radioussmal * System.Math.Sin((i + 1) * PI / 6))))
+                            Dim _p1 As New PointF(CSng(_cx + System.Math.Ceiling(_outerRadius * System.Math.Cos(i * PI / 6))), CSng(_cy + System.Math.Ceiling(_outerRadius * System.Math.Sin(i * PI / 6))))
+                            Dim _p2 = New PointF(CSng(_cx + System.Math.Ceiling(_innerRadius * System.Math.Cos((i + 1) * PI / 6))), CSng(_cy + System.Math.Ceiling(_innerRadius * System.Math.Sin((i + 1) * PI / 6))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         End If
                     Next
                     If ShapeFillColor <> Color.Transparent Then
-                        Dim _verifcColor As Color
+                        Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                         Else
-                            _verifcColor = ShapeFillColor
+                            _fillColor = ShapeFillColor
                         End If
-                        Using _fillBrush As New SolidBrush(_verifcColor)
+                        Using _fillBrush As New SolidBrush(_fillColor)
                             _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
                         End Using
                     End If
@@ -298,8 +298,8 @@ Partial Public Class Annotater
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
                     Dim _cx As Integer = CInt(ObjectWidth / 2)
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
-                    Dim _radiousBig As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
-                    Dim _radioussmal As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
+                    Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
+                    Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
                     Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
@@ -308,25 +308,25 @@ Partial Public Class Annotater
                             ' along a chord to the next even angle (B0, S36, B36, B72, S108, B108,
                             ' …). The result is a five-bladed pinwheel rather than a symmetric
                             ' star.
-                            Dim _p1 As New PointF(CSng(_cx + Ceiling(_radiousBig * Cos(i * PI / 5))), CSng(_cy + Ceiling(_radiousBig * Sin(i * PI / 5))))
-                            Dim _p2 = New PointF(CSng(_cx + Ceiling(_radioussmal * Cos(i * PI / 5))), CSng(_cy + Ceiling(_radioussmal * Sin(i * PI / 5))))
+                            Dim _p1 As New PointF(CSng(_cx + Ceiling(_outerRadius * Cos(i * PI / 5))), CSng(_cy + Ceiling(_outerRadius * Sin(i * PI / 5))))
+                            Dim _p2 = New PointF(CSng(_cx + Ceiling(_innerRadius * Cos(i * PI / 5))), CSng(_cy + Ceiling(_innerRadius * Sin(i * PI / 5))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         Else
-                            Dim _p1 As New PointF(CSng(_cx + Ceiling(_radiousBig * Cos(i * PI / 5))), CSng(_cy + Ceiling(_radiousBig * Sin(i * PI / 5))))
-                            Dim _p2 = New PointF(CSng(_cx + Ceiling(_radioussmal * Cos((i + 1) * PI / 5))), CSng(_cy + Ceiling(_radioussmal * Sin((i + 1) * PI / 5))))
+                            Dim _p1 As New PointF(CSng(_cx + Ceiling(_outerRadius * Cos(i * PI / 5))), CSng(_cy + Ceiling(_outerRadius * Sin(i * PI / 5))))
+                            Dim _p2 = New PointF(CSng(_cx + Ceiling(_innerRadius * Cos((i + 1) * PI / 5))), CSng(_cy + Ceiling(_innerRadius * Sin((i + 1) * PI / 5))))
                             If Not _listOfPoints.Contains(_p1) Then _listOfPoints.Add(_p1)
                             If Not _listOfPoints.Contains(_p2) Then _listOfPoints.Add(_p2)
                         End If
                     Next
                     If ShapeFillColor <> Color.Transparent Then
-                        Dim _verifcColor As Color
+                        Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                         Else
-                            _verifcColor = ShapeFillColor
+                            _fillColor = ShapeFillColor
                         End If
-                        Using _fillBrush As New SolidBrush(_verifcColor)
+                        Using _fillBrush As New SolidBrush(_fillColor)
                             _gfx.FillPolygon(_fillBrush, _listOfPoints.ToArray)
                         End Using
                     End If
@@ -359,8 +359,8 @@ Partial Public Class Annotater
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
                     Dim _cx As Integer = CInt(ObjectWidth / 2)
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
-                    Dim _radiousBig As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
-                    Dim _radioussmal As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
+                    Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
+                    Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
                     Dim xpoint As New List(Of PointF) With {.Capacity = 0}
                     ' Example for a 100 × 100 box: (0,38), (38,38), (50,0), (62,38), (100,38),
                     ' (68,61), (79,100), (50,76), (21,100), (32,61), walked in that order around
@@ -400,13 +400,13 @@ Partial Public Class Annotater
                         _path.AddLines(xpoint.ToArray)
                         _path.CloseFigure()
                         If ShapeFillColor <> Color.Transparent Then
-                            Dim _verifcColor As Color
+                            Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                             Else
-                                _verifcColor = ShapeFillColor
+                                _fillColor = ShapeFillColor
                             End If
-                            Using _fillBrush As New SolidBrush(_verifcColor)
+                            Using _fillBrush As New SolidBrush(_fillColor)
                                 _gfx.FillPath(_fillBrush, _path)
                             End Using
                         End If
@@ -471,13 +471,13 @@ Partial Public Class Annotater
                         _path.AddLines(_points.ToArray)
                         _path.CloseFigure()
                         If ShapeFillColor <> Color.Transparent Then
-                            Dim _verifcColor As Color
+                            Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                             Else
-                                _verifcColor = ShapeFillColor
+                                _fillColor = ShapeFillColor
                             End If
-                            Using _fillBrush As New SolidBrush(_verifcColor)
+                            Using _fillBrush As New SolidBrush(_fillColor)
                                 _gfx.FillPath(_fillBrush, _path)
                             End Using
                         End If
@@ -523,13 +523,13 @@ Partial Public Class Annotater
                         _path.AddLines(_listOfPoints.ToArray)
                         _path.CloseFigure()
                         If ShapeFillColor <> Color.Transparent Then
-                            Dim _verifcColor As Color
+                            Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _verifcColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
                             Else
-                                _verifcColor = ShapeFillColor
+                                _fillColor = ShapeFillColor
                             End If
-                            Using _fillBrush As New SolidBrush(_verifcColor)
+                            Using _fillBrush As New SolidBrush(_fillColor)
                                 _gfx.FillPath(_fillBrush, _path)
                             End Using
                         End If

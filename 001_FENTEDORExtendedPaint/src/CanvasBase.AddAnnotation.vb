@@ -17,9 +17,9 @@ Partial Public Class CanvasBase
     Private ptsResizeRectBottomLeft() As PointF = New PointF(-1) {}
     Private _actionIntex As System.Int32 = 0
     Friend NewHistoryController As HistoryItems = New HistoryItems()
-    Private _R1 As Integer = 0
-    Private _R2 As New RectangleF
-    Private _R3 As String = ""
+    Private _SelectedAngle As Integer = 0
+    Private _SelectedRect As New RectangleF
+    Private _SelectedID As String = ""
     Private _TPoints As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
     Private _tp As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
     Shadows _IsInitialized As Boolean = False
@@ -68,7 +68,7 @@ Partial Public Class CanvasBase
         _SelectedList = New List(Of Annotater) With {.Capacity = 0}
     End Sub
     'Annotater drawing mouse events. 
-    Private Sub LayoutControl1_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown
+    Private Sub Canvas_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown
         ' Arrow keys are marked as input keys so this control receives their KeyDown instead of
         ' WinForms using them to move focus to another control.
         e.IsInputKey = (e.KeyCode = Keys.Left OrElse e.KeyCode = Keys.Right OrElse e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down)

@@ -179,7 +179,7 @@ Partial Public Class CanvasBase
     ''' Simulates a single left click at (5, 5) through the normal mouse-up handler.
     ''' </summary>
     Public Sub DoClick()
-        gCanvas_MouseUp(Me, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Canvas_MouseUp(Me, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
 
     ''' <summary>

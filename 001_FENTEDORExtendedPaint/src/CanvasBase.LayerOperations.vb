@@ -561,7 +561,7 @@ Partial Public Class CanvasBase
         _SelectedList.Clear()
     End Sub
 
-    Private Sub YourControl_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
+    Private Sub Canvas_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         If My.Computer.Keyboard.CtrlKeyDown Then
             If e.Delta > 0 Then  ' Scroll Up
                 ' Zoom changes by 0.05 per wheel notch within [0.01, 2.5]. For example, 2.48
@@ -576,7 +576,7 @@ Partial Public Class CanvasBase
         End If
     End Sub
 
-    Private Sub gCanvas_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub Canvas_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Delete acts only when AllowDelete is set and a layer is current.
         If e.KeyCode = Keys.Delete Then
 

@@ -48,7 +48,7 @@ Partial Public Class CanvasBase
 #Region "10/20/2024"
 
     ''' <summary>
-    ''' Makes ga current and selected and records its angle, rect and ID in _R1.._R3. If ga is
+    ''' Makes ga current and selected and records its angle, rect and ID in _SelectedAngle, _SelectedRect and _SelectedID. If ga is
     ''' outside SelectedList, the list becomes just ga. If ga is already in it, ga's CustomSelected
     ''' is toggled and the other members are marked CustomSelected, not Selected. Does nothing for
     ''' Nothing.
@@ -60,11 +60,11 @@ Partial Public Class CanvasBase
             CurrentAnnotator = ga
             CurrentAnnotator.Selected = True
             ResetAllHandlers(CurrentAnnotator)
-            _R1 = CurrentAnnotator.RotateAngle
-            _R2 = CurrentAnnotator.Rect
+            _SelectedAngle = CurrentAnnotator.RotateAngle
+            _SelectedRect = CurrentAnnotator.Rect
 
-            _R3 = CurrentAnnotator.ID
-            CurrentAnnotator.BaseLocation = _R2.Location
+            _SelectedID = CurrentAnnotator.ID
+            CurrentAnnotator.BaseLocation = _SelectedRect.Location
 
             If SelectedList.Contains(ga) = False Then
 
@@ -147,15 +147,15 @@ Partial Public Class CanvasBase
         ' Records the current annotator's angle, rect and ID before this click changes anything.
         ' With no annotator they are cleared.
         If CurrentAnnotator IsNot Nothing Then
-            _R1 = CurrentAnnotator.RotateAngle
-            _R2 = CurrentAnnotator.Rect
+            _SelectedAngle = CurrentAnnotator.RotateAngle
+            _SelectedRect = CurrentAnnotator.Rect
 
-            _R3 = CurrentAnnotator.ID
+            _SelectedID = CurrentAnnotator.ID
         Else
-            _R1 = 0
-            _R2 = Nothing
+            _SelectedAngle = 0
+            _SelectedRect = Nothing
 
-            _R3 = ""
+            _SelectedID = ""
         End If
 
         If Not IsNothing(CurrentAnnotator) Then
@@ -318,11 +318,11 @@ Partial Public Class CanvasBase
                             CurrentAnnotator = gc
                             CurrentAnnotator.Selected = True
                             ResetAllHandlers(CurrentAnnotator)
-                            _R1 = CurrentAnnotator.RotateAngle
-                            _R2 = CurrentAnnotator.Rect
+                            _SelectedAngle = CurrentAnnotator.RotateAngle
+                            _SelectedRect = CurrentAnnotator.Rect
 
-                            _R3 = CurrentAnnotator.ID
-                            CurrentAnnotator.BaseLocation = _R2.Location
+                            _SelectedID = CurrentAnnotator.ID
+                            CurrentAnnotator.BaseLocation = _SelectedRect.Location
 
                             If SelectedList.Contains(gc) = False Then
 
@@ -586,7 +586,7 @@ Partial Public Class CanvasBase
         End Try
 
     End Sub
-    Private Sub gCanvas_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub Canvas_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         Try
             ' CInt rounds half to even. For example, e.X=301 at zoom 2 gives 150.5, which becomes
             ' 150. The _imageXY offset is not included.

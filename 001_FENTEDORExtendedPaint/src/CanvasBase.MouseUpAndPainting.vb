@@ -18,7 +18,7 @@ Partial Public Class CanvasBase
     ''' every other selected layer, records the batch for undo, then rebuilds the composite and the
     ''' handles.
     ''' </summary>
-    Private Sub gCanvas_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub Canvas_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         IsMouseDown = False
 
         ' Rotation history is written only when the layer being dragged is still the current one.
@@ -271,7 +271,7 @@ Partial Public Class CanvasBase
         SrcRect = New RectangleF(_imageXY.X, _imageXY.Y, CInt(Me.DisplayRectangle.Width / _zoomFactor), CInt(Me.DisplayRectangle.Height / _zoomFactor))
     End Sub
 
-    Private Sub gCanvas_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+    Private Sub Canvas_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
         e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
         If Not IsNothing(_annotatedImage) Then
@@ -546,7 +546,7 @@ Partial Public Class CanvasBase
         AssembleBitmap()
     End Sub
 
-    Private Sub gCanvas_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Canvas_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         CalculateCanvasRectangle()
         setScrollBars()
         Invalidate()

@@ -891,14 +891,14 @@ Public Class GetSvgDetails
                     If item.Trim <> "" Then
                         If item.Trim.Contains("|") Then
                             Dim Variable As String = item.Split("|")(0).Trim
-                            Dim Alchmem As String() = item.Split("|")(1).Trim.Split(","c)
+                            Dim Factors As String() = item.Split("|")(1).Trim.Split(","c)
                             ' Worked example: colour (200,100,50) with factors "1.5,0.5,1" gives
                             ' 300, 50 and 50. The 300 is capped to 255 below, so the placeholder
                             ' becomes "#FF3232". Factors are parsed with the current culture's
                             ' decimal separator.
-                            Dim R As Integer = CInt(_Color.R * Double.Parse(Alchmem(0).Trim))
-                            Dim G As Integer = CInt(_Color.G * Double.Parse(Alchmem(1).Trim))
-                            Dim B As Integer = CInt(_Color.B * Double.Parse(Alchmem(2).Trim))
+                            Dim R As Integer = CInt(_Color.R * Double.Parse(Factors(0).Trim))
+                            Dim G As Integer = CInt(_Color.G * Double.Parse(Factors(1).Trim))
+                            Dim B As Integer = CInt(_Color.B * Double.Parse(Factors(2).Trim))
                             ' Only the upper bound is capped. Factors must not be negative,
                             ' because FromArgb rejects values below 0.
                             If R > 255 Then R = 255
