@@ -19,7 +19,6 @@ Partial Public Class Annotater
             Return _BarcodeOpcity
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             ' Groups as (old = new) = False, so the flag is set only when the value differs. An
             ' equal value leaves _Redraw as it was, and this setter never clears it.
             If _BarcodeOpcity = Value = False Then _Redraw = True
@@ -28,7 +27,7 @@ Partial Public Class Annotater
             ' The sender passed is always Nothing.
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             ' Rebuilding is skipped while loading, even if _Redraw was set.
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
@@ -41,12 +40,11 @@ Partial Public Class Annotater
             Return _BarcodeBackOpacity
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _BarcodeBackOpacity = Value = False Then _Redraw = True
             _BarcodeBackOpacity = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
 
@@ -61,12 +59,11 @@ Partial Public Class Annotater
             Return _BarcodeBackColor
         End Get
         Set(ByVal Value As System.Drawing.Color)
-            Dim cA As Annotater = Nothing
             If _BarcodeBackColor = Value = False Then _Redraw = True
             _BarcodeBackColor = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -103,12 +100,11 @@ Partial Public Class Annotater
         Set(ByVal Value As Boolean)
             ' This setter raises the notice but never calls BuildImage, so a set _Redraw stays
             ' set.
-            Dim cA As Annotater = Nothing
             If _TransparentBackColor = Value = False Then _Redraw = True
             _TransparentBackColor = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
 
         End Set
@@ -119,12 +115,11 @@ Partial Public Class Annotater
             Return _GausianBlur
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _GausianBlur = Value = False Then _Redraw = True
             _GausianBlur = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
 
@@ -136,12 +131,11 @@ Partial Public Class Annotater
             Return _OilPainting
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _OilPainting = Value = False Then _Redraw = True
             _OilPainting = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
 
@@ -153,12 +147,11 @@ Partial Public Class Annotater
             Return _Static
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _Static = Value = False Then _Redraw = True
             _Static = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -169,12 +162,11 @@ Partial Public Class Annotater
             Return _Brightness
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _Brightness = Value = False Then _Redraw = True
             _Brightness = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -185,12 +177,11 @@ Partial Public Class Annotater
             Return _Hue
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _Hue = Value = False Then _Redraw = True
             _Hue = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -201,12 +192,11 @@ Partial Public Class Annotater
             Return _Saturation
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _Saturation = Value = False Then _Redraw = True
             _Saturation = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -217,12 +207,11 @@ Partial Public Class Annotater
             Return _Luminence
         End Get
         Set(ByVal Value As Integer)
-            Dim cA As Annotater = Nothing
             If _Luminence = Value = False Then _Redraw = True
             _Luminence = Value
             If Me.IsLoading OrElse mduCodes.MainCanvas.MakingChange Then
             Else
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, cA, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Me.IsLoading = False Then BuildImage(False)
         End Set
@@ -633,7 +622,7 @@ Partial Public Class Annotater
     ''' indexing either list must not mix them.
     ''' </summary>
     Public Function Corners() As List(Of PointF)
-        Dim lst As New List(Of PointF) With {.Capacity = 0}
+        Dim lst As New List(Of PointF)
         If _RotateAngle <> 0 Then
             With lst
 

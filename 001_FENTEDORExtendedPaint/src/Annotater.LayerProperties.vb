@@ -17,8 +17,8 @@ Imports System.Xml.Serialization
 Imports RtfPipe
 Imports DevExpress.XtraRichEdit
 Imports FENTEDOR.BaseTools.Utils
-Imports TheArtOfDevHtmlRenderer
-Imports TheArtOfDevHtmlRenderer.Adapters.Entities
+Imports TheArtOfDev.HtmlRenderer
+Imports TheArtOfDev.HtmlRenderer.Adapters.Entities
 Imports RectangleF = System.Drawing.RectangleF
 Imports ImageLayout = System.Windows.Forms.ImageLayout
 
@@ -36,12 +36,11 @@ Partial Public Class Annotater
             Return _BackgroundImagePath
         End Get
         Set(value As String)
-            Dim val As Object = Nothing
             _BackgroundImagePath = value
             ' Each setter in this region raises AnnotaterChanged only when not loading and the
             ' canvas is not already making a change, so bulk loads and nested edits record no undo
             ' entries.
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End Set
     End Property
 
@@ -60,7 +59,6 @@ Partial Public Class Annotater
             Return _Svg
         End Get
         Set(ByVal value As String)
-            Dim val As Object = Nothing
             ' Common setter pattern: a differing value sets _Redraw, the value is stored, the
             ' change is reported, and then the image is rebuilt. The event fires before
             ' BuildImage, so listeners see the new value while the old image is still built.
@@ -69,7 +67,7 @@ Partial Public Class Annotater
             End If
             ' value.ToString throws on Nothing, so this setter needs a string, even an empty one.
             _Svg = value.ToString
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -88,12 +86,11 @@ Partial Public Class Annotater
             Return _Stretch
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             If _Stretch <> value Then
                 _Redraw = True
             End If
             _Stretch = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             ' The rebuild runs whenever _Redraw is set, including when an earlier setter set it
             ' and this one changed nothing.
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
@@ -135,12 +132,11 @@ Partial Public Class Annotater
             Return _BackgroundFlip
         End Get
         Set(ByVal value As Enums.BackgroundFlip)
-            Dim val As Object = Nothing
             If _BackgroundFlip <> value Then
                 _Redraw = True
             End If
             _BackgroundFlip = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -150,14 +146,13 @@ Partial Public Class Annotater
             Return _PointType
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             ' A change flags _Redraw but does not rebuild here. The next setter that rebuilds will
             ' pick it up.
             If _PointType <> value Then
                 _Redraw = True
             End If
             _PointType = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End Set
     End Property
 
@@ -167,12 +162,11 @@ Partial Public Class Annotater
             Return _BackColor
         End Get
         Set(ByVal value As Color)
-            Dim val As Object = Nothing
             If _BackColor <> value Then
                 _Redraw = True
             End If
             _BackColor = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -182,14 +176,13 @@ Partial Public Class Annotater
             Return _gPath
         End Get
         Set(ByVal value As GraphicsPath)
-            Dim val As Object = Nothing
             ' Compared by reference. A different path object with the same points still counts as
             ' a change. Like PointType, this setter does not rebuild.
             If _gPath IsNot value Then
                 _Redraw = True
             End If
             _gPath = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End Set
     End Property
 
@@ -199,12 +192,11 @@ Partial Public Class Annotater
             Return _Distance
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _Distance <> value Then
                 _Redraw = True
             End If
             _Distance = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -215,13 +207,12 @@ Partial Public Class Annotater
             Return _PolyLine
         End Get
         Set(ByVal value As List(Of PointF))
-            Dim val As Object = Nothing
             ' Compared by reference, so editing the same list in place does not set _Redraw.
             If _PolyLine IsNot value Then
                 _Redraw = True
             End If
             _PolyLine = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -288,12 +279,11 @@ Partial Public Class Annotater
             Return _StartCap
         End Get
         Set(ByVal value As LineCap)
-            Dim val As Object = Nothing
             If _StartCap <> value Then
                 _Redraw = True
             End If
             _StartCap = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -302,14 +292,13 @@ Partial Public Class Annotater
             Return _EndCap
         End Get
         Set(ByVal value As LineCap)
-            Dim val As Object = Nothing
             If _EndCap <> value Then
                 _Redraw = True
             End If
             _EndCap = value
             ' And evaluates both sides, so mduCodes.MainCanvas is read even while loading and must
             ' already exist then. The same holds for RatingMode, BlurAmount and ShadowOpacity.
-            If Not IsLoading And Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading And Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -431,9 +420,8 @@ Partial Public Class Annotater
             Return _skipBuild
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             _skipBuild = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End Set
     End Property
 
@@ -497,9 +485,8 @@ Partial Public Class Annotater
             Return _KeepRatio
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             _KeepRatio = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End Set
     End Property
 
@@ -509,7 +496,6 @@ Partial Public Class Annotater
             Return Rect.Width
         End Get
         Set(ByVal value As Single)
-            Dim val As Object = Nothing
             Dim hght As Single
             If Rect.Width <> value Then
                 _Redraw = True
@@ -523,7 +509,7 @@ Partial Public Class Annotater
             Else
                 Rect = New RectangleF(Rect.X, Rect.Y, value, Rect.Height)
             End If
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -534,7 +520,6 @@ Partial Public Class Annotater
             Return Rect.Height
         End Get
         Set(ByVal value As Single)
-            Dim val As Object = Nothing
             Dim _new As Single
             If Rect.Height <> value Then
                 _Redraw = True
@@ -548,7 +533,7 @@ Partial Public Class Annotater
             Else
                 Rect = New RectangleF(Rect.X, Rect.Y, Rect.Width, value)
             End If
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -559,11 +544,10 @@ Partial Public Class Annotater
             Return Rect.Location.X
         End Get
         Set(ByVal value As Single)
-            Dim val As Object = Nothing
             ' Moving does not set _Redraw itself. A rebuild happens here only if _Redraw is
             ' already pending. The same applies to Object_Y.
             Rect = New RectangleF(value, Rect.Y, Rect.Width, Rect.Height)
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -574,9 +558,8 @@ Partial Public Class Annotater
             Return Rect.Location.Y
         End Get
         Set(ByVal value As Single)
-            Dim val As Object = Nothing
             Rect = New RectangleF(Rect.X, value, Rect.Width, Rect.Height)
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -598,10 +581,9 @@ Partial Public Class Annotater
             Return _IsShadowEnabled
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             If _IsShadowEnabled <> value Then _Redraw = True
             _IsShadowEnabled = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -627,12 +609,11 @@ Partial Public Class Annotater
             Return _ShadowColor
         End Get
         Set(ByVal value As Color)
-            Dim val As Object = Nothing
             If _ShadowColor <> value Then
                 _Redraw = True
             End If
             _ShadowColor = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -682,12 +663,11 @@ Partial Public Class Annotater
             Return _ShadowOpacity
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _ShadowOpacity <> value Then
                 _Redraw = True
             End If
             _ShadowOpacity = value
-            If Not IsLoading And Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading And Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -697,12 +677,11 @@ Partial Public Class Annotater
             Return _ShadowX
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _ShadowX <> value Then
                 _Redraw = True
             End If
             _ShadowX = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -712,12 +691,11 @@ Partial Public Class Annotater
             Return _ShadowY
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _ShadowY <> value Then
                 _Redraw = True
             End If
             _ShadowY = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -727,12 +705,11 @@ Partial Public Class Annotater
             Return _ShadowScale
         End Get
         Set(ByVal value As Double)
-            Dim val As Object = Nothing
             If _ShadowScale <> value Then
                 _Redraw = True
             End If
             _ShadowScale = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -743,7 +720,6 @@ Partial Public Class Annotater
             Return _ColorOverlay
         End Get
         Set(ByVal value As Color)
-            Dim val As Object = Nothing
             If _ColorOverlay <> value Then
                 _Redraw = True
             End If
@@ -755,7 +731,7 @@ Partial Public Class Annotater
                 _IsOverlay = True
             End If
             _ColorOverlay = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -790,12 +766,11 @@ Partial Public Class Annotater
             Return _IsOverlay
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             If _IsOverlay <> value Then
                 _Redraw = True
             End If
             _IsOverlay = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -831,12 +806,11 @@ Partial Public Class Annotater
             Return _HorizontalSkew
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _HorizontalSkew <> value Then
                 _Redraw = True
             End If
             _HorizontalSkew = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -846,12 +820,11 @@ Partial Public Class Annotater
             Return _VerticalSkew
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             If _VerticalSkew <> value Then
                 _Redraw = True
             End If
             _VerticalSkew = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -861,10 +834,9 @@ Partial Public Class Annotater
             Return _Loked
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             ' Locking does not set _Redraw. It only rebuilds if a rebuild is already pending.
             _Loked = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -874,9 +846,8 @@ Partial Public Class Annotater
             Return _ClipByCover
         End Get
         Set(ByVal value As Boolean)
-            Dim val As Object = Nothing
             _ClipByCover = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             ' The mask is refreshed on every assignment, even while loading, whereas MaskLayer and
             ' MaskStyle skip the refresh during loading.
             RefreshMask()
@@ -915,7 +886,6 @@ Partial Public Class Annotater
             Return _MaskLayer
         End Get
         Set(ByVal value As String)
-            Dim val As Object = Nothing
             If _MaskLayer <> value Then
                 _Redraw = True
             End If
@@ -923,7 +893,7 @@ Partial Public Class Annotater
             ' The mask is refreshed before the change is reported and before the rebuild, so both
             ' follow the new layer.
             If Not _IsLoading Then RefreshMask()
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -933,14 +903,13 @@ Partial Public Class Annotater
             Return _MaskStyle
         End Get
         Set(ByVal value As CombineMode)
-            Dim val As Object = Nothing
             If _MaskStyle <> value Then
                 _Redraw = True
             End If
             _MaskStyle = value
             ' Same order as MaskLayer: refresh the mask first, then report, then rebuild.
             If Not _IsLoading Then RefreshMask()
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -949,12 +918,11 @@ Partial Public Class Annotater
             Return _BarcodeType
         End Get
         Set(ByVal value As Enums.BarcodeTypes)
-            Dim val As Object = Nothing
             If _BarcodeType <> value Then
                 _Redraw = True
             End If
             _BarcodeType = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
 
@@ -965,13 +933,12 @@ Partial Public Class Annotater
             Return _Module
         End Get
         Set(ByVal value As Integer)
-            Dim val As Object = Nothing
             ' Any change to the module, barcode type or barcode text flags a rebuild of the image.
             If _Module <> value Then
                 _Redraw = True
             End If
             _Module = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
@@ -981,12 +948,11 @@ Partial Public Class Annotater
             Return _Barcode
         End Get
         Set(ByVal value As String)
-            Dim val As Object = Nothing
             If _Barcode <> value Then
                 _Redraw = True
             End If
             _Barcode = value
-            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, val, Nothing)
+            If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property

@@ -75,13 +75,12 @@ Partial Public Class Annotater
             Return _AnnotaterType
         End Get
         Set(value As Enums.ObjectModes)
-            Dim item As Object = Nothing
             _AnnotaterType = value
             ' The change is reported for undo history only outside loading and outside a
             ' canvas-wide change, so batch or replayed edits are not recorded twice. A type change
             ' never triggers a redraw here.
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
         End Set
     End Property
@@ -92,13 +91,12 @@ Partial Public Class Annotater
             Return _Radius
         End Get
         Set(value As Integer)
-            Dim item As Object = Nothing
             If Not _Radius = value Then _Redraw = True
             _Radius = value
             ' Same reporting rule as every setter below. The event is raised even when the value
             ' did not change.
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -126,11 +124,10 @@ Partial Public Class Annotater
             ElseIf value < 0 Then
                 value = 360 - (0 - value) Mod 360
             End If
-            Dim item As Object = Nothing
             If Not _RotateAngle = value Then _Redraw = True
             _RotateAngle = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -161,11 +158,10 @@ Partial Public Class Annotater
             Return _Title
         End Get
         Set(value As String)
-            Dim item As Object = Nothing
             ' An empty title is ignored, but the change event is still raised.
             If value <> "" Then _Title = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
         End Set
     End Property
@@ -195,11 +191,10 @@ Partial Public Class Annotater
             Return _BorderColor
         End Get
         Set(value As Color)
-            Dim item As Object = Nothing
             If _BorderColor <> value Then _Redraw = True
             _BorderColor = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -229,11 +224,10 @@ Partial Public Class Annotater
             Return _BorderType
         End Get
         Set(value As Enums.eBorderType)
-            Dim item As Object = Nothing
             If Not _BorderType = value Then _Redraw = True
             _BorderType = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -247,7 +241,6 @@ Partial Public Class Annotater
         Set(value As Integer)
             ' Negative widths are clamped to 0.
             If value < 0 Then value = 0
-            Dim item As Object = Nothing
             If Not _BorderWidth = value Then _Redraw = True
             _BorderWidth = value
             ' The border type is derived from the width: any positive width means a rectangle
@@ -259,7 +252,7 @@ Partial Public Class Annotater
                 _BorderType = Enums.eBorderType.None
             End If
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -271,11 +264,10 @@ Partial Public Class Annotater
             Return _BorderLine
         End Get
         Set(value As DashStyle)
-            Dim item As Object = Nothing
             If Not _BorderLine = value Then _Redraw = True
             _BorderLine = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -287,11 +279,10 @@ Partial Public Class Annotater
             Return _BorderOpacity
         End Get
         Set(value As Integer)
-            Dim item As Object = Nothing
             If Not _BorderOpacity = value Then _Redraw = True
             _BorderOpacity = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -304,13 +295,12 @@ Partial Public Class Annotater
             Return _font
         End Get
         Set(value As Font)
-            Dim item As Object = Nothing
             ' Fonts are compared by reference, so assigning a new but identical Font still counts
             ' as a change.
             If _font IsNot value Then _Redraw = True
             _font = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             ' The text is resized before the rebuild so the new image uses the new rectangle. This
             ' also happens while loading.
@@ -340,11 +330,10 @@ Partial Public Class Annotater
             Return _TextColor
         End Get
         Set(value As Color)
-            Dim item As Object = Nothing
             If _TextColor <> value Then _Redraw = True
             _TextColor = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -373,11 +362,10 @@ Partial Public Class Annotater
             Return _TextOutlineColor
         End Get
         Set(value As Color)
-            Dim item As Object = Nothing
             If _TextOutlineColor <> value Then _Redraw = True
             _TextOutlineColor = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -405,11 +393,10 @@ Partial Public Class Annotater
             Return _TextType
         End Get
         Set(value As Enums.eTextType)
-            Dim item As Object = Nothing
             If Not _TextType = value Then _Redraw = True
             _TextType = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -435,20 +422,18 @@ Partial Public Class Annotater
             Return sf.Alignment
         End Get
         Set(value As StringAlignment)
-            Dim item As Object = Nothing
             ' This stores the alignment as given, without the right-to-left mirroring that
             ' SetTextAlignment applies.
             If Not sf.Alignment = value Then _Redraw = True
             sf.Alignment = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
     End Property
 
     Public Sub SetTextAlignment(ByVal alg As StringAlignment)
-        Dim item As Object = Nothing
         ' When the text runs right to left, Near and Far are swapped so the caller's visual
         ' alignment is kept. Alignment() swaps them back when reading. Center is unaffected.
         If IsRTL() Then
@@ -461,7 +446,7 @@ Partial Public Class Annotater
         If Not sf.Alignment = alg Then _Redraw = True
         sf.Alignment = alg
         If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-            RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+            RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
         End If
         ' Unlike the setters, this rebuilds even while loading and even when the alignment is
         ' unchanged.
@@ -473,13 +458,12 @@ Partial Public Class Annotater
             Return IsRTL()
         End Get
         Set(value As Boolean)
-            Dim item As Object = Nothing
             If Not IsRTL() = value Then _Redraw = True
             ' SetTextRTL replaces all FormatFlags on the StringFormat, not just the direction
             ' flag.
             SetTextRTL(value, True)
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -491,7 +475,6 @@ Partial Public Class Annotater
             Return _Text
         End Get
         Set(value As String)
-            Dim item As Object = Nothing
             If _Text <> value Then _Redraw = True
             ' Unchanged text is still processed when the rectangle has zero width, so AutoSize
             ' gets a chance to size an empty rectangle.
@@ -502,7 +485,7 @@ Partial Public Class Annotater
                 ' leaves the old title, because Title ignores empty strings.
                 Title = _Text.Replace(vbCrLf, " ")
                 If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                    RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                    RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
                 End If
                 If _Redraw AndAlso Not IsLoading Then BuildImage(False)
             End If
@@ -514,7 +497,6 @@ Partial Public Class Annotater
             Return _RtfText
         End Get
         Set(value As String)
-            Dim item As Object = Nothing
             If _RtfText <> value Then _Redraw = True
             ' Unchanged rich text is still processed when the rectangle has zero width, so it can
             ' be sized.
@@ -522,7 +504,7 @@ Partial Public Class Annotater
                 _RtfText = value
                 AutoSize(0)
                 If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                    RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                    RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
                 End If
                 If _Redraw AndAlso Not IsLoading Then BuildImage(False)
             End If
@@ -610,11 +592,10 @@ Partial Public Class Annotater
             Return _TextMargin
         End Get
         Set(value As Padding)
-            Dim item As Object = Nothing
             If _TextMargin <> value Then _Redraw = True
             _TextMargin = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -632,11 +613,10 @@ Partial Public Class Annotater
             ElseIf value > 100 Then
                 value = 100
             End If
-            Dim item As Object = Nothing
             If Not _TextOpacity = value Then _Redraw = True
             _TextOpacity = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -648,11 +628,10 @@ Partial Public Class Annotater
             Return _TextOutline
         End Get
         Set(value As Single)
-            Dim item As Object = Nothing
             If Not _TextOutline = value Then _Redraw = True
             _TextOutline = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -669,11 +648,10 @@ Partial Public Class Annotater
             ElseIf value > 100 Then
                 value = 100
             End If
-            Dim item As Object = Nothing
             If Not _TextOutlineOpacity = value Then _Redraw = True
             _TextOutlineOpacity = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -685,11 +663,10 @@ Partial Public Class Annotater
             Return _TextOutlineLineJoin
         End Get
         Set(value As LineJoin)
-            Dim item As Object = Nothing
             If Not _TextOutlineLineJoin = value Then _Redraw = True
             _TextOutlineLineJoin = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -732,13 +709,12 @@ Partial Public Class Annotater
             Return _BackColor
         End Get
         Set(value As Color)
-            Dim item As Object = Nothing
             ' Only RGB is compared, so a change that affects alpha alone does not mark a redraw by
             ' itself.
             If Not SameColors(_BackColor, value) Then _Redraw = True
             _BackColor = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -772,11 +748,10 @@ Partial Public Class Annotater
             ElseIf value > 100 Then
                 value = 100
             End If
-            Dim item As Object = Nothing
             If Not _backOpacity = value Then _Redraw = True
             _backOpacity = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -796,12 +771,11 @@ Partial Public Class Annotater
             Return _BaseImage
         End Get
         Set(value As Byte())
-            Dim item As Object = Nothing
             ' Storing the base image bytes reports the change but never redraws. The displayed
             ' picture comes from BackgroundImage.
             _BaseImage = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
         End Set
     End Property
@@ -811,11 +785,10 @@ Partial Public Class Annotater
             Return _GrayScale
         End Get
         Set(value As Boolean)
-            Dim item As Object = Nothing
             If Not _GrayScale = value Then _Redraw = True
             _GrayScale = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -826,11 +799,10 @@ Partial Public Class Annotater
             Return _ImageOpacity
         End Get
         Set(value As Single)
-            Dim item As Object = Nothing
             If Not _ImageOpacity = value Then _Redraw = True
             _ImageOpacity = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set
@@ -843,13 +815,12 @@ Partial Public Class Annotater
             Return _backgroundImage
         End Get
         Set(value As Bitmap)
-            Dim item As Object = Nothing
             ' Bitmaps are compared by reference, so a different instance with the same pixels
             ' still triggers a redraw.
             If _backgroundImage IsNot value Then _Redraw = True
             _backgroundImage = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then
-                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, item, Nothing)
+                RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             End If
             If _Redraw AndAlso Not IsLoading Then BuildImage(False)
         End Set

@@ -139,8 +139,8 @@ Partial Public Class Annotater
     End Sub
 
     Private Function AdjustPath(gPath As GraphicsPath) As RectangleF
-        Dim lx As New List(Of Single) With {.Capacity = 0}
-        Dim ly As New List(Of Single) With {.Capacity = 0}
+        Dim lx As New List(Of Single)
+        Dim ly As New List(Of Single)
         For Each E As PointF In gPath.PathData.Points
             lx.Add(E.X)
             ly.Add(E.Y)
@@ -151,7 +151,7 @@ Partial Public Class Annotater
     End Function
 
     Public Function GetWidth()
-        Dim lx As New List(Of Single) With {.Capacity = 0}
+        Dim lx As New List(Of Single)
         For I = 0 To PolyLine.Count - 1
             lx.Add(PolyLine(I).X)
         Next
@@ -160,7 +160,7 @@ Partial Public Class Annotater
     End Function
 
     Public Function GetHeight()
-        Dim ly As New List(Of Single) With {.Capacity = 0}
+        Dim ly As New List(Of Single)
         For I = 0 To PolyLine.Count - 1
             ly.Add(PolyLine(I).Y)
         Next

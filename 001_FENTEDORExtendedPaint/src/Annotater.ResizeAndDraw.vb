@@ -606,8 +606,8 @@ End Function
     Public Function NewTrim(original As Bitmap) As Image
 
         ' Every non-transparent pixel is recorded, so memory grows with the amount of content.
-        Dim xList As New List(Of Integer) With {.Capacity = 0}
-        Dim yList As New List(Of Integer) With {.Capacity = 0}
+        Dim xList As New List(Of Integer)
+        Dim yList As New List(Of Integer)
 
         For x As Integer = 0 To original.Width - 1
             For y As Integer = 0 To original.Height - 1

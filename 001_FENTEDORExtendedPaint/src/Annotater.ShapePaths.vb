@@ -15,7 +15,7 @@ Partial Public Class Annotater
                 ' even at 100, which gives 255. Example: 50 gives 127.5, which CInt rounds to
                 ' even, giving 128. Values outside 0 to 100 give an alpha outside 0 to 255, and
                 ' FromArgb throws.
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 ' Inset keeps the stroke on the inner side of the outline, whose corners lie on
@@ -27,7 +27,7 @@ Partial Public Class Annotater
             ' constructor throws.
             Using _bitmap As New Bitmap(CInt(ObjectWidth), CInt(ObjectHeight))
                 Dim c As Single = ObjectHeight / 2
-                Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                Dim _listOfPoints As New List(Of PointF)
                 Using _gfx = Graphics.FromImage(_bitmap)
                     _gfx.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
                     _gfx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
@@ -72,7 +72,7 @@ Partial Public Class Annotater
                             ' Unlike the border, the fill keeps ShapeFillColor's own alpha at 100
                             ' and replaces it only for other values.
                             If BackOpacity <> 100 Then
-                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                             Else
                                 _fillColor = ShapeFillColor
                             End If
@@ -98,7 +98,7 @@ Partial Public Class Annotater
     Private Sub DrawStar()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 ' Outset here, unlike the other shapes, so the stroke lies outside the star
@@ -121,7 +121,7 @@ Partial Public Class Annotater
                     ' rounds to even, giving 38.
                     Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
                     Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
-                    Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                    Dim _listOfPoints As New List(Of PointF)
                     ' Eleven steps give 22 candidate points. Step 10 passes 360°, and its points
                     ' repeat those of step 0 only when Ceiling rounds both to the same integers,
                     ' because Contains compares the coordinates exactly.
@@ -146,7 +146,7 @@ Partial Public Class Annotater
                     If ShapeFillColor <> Color.Transparent Then
                         Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                         Else
                             _fillColor = ShapeFillColor
                         End If
@@ -168,7 +168,7 @@ Partial Public Class Annotater
     Private Sub DrawStar_1()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -185,7 +185,7 @@ Partial Public Class Annotater
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
                     Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
                     Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
-                    Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                    Dim _listOfPoints As New List(Of PointF)
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
                             ' With PI / 4 the step is 45°. Tips fall at 0, 90, 180 and 270°
@@ -206,7 +206,7 @@ Partial Public Class Annotater
                     If ShapeFillColor <> Color.Transparent Then
                         Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                         Else
                             _fillColor = ShapeFillColor
                         End If
@@ -226,7 +226,7 @@ Partial Public Class Annotater
     Private Sub DrawStar_2()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -243,7 +243,7 @@ Partial Public Class Annotater
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
                     Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
                     Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
-                    Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                    Dim _listOfPoints As New List(Of PointF)
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
                             ' With PI / 6 the step is 30° and the largest angle used is 330°, so
@@ -263,7 +263,7 @@ Partial Public Class Annotater
                     If ShapeFillColor <> Color.Transparent Then
                         Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                         Else
                             _fillColor = ShapeFillColor
                         End If
@@ -283,7 +283,7 @@ Partial Public Class Annotater
     Private Sub DrawStar_3()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -300,7 +300,7 @@ Partial Public Class Annotater
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
                     Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
                     Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
-                    Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                    Dim _listOfPoints As New List(Of PointF)
                     For i As Integer = 0 To 10
                         If i Mod 2 = 1 Then
                             ' Unlike DrawStar, both radii here use the same angle i·36° on odd
@@ -322,7 +322,7 @@ Partial Public Class Annotater
                     If ShapeFillColor <> Color.Transparent Then
                         Dim _fillColor As Color
                         If BackOpacity <> 100 Then
-                            _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                            _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                         Else
                             _fillColor = ShapeFillColor
                         End If
@@ -344,7 +344,7 @@ Partial Public Class Annotater
     Private Sub DrawStar_4()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -361,7 +361,7 @@ Partial Public Class Annotater
                     Dim _cy As Integer = CInt(ObjectHeight / 2)
                     Dim _outerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 2)
                     Dim _innerRadius As Integer = CInt(System.Math.Min(ObjectWidth, ObjectHeight) / 4)
-                    Dim xpoint As New List(Of PointF) With {.Capacity = 0}
+                    Dim xpoint As New List(Of PointF)
                     ' Example for a 100 × 100 box: (0,38), (38,38), (50,0), (62,38), (100,38),
                     ' (68,61), (79,100), (50,76), (21,100), (32,61), walked in that order around
                     ' the outline.
@@ -402,7 +402,7 @@ Partial Public Class Annotater
                         If ShapeFillColor <> Color.Transparent Then
                             Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                             Else
                                 _fillColor = ShapeFillColor
                             End If
@@ -426,7 +426,7 @@ Partial Public Class Annotater
     Public Sub DrawArrow(_mode As Integer)
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -440,7 +440,7 @@ Partial Public Class Annotater
                     _gfx.CompositingMode = Drawing2D.CompositingMode.SourceOver
                     _gfx.PixelOffsetMode = Drawing2D.PixelOffsetMode.Default
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-                    Dim _points As New List(Of PointF) With {.Capacity = 0}
+                    Dim _points As New List(Of PointF)
                     ' Points on the bitmap edges are pulled in by half of BorderWidth, for example
                     ' 2 px when it is 4.
                     Dim _borderAdjust As Single = BorderWidth / 2
@@ -473,7 +473,7 @@ Partial Public Class Annotater
                         If ShapeFillColor <> Color.Transparent Then
                             Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                             Else
                                 _fillColor = ShapeFillColor
                             End If
@@ -499,7 +499,7 @@ Partial Public Class Annotater
     Public Sub DrawPentagon()
         Using _BorderPen As New Pen(_BorderColor)
             With _BorderPen
-                .Color = Color.FromArgb(CInt(CDbl(_BorderOpacity / 100) * 255), _BorderColor)
+                .Color = Color.FromArgb(CInt(_BorderOpacity / 100 * 255), _BorderColor)
                 .Width = _BorderWidth
                 .DashStyle = BorderLine
                 .Alignment = Drawing2D.PenAlignment.Inset
@@ -511,7 +511,7 @@ Partial Public Class Annotater
                     _gfx.CompositingMode = Drawing2D.CompositingMode.SourceOver
                     _gfx.PixelOffsetMode = Drawing2D.PixelOffsetMode.Default
                     _gfx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-                    Dim _listOfPoints As New List(Of PointF) With {.Capacity = 0}
+                    Dim _listOfPoints As New List(Of PointF)
 
                     _listOfPoints.Add(New PointF(0, ObjectHeight * 0.39))
                     _listOfPoints.Add(New PointF(ObjectWidth * 0.5, 0))
@@ -525,7 +525,7 @@ Partial Public Class Annotater
                         If ShapeFillColor <> Color.Transparent Then
                             Dim _fillColor As Color
                             If BackOpacity <> 100 Then
-                                _fillColor = Color.FromArgb(CInt(CDbl(BackOpacity / 100) * 255), ShapeFillColor)
+                                _fillColor = Color.FromArgb(CInt(BackOpacity / 100 * 255), ShapeFillColor)
                             Else
                                 _fillColor = ShapeFillColor
                             End If

@@ -112,7 +112,7 @@ Partial Public Class Annotater
     ''' <summary>
     ''' Starts with no points and no reserved capacity.
     ''' </summary>
-    Private _PolyLine As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
+    Private _PolyLine As List(Of PointF) = New List(Of PointF)
     Private _PolyLineList As String = ""
 
     Private _StartCap As LineCap = LineCap.NoAnchor

@@ -20,21 +20,21 @@ Partial Public Class CanvasBase
     Private _SelectedAngle As Integer = 0
     Private _SelectedRect As New RectangleF
     Private _SelectedID As String = ""
-    Private _TPoints As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
-    Private _tp As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
+    Private _TPoints As List(Of PointF) = New List(Of PointF)
+    Private _tp As List(Of PointF) = New List(Of PointF)
     Shadows _IsInitialized As Boolean = False
     Private _IsDocSaved As Boolean = True
-    Private _HistoryList As List(Of String) = New List(Of String) With {.Capacity = 0}
-    Private _DeletedList As List(Of String) = New List(Of String) With {.Capacity = 0}
+    Private _HistoryList As List(Of String) = New List(Of String)
+    Private _DeletedList As List(Of String) = New List(Of String)
     Private _MakingChange As Boolean = False
     Private _SkipHistory As Boolean = False
-    Private _SelectedList As List(Of Annotater) = New List(Of Annotater) With {.Capacity = 0}
+    Private _SelectedList As List(Of Annotater) = New List(Of Annotater)
     Private _IsAlignBySlection As Boolean = False
     Private _AllowDelete As Boolean = True
     Private _AllowOrder As Boolean = True
     Private _AllowAddElements As Boolean = True
     Private _AllowClearSelection As Boolean = True
-    Private _gAnnotates As List(Of Annotater) = New List(Of Annotater) With {.Capacity = 0}
+    Private _gAnnotates As List(Of Annotater) = New List(Of Annotater)
     Private _ProjectUnit As String = "px"
     Private _Zoom As Single = 100
     Private _ProjectDimensions As New Dimensions
@@ -48,7 +48,7 @@ Partial Public Class CanvasBase
     Private _CustomColor As Boolean = False
     Private _zoomFactor As Double = 1.0
     Private _Selectable As Boolean = True
-    Private _Points As List(Of PointF) = New List(Of PointF) With {.Capacity = 0}
+    Private _Points As List(Of PointF) = New List(Of PointF)
     Private _gPath As GraphicsPath = New GraphicsPath
     Friend IsMouseDown As Boolean = False
     Dim SkipBuffer As Boolean = False
@@ -63,9 +63,9 @@ Partial Public Class CanvasBase
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint, True)
         Me.DoubleBuffered = True
         Me.SetStyle(ControlStyles.OptimizedDoubleBuffer, True)
-        gAnnotates = New List(Of Annotater) With {.Capacity = 0}
+        gAnnotates = New List(Of Annotater)
 
-        _SelectedList = New List(Of Annotater) With {.Capacity = 0}
+        _SelectedList = New List(Of Annotater)
     End Sub
     'Annotater drawing mouse events. 
     Private Sub Canvas_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown
@@ -112,7 +112,7 @@ Partial Public Class CanvasBase
     End Sub
 
     Public Function IsColorExist(_List As ColorsList, _Color As String) As Object
-        Dim colorList As List(Of Color) = New List(Of Color) With {.Capacity = 0}
+        Dim colorList As List(Of Color) = New List(Of Color)
         Dim searchColor As Color
         For i As Integer = 0 To _List.Count - 1
             ' Entries whose From value cannot be converted are skipped silently. Duplicates are
@@ -349,7 +349,7 @@ Partial Public Class CanvasBase
             ' scaled to match. For example, a 512x256 bitmap gives h = 75.
             Dim h As Double = bmp.Height * 150 / bmp.Width
             Dim pt As PointF = New PointF(CSng(Math.Min(SrcRect.Width, CSng(_Image.Width)) * ZoomFactor / 2), CSng(Math.Min(SrcRect.Height, CSng(_Image.Height)) * ZoomFactor / 2))
-            If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater) With {.Capacity = 0}
+            If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater)
             If Not IsNothing(_Image) Then
                 MakingChange = True
                 If Not IsNothing(CurrentAnnotator) Then CurrentAnnotator.Selected = False
@@ -397,7 +397,7 @@ Partial Public Class CanvasBase
     End Sub
 
     Public Sub AddAnnotation(Text As String, pt As PointF)
-        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater) With {.Capacity = 0}
+        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater)
         If Not IsNothing(_Image) Then
             If Not IsNothing(CurrentAnnotator) Then CurrentAnnotator.Selected = False
             ' The constructor needs image coordinates: divide the screen point by the zoom, then
@@ -426,7 +426,7 @@ Partial Public Class CanvasBase
     End Sub
 
     Public Sub AddAnnotation(Text As String, pt As PointF, Rtf As String)
-        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater) With {.Capacity = 0}
+        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater)
         If Not IsNothing(_Image) Then
             If Not IsNothing(CurrentAnnotator) Then CurrentAnnotator.Selected = False
             CurrentAnnotator = New Annotater(Text, New PointF(CSng(pt.X / ZoomFactor + _imageXY.X), CSng(pt.Y / ZoomFactor + _imageXY.Y)))
@@ -483,7 +483,7 @@ Partial Public Class CanvasBase
     End Sub
 
     Public Sub AddAnnotation(_mImg As Image, pt As PointF, sz As SizeF, _title As String)
-        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater) With {.Capacity = 0}
+        If IsNothing(SelectedList) Then SelectedList = New List(Of Annotater)
         If Not IsNothing(_Image) Then
             If Not IsNothing(CurrentAnnotator) Then CurrentAnnotator.Selected = False
             CurrentAnnotator = New Annotater(_mImg, New PointF(CSng(pt.X / ZoomFactor + _imageXY.X), CSng(pt.Y / ZoomFactor + _imageXY.Y)), sz)

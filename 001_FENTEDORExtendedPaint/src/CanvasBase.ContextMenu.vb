@@ -62,10 +62,7 @@ Partial Public Class CanvasBase
 						AddToSelection(CurrentAnnotator)
 					End If
 				Else
-					SelectedList = New  _
-								  List(Of Annotater) With {
-					 .Capacity = 0
-					}
+					SelectedList = New List(Of Annotater)
 					AddToSelection(CurrentAnnotator)
 				End If
 			End If
@@ -78,7 +75,7 @@ Partial Public Class CanvasBase
 			' Add Selecter
 			For _i = 0 To gAnnotates.Count - 1
 
-				If gAnnotates(_i).AnnotaterType <> 0 Then
+				If gAnnotates(_i).AnnotaterType <> Enums.ObjectModes.Text Then
 
 
 					Dim _item = New ToolStripMenuItem With {

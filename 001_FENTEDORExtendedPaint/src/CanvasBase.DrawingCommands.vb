@@ -16,8 +16,8 @@ Partial Public Class CanvasBase
     ''' </summary>
     Public Sub ConfirmDrawing()
         If CanvasDrawMode = DrawModes.Polyline Then
-            Dim xPts As New List(Of Integer) With {.Capacity = 0}
-            Dim yPts As New List(Of Integer) With {.Capacity = 0}
+            Dim xPts As New List(Of Integer)
+            Dim yPts As New List(Of Integer)
             ' Single coordinates are converted to Integer here, so they are rounded before the
             ' bounds are taken.
             For i = 0 To Points.Count - 1
@@ -30,7 +30,7 @@ Partial Public Class CanvasBase
             ' 110, local x from 5 to 105 and Object_X = 15.
             Dim Cx As Integer = xPts.Max() - xPts.Min() + 10
             Dim Cy As Integer = yPts.Max() - yPts.Min() + 10
-            Dim nPoints As New List(Of PointF) With {.Capacity = 0}
+            Dim nPoints As New List(Of PointF)
             For np = 0 To Points.Count - 1
                 nPoints.Add(New PointF(Points(np).X - sx + 5, Points(np).Y - sy + 5))
             Next
@@ -76,7 +76,7 @@ Partial Public Class CanvasBase
             Dim cY As Integer = aBounds.Y
             Dim cW As Integer = aBounds.Width
             Dim cH As Integer = aBounds.Height
-            Dim nPoints As New List(Of PointF) With {.Capacity = 0}
+            Dim nPoints As New List(Of PointF)
             For np = 0 To Points.Count - 1
                 nPoints.Add(New PointF(Points(np).X - cX, Points(np).Y - cY))
             Next
@@ -187,8 +187,8 @@ Partial Public Class CanvasBase
     ''' height).
     ''' </summary>
     Private Function AdjustCurve(ByRef _pts As List(Of PointF)) As RectangleF
-        Dim _xPts As List(Of Single) = New List(Of Single) With {.Capacity = 0}
-        Dim _yPts As List(Of Single) = New List(Of Single) With {.Capacity = 0}
+        Dim _xPts As List(Of Single) = New List(Of Single)
+        Dim _yPts As List(Of Single) = New List(Of Single)
         For Each pPt As PointF In _pts
             _xPts.Add(pPt.X)
             _yPts.Add(pPt.Y)
@@ -205,8 +205,8 @@ Partial Public Class CanvasBase
     ''' them in each dimension.
     ''' </summary>
     Private Function AdjustPath(ByRef gPath As Drawing2D.GraphicsPath) As RectangleF
-        Dim _xPts As List(Of Single) = New List(Of Single) With {.Capacity = 0}
-        Dim _yPts As List(Of Single) = New List(Of Single) With {.Capacity = 0}
+        Dim _xPts As List(Of Single) = New List(Of Single)
+        Dim _yPts As List(Of Single) = New List(Of Single)
         Dim orig = gPath.PathData.Points
         For Each pPt As PointF In orig
             _xPts.Add(pPt.X)
@@ -238,8 +238,8 @@ Partial Public Class CanvasBase
             ElseIf CanvasDrawMode = DrawModes.None Then
                 ' With no draw mode set, the collected points and the path are discarded instead
                 ' of confirmed.
-                _TPoints = New List(Of PointF) With {.Capacity = 0}
-                _Points = New List(Of PointF) With {.Capacity = 0}
+                _TPoints = New List(Of PointF)
+                _Points = New List(Of PointF)
                 gPath = New Drawing2D.GraphicsPath
             ElseIf CanvasDrawMode = DrawModes.Polyline Then
                 _TPoints.Add(_TPoints.First())
@@ -280,7 +280,7 @@ Partial Public Class CanvasBase
         If Not IsInitialized Then Exit Sub
         ' Lets a caller suppress the rebuild while it changes several layers at once.
         If SkipBuffer Then Exit Sub
-        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater) With {.Capacity = 0}
+        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater)
         If Not IsNothing(_Image) Then
             If _Pre IsNot Nothing Then
                 _Pre.Dispose()

@@ -20,7 +20,7 @@ Partial Public Class CanvasBase
     ''' </summary>
     Public Sub AddAnnotation(_mImg As Image, pt As PointF, sz As SizeF)
         If IsNothing(SelectedList) Then
-            SelectedList = New List(Of Annotater) With {.Capacity = 0}
+            SelectedList = New List(Of Annotater)
         End If
 
 
@@ -262,7 +262,7 @@ Partial Public Class CanvasBase
     ''' snapshots instead of the live layers.
     ''' </summary>
     Public Function GetLayers() As List(Of Annotater)
-        Dim _layers As New List(Of Annotater) With {.Capacity = 0}
+        Dim _layers As New List(Of Annotater)
         For i = 0 To gAnnotates.Count - 1
             _layers.Add(gAnnotates(i).CopyOldID)
         Next
@@ -278,7 +278,7 @@ Partial Public Class CanvasBase
             Dim _oldAnnotates As List(Of Annotater) = GetLayers()
             AddHistory(ActionTypes.JoinLayers, LayerProperties.None, _oldAnnotates)
             MakingChange = True
-            Dim _newOffset As New List(Of PointF) With {.Capacity = 0}
+            Dim _newOffset As New List(Of PointF)
             Dim _newLayerData As Bitmap = New Bitmap(Me.Image.Width, Me.Image.Height)
             Using g As Graphics = Graphics.FromImage(_newLayerData)
                 g.CompositingQuality = CompositingQuality.HighQuality
@@ -597,7 +597,7 @@ Partial Public Class CanvasBase
                 End If
                 MakingChange = True
                 CurrentAnnotator.Object_X += _modifier
-                Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
+                Dim _tmpUpdate As New List(Of String)
                 _tmpUpdate.Add(CurrentAnnotator.ID)
                 ' _tmpUpdate holds IDs already moved, so each layer moves once even if
                 ' SelectedList repeats it or lists the current layer. The same pattern is used for
@@ -624,7 +624,7 @@ Partial Public Class CanvasBase
                 End If
                 MakingChange = True
                 CurrentAnnotator.Object_X -= _modifier
-                Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
+                Dim _tmpUpdate As New List(Of String)
                 _tmpUpdate.Add(CurrentAnnotator.ID)
                 For i = 0 To Me.SelectedList.Count - 1
                     If CurrentAnnotator IsNot SelectedList(i) AndAlso (Not _tmpUpdate.Contains(SelectedList(i).ID)) Then
@@ -648,7 +648,7 @@ Partial Public Class CanvasBase
                 End If
                 MakingChange = True
                 CurrentAnnotator.Object_Y -= _modifier
-                Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
+                Dim _tmpUpdate As New List(Of String)
                 _tmpUpdate.Add(CurrentAnnotator.ID)
                 For i = 0 To Me.SelectedList.Count - 1
                     If CurrentAnnotator IsNot SelectedList(i) AndAlso (Not _tmpUpdate.Contains(SelectedList(i).ID)) Then
@@ -672,7 +672,7 @@ Partial Public Class CanvasBase
                 End If
                 MakingChange = True
                 CurrentAnnotator.Object_Y += _modifier
-                Dim _tmpUpdate As New List(Of String) With {.Capacity = 0}
+                Dim _tmpUpdate As New List(Of String)
                 _tmpUpdate.Add(CurrentAnnotator.ID)
                 For i = 0 To Me.SelectedList.Count - 1
                     If CurrentAnnotator IsNot SelectedList(i) AndAlso (Not _tmpUpdate.Contains(SelectedList(i).ID)) Then

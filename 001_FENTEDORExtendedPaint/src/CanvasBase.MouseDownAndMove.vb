@@ -136,7 +136,7 @@ Partial Public Class CanvasBase
         End If
 
         If SelectedList Is Nothing Then
-            SelectedList = New List(Of Annotater) With {.Capacity = 0}
+            SelectedList = New List(Of Annotater)
 
         End If
         ' l is the position divided by zoom, and ml adds _imageXY. Object hit tests and
@@ -452,7 +452,7 @@ Partial Public Class CanvasBase
                 If Not _Left Then
                     UnselectCurrentAnotate()
                     If SelectedList Is Nothing Then
-                        SelectedList = New List(Of Annotater) With {.Capacity = 0}
+                        SelectedList = New List(Of Annotater)
 
                     End If
 
@@ -603,7 +603,7 @@ Partial Public Class CanvasBase
 
                         ' The preview list is rebuilt from the committed points plus the cursor as
                         ' a rubber-band last point.
-                        _tp = New List(Of PointF) With {.Capacity = 0}
+                        _tp = New List(Of PointF)
                         _tp.AddRange(_TPoints)
                         _tp.Add(CType(e.Location, PointF))
 
@@ -614,7 +614,7 @@ Partial Public Class CanvasBase
                     Case DrawModes.Bezier
 
 
-                        _tp = New List(Of PointF) With {.Capacity = 0}
+                        _tp = New List(Of PointF)
                         Try
 
                             _tp.AddRange(_TPoints)
@@ -635,7 +635,7 @@ Partial Public Class CanvasBase
 
 
                     Case DrawModes.Polyline
-                        _tp = New List(Of PointF) With {.Capacity = 0}
+                        _tp = New List(Of PointF)
                         _tp.AddRange(_TPoints)
                         _tp.Add(CType(e.Location, PointF))
 

@@ -39,7 +39,7 @@ Partial Public Class CanvasBase
         If Not IsNothing(CurrentAnnotator) Then
             With CurrentAnnotator
                 If .IsResizing Then
-                    Dim BatchItems As New List(Of BatchItemResize) With {.Capacity = 0}
+                    Dim BatchItems As New List(Of BatchItemResize)
 
                     Dim BaseSize As SizeF = .BaseSize
                     Dim SizeAfter As SizeF = .Rect.Size
@@ -124,11 +124,11 @@ Partial Public Class CanvasBase
                     Dim offsetX As Single = .BaseLocation.X - .Rect.Location.X
                     Dim offsetY As Single = .BaseLocation.Y - .Rect.Location.Y
 
-                    Dim BatchItems As New List(Of BatchItemMove) With {.Capacity = 0}
+                    Dim BatchItems As New List(Of BatchItemMove)
                     BatchItems.Add(New BatchItemMove(CurrentAnnotator))
                     ' IDs already handled are tracked so the current layer is skipped and a layer
                     ' listed twice in SelectedList moves only once.
-                    Dim CompleteName As New List(Of String) With {.Capacity = 0}
+                    Dim CompleteName As New List(Of String)
                     CompleteName.Add(CurrentAnnotator.ID)
                     Dim BaseLocation As PointF
                     Dim LocationAfter As PointF
@@ -437,7 +437,7 @@ Partial Public Class CanvasBase
             Exit Sub
         End If
 
-        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater) With {.Capacity = 0}
+        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater)
         If IsNothing(_Image) = False Then
 
             If CurrentAnnotator IsNot Nothing AndAlso SkipBuffer = False Then
@@ -513,7 +513,7 @@ Partial Public Class CanvasBase
     ''' image.
     ''' </summary>
     Public Function GetFinalImage() As Image
-        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater) With {.Capacity = 0}
+        If gAnnotates Is Nothing Then gAnnotates = New List(Of Annotater)
         If IsNothing(_Image) = False Then
             Dim _annotatedfinalImage = CType(_Image.Clone(), Bitmap)
 

@@ -542,7 +542,7 @@ Partial Public Class CanvasFullDesigner
     Public Sub RenameLayer()
         ' Layers whose AnnotaterType is 0 are not passed on for renaming.
         If cvPaint.CurrentAnnotator Is Nothing Then Exit Sub
-        If cvPaint.CurrentAnnotator.AnnotaterType = 0 Then Exit Sub
+        If cvPaint.CurrentAnnotator.AnnotaterType = Enums.ObjectModes.Text Then Exit Sub
         lstLayers.RenameLayer()
     End Sub
 

@@ -47,10 +47,10 @@ Public Class GetSvgDetails
     ''' </summary>
     Sub New()
         BackTexture = ""
-        BackTransform = New List(Of PointF) With {.Capacity = 0}
-        Colors = New List(Of Color) With {.Capacity = 0}
+        BackTransform = New List(Of PointF)
+        Colors = New List(Of Color)
         CoverTexture = ""
-        CoverTransform = New List(Of PointF) With {.Capacity = 0}
+        CoverTransform = New List(Of PointF)
         DefaultBackColor = Color.FromArgb(246, 220, 111)
         DefaultColor = Color.FromArgb(246, 220, 111)
         DoubleSvg = ""
@@ -62,11 +62,11 @@ Public Class GetSvgDetails
         Layer_4 = Nothing
         NormalSvg = ""
         PackID = -1
-        Thumbnail_1 = New List(Of PointF) With {.Capacity = 0}
-        Thumbnail_2 = New List(Of PointF) With {.Capacity = 0}
+        Thumbnail_1 = New List(Of PointF)
+        Thumbnail_2 = New List(Of PointF)
         Thumbnail_3 = ""
-        Variables = New List(Of String) With {.Capacity = 0}
-        VariablesBack = New List(Of String) With {.Capacity = 0}
+        Variables = New List(Of String)
+        VariablesBack = New List(Of String)
         IsPack = False
         Title = ""
     End Sub
@@ -108,16 +108,16 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), Decrypt(ObjD.clmDouble, objP.clmSerial), ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), Decrypt(ObjD.clmLayer_1, objP.clmSerial), ""))
-                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), Decrypt(ObjD.clmLayer_3, objP.clmSerial), ""))
-                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing)
                     Me.NormalSvg = Decrypt(ObjD.clmNormal, objP.clmSerial)
                     ' A null thumbnail column leaves the list Nothing. The Paint_Thumbnail
                     ' overloads take Nothing as "no placement" and skip that preview.
-                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing)
+                    Me.Thumbnail_2 = If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing)
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -132,14 +132,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), ObjD.clmDouble, ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), ObjD.clmLayer_1, ""))
-                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), ObjD.clmLayer_3, ""))
-                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing)
                     Me.NormalSvg = ObjD.clmNormal
-                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing)
+                    Me.Thumbnail_2 = If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing)
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -160,14 +160,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), Decrypt(ObjD.clmDouble, objP.clmSerial), ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), Decrypt(ObjD.clmLayer_1, objP.clmSerial), ""))
-                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), Decrypt(ObjD.clmLayer_3, objP.clmSerial), ""))
-                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing)
                     Me.NormalSvg = CStr(IIf(Not IsDBNull(ObjD.clmNormal), Decrypt(ObjD.clmNormal, objP.clmSerial), ""))
-                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing)
+                    Me.Thumbnail_2 = If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing)
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -182,14 +182,14 @@ Public Class GetSvgDetails
                     Me.DefaultColor = ConvertRgbStringToColor(ObjD.clmColor)
                     Me.DoubleSvg = CStr(IIf(Not IsDBNull(ObjD.clmDouble), ObjD.clmDouble, ""))
                     Me.ID = ObjD.ID
-                    Me.Layer_0 = CType(If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing), Image)
+                    Me.Layer_0 = If(Not IsDBNull(ObjD.clmLayer_0), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_0), Nothing)
                     Me.Layer_1 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_1), ObjD.clmLayer_1, ""))
-                    Me.Layer_2 = CType(If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing), Image)
+                    Me.Layer_2 = If(Not IsDBNull(ObjD.clmLayer_2), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_2), Nothing)
                     Me.Layer_3 = CStr(IIf(Not IsDBNull(ObjD.clmLayer_3), ObjD.clmLayer_3, ""))
-                    Me.Layer_4 = CType(If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing), Image)
+                    Me.Layer_4 = If(Not IsDBNull(ObjD.clmLayer_4), FENTEDOR.ImageTools.Convertor.ImageFromByte(ObjD.clmLayer_4), Nothing)
                     Me.NormalSvg = CStr(IIf(Not IsDBNull(ObjD.clmNormal), ObjD.clmNormal, ""))
-                    Me.Thumbnail_1 = CType(If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing), List(Of PointF))
-                    Me.Thumbnail_2 = CType(If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing), List(Of PointF))
+                    Me.Thumbnail_1 = If(Not IsDBNull(ObjD.clmThumb_0), GetPoints(ObjD.clmThumb_0), Nothing)
+                    Me.Thumbnail_2 = If(Not IsDBNull(ObjD.clmThumb_1), GetPoints(ObjD.clmThumb_1), Nothing)
                     Me.Thumbnail_3 = ObjD.clmThumb_2
                     Me.Variables = GetVariables(ObjD.clmNormalVariables)
                     Me.VariablesBack = GetVariables(ObjD.clmDoubleVariables)
@@ -199,10 +199,10 @@ Public Class GetSvgDetails
 
         Catch ex As Exception
             Me.BackTexture = ""
-            Me.BackTransform = New List(Of PointF) With {.Capacity = 0}
-            Me.Colors = New List(Of Color) With {.Capacity = 0}
+            Me.BackTransform = New List(Of PointF)
+            Me.Colors = New List(Of Color)
             Me.CoverTexture = ""
-            Me.CoverTransform = New List(Of PointF) With {.Capacity = 0}
+            Me.CoverTransform = New List(Of PointF)
             Me.DefaultBackColor = Color.FromArgb(246, 220, 111)
             Me.DefaultColor = Color.FromArgb(246, 220, 111)
             Me.DoubleSvg = ""
@@ -213,11 +213,11 @@ Public Class GetSvgDetails
             Me.Layer_3 = ""
             Me.Layer_4 = Nothing
             Me.NormalSvg = ""
-            Me.Thumbnail_1 = New List(Of PointF) With {.Capacity = 0}
-            Me.Thumbnail_2 = New List(Of PointF) With {.Capacity = 0}
+            Me.Thumbnail_1 = New List(Of PointF)
+            Me.Thumbnail_2 = New List(Of PointF)
             Me.Thumbnail_3 = ""
-            Me.Variables = New List(Of String) With {.Capacity = 0}
-            Me.VariablesBack = New List(Of String) With {.Capacity = 0}
+            Me.Variables = New List(Of String)
+            Me.VariablesBack = New List(Of String)
             Me.Title = ""
         End Try
     End Sub
@@ -227,9 +227,9 @@ Public Class GetSvgDetails
     ''' coordinate goes through CInt, so fractional values are rounded to whole numbers.
     ''' </summary>
     Private Function GetPoints(_Str As String) As List(Of PointF)
-        If _Str.Trim = "" Then Return New List(Of PointF) With {.Capacity = 0}
+        If _Str.Trim = "" Then Return New List(Of PointF)
         Dim strSplit As String() = _Str.Split("|"c)
-        Dim lstPoints As New List(Of PointF) With {.Capacity = 0}
+        Dim lstPoints As New List(Of PointF)
         For Each item In strSplit
             If item.Trim <> "" Then
                 Dim strPoint As String() = item.Split(","c)
@@ -244,7 +244,7 @@ Public Class GetSvgDetails
     ''' </summary>
     Private Function GetColors(_str As String) As List(Of Color)
         Dim strSplit As String() = _str.Split(vbNewLine)
-        Dim lstColors As New List(Of Color) With {.Capacity = 0}
+        Dim lstColors As New List(Of Color)
         For Each item In strSplit
             If item.Trim <> "" Then lstColors.Add(ConvertRgbStringToColor(item))
         Next
@@ -262,7 +262,7 @@ Public Class GetSvgDetails
     ''' entry format.
     ''' </summary>
     Private Function GetVariables(_Str As String) As List(Of String)
-        Dim lstI As New List(Of String) With {.Capacity = 0}
+        Dim lstI As New List(Of String)
         Dim strSplit As String() = _Str.Split(vbNewLine)
         For Each item In strSplit
             If item.Trim <> "" Then lstI.Add(item.Trim)
@@ -342,7 +342,7 @@ Public Class GetSvgDetails
     End Function
     Private Function GetFiles(_Path As String) As List(Of String)
         Dim lstFiles As ReadOnlyCollection(Of String) = FileIO.FileSystem.GetFiles(_Path)
-        Dim lstReturn As New List(Of String) With {.Capacity = 0}
+        Dim lstReturn As New List(Of String)
         For Each fd As String In lstFiles
             If Not FileIO.FileSystem.GetFileInfo(fd).Attributes.ToString.Contains("Hidden") Then
                 lstReturn.Add(fd)
@@ -770,7 +770,7 @@ Public Class GetSvgDetails
     ''' </summary>
     Function GetLastModifiedFiles(_Path As String) As List(Of String)
         Dim lstFiles As ReadOnlyCollection(Of String) = FileIO.FileSystem.GetFiles(_Path)
-        Dim TmpLst As New List(Of String) With {.Capacity = 0}
+        Dim TmpLst As New List(Of String)
         For i As Integer = 0 To lstFiles.Count - 1
             If Not FileIO.FileSystem.GetFileInfo(lstFiles(i)).Attributes.ToString.Contains("Hidden") Then
                 TmpLst.Add(lstFiles(i))
@@ -794,7 +794,7 @@ Public Class GetSvgDetails
             For i As Integer = 0 To tbl.DefaultView.ToTable.Rows.Count - 1
                 TmpLst.Add(CStr(tbl.DefaultView.ToTable.Rows(i)("clmFile")))
             Next
-            Dim lstReturn As New List(Of String) With {.Capacity = 0}
+            Dim lstReturn As New List(Of String)
             ' Only the two newest files are kept, with the second-newest first and the newest
             ' last. With a (newest), b and c this returns {b, a}. Callers pass index 1 to the
             ' second placement, which is drawn later and so lands on top.

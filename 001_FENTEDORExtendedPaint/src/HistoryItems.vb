@@ -62,7 +62,7 @@ Public Class HistoryDetails_DeletedLayer
 End Class
 <Serializable>
 Public Class HistoryDetails_DeletedLayers
-	Public Property Items As List(Of HistoryDetails_DeletedLayer) = New List(Of HistoryDetails_DeletedLayer) With {.Capacity = 0}
+	Public Property Items As List(Of HistoryDetails_DeletedLayer) = New List(Of HistoryDetails_DeletedLayer)
 	Public Sub Add(itm As Annotater, canv As CanvasBase)
 		Items.Add(New HistoryDetails_DeletedLayer(itm, canv))
 	End Sub
@@ -70,17 +70,17 @@ End Class
 
 <Serializable>
 Public Class HistoryDetails_BatchMoved
-	Public Property Items As List(Of BatchItemMove) = New List(Of BatchItemMove) With {.Capacity = 0}
+	Public Property Items As List(Of BatchItemMove) = New List(Of BatchItemMove)
 	Public Sub New()
-		Items = New List(Of BatchItemMove) With {.Capacity = 0}
+		Items = New List(Of BatchItemMove)
 	End Sub
 
 End Class
 <Serializable>
 Public Class HistoryDetails_BatchResized
-	Public Property Items As List(Of BatchItemResize) = New List(Of BatchItemResize) With {.Capacity = 0}
+	Public Property Items As List(Of BatchItemResize) = New List(Of BatchItemResize)
 	Public Sub New()
-		Items = New List(Of BatchItemResize) With {.Capacity = 0}
+		Items = New List(Of BatchItemResize)
 	End Sub
 
 
@@ -143,11 +143,11 @@ End Class
 
 <Serializable>
 Public Class HistoryItems
-	Private _Layers As List(Of LayerManager) = New List(Of LayerManager) With {.Capacity = 0}
+	Private _Layers As List(Of LayerManager) = New List(Of LayerManager)
 	Private _HasUndo As Boolean
 	Private _HasRedo As Boolean
 	Public Sub New()
-		_Layers = New List(Of LayerManager) With {.Capacity = 0}
+		_Layers = New List(Of LayerManager)
 		_CurrentIndex = 0
 	End Sub
 
@@ -184,7 +184,7 @@ Public Class HistoryItems
 
 		' An empty list is stored as a fresh empty list rather than the caller's instance.
 		If _itm.Count = 0 Then
-			_Layers.Add(New LayerManager(New List(Of Annotater) With {.Capacity = 0}, _img))
+			_Layers.Add(New LayerManager(New List(Of Annotater), _img))
 		Else
 			_Layers.Add(New LayerManager(_itm, _img))
 		End If
@@ -274,7 +274,7 @@ Public Class HistoryItems
 End Class
 <Serializable>
 Public Class LayerManager
-	Public Property Items As List(Of Annotater) = New List(Of Annotater) With {.Capacity = 0}
+	Public Property Items As List(Of Annotater) = New List(Of Annotater)
 	Private _Image As Byte() = Nothing
 	Public Property Project As Byte()
 		Get

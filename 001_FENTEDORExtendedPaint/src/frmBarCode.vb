@@ -106,13 +106,13 @@ Public Class frmBarCode
     End Function
 
     Public Function GenerateVCard() As String
-        Dim card As vCardLib.Models.vCard = New vCardLib.Models.vCard(CType(2, vCardLib.Enums.vCardVersion))
+        Dim card As vCardLib.Models.vCard = New vCardLib.Models.vCard(vCardVersion.V3)
         card.Title = txtTitle.Text
         card.Name = New vCardLib.Models.Name(txtLastName.Text, txtFirstName.Text, "", txtTitle.Text, "")
         ' Empty fields are skipped so the card carries no blank entries. SetData reads back only
         ' the first email and the first phone.
-        If txtvEmail.Text <> "" Then card.EmailAddresses.Add(New EmailAddress With {.Type = CType(1, vCardLib.Enums.EmailAddressType), .Value = txtvEmail.Text})
-        If txtvPhone.Text <> "" Then card.PhoneNumbers.Add(New TelephoneNumber With {.Type = CType(512, vCardLib.Enums.TelephoneNumberType), .Value = txtvPhone.Text})
+        If txtvEmail.Text <> "" Then card.EmailAddresses.Add(New EmailAddress With {.Type = EmailAddressType.Internet, .Value = txtvEmail.Text})
+        If txtvPhone.Text <> "" Then card.PhoneNumbers.Add(New TelephoneNumber With {.Type = TelephoneNumberType.Work, .Value = txtvPhone.Text})
         card.Organization = New Organization(txtCompany.Text, "", "")
         ' This overwrites card.Title set above. The honorific is serialised as the name
         ' prefix instead.

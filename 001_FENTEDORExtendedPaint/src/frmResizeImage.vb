@@ -211,9 +211,9 @@ Public Class frmResizeImage
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         ' Restores the unit and size shown at load, undoing any ChangeUnit done while the dialog
         ' was open.
-        CType(Canvas.ProjectDimensions, Dimensions).BaseUnit = cbUnit.Properties.Items.IndexOf(txtBaseUnit.Text)
-        CType(Canvas.ProjectDimensions, Dimensions).Width = CSng(txtWidth.Text)
-        CType(Canvas.ProjectDimensions, Dimensions).Height = CSng(txtHeight.Text)
+        Canvas.ProjectDimensions.BaseUnit = cbUnit.Properties.Items.IndexOf(txtBaseUnit.Text)
+        Canvas.ProjectDimensions.Width = CSng(txtWidth.Text)
+        Canvas.ProjectDimensions.Height = CSng(txtHeight.Text)
 
         Me.DialogResult = DialogResult.Cancel
         Me.Close()

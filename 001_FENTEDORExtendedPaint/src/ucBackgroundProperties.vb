@@ -66,7 +66,7 @@ Public Class ucBackgroundProperties
         _Loading = True
         If CurrentShape Is Nothing Then
         ElseIf CurrentShape.AnnotaterType = Enums.ObjectModes.Text Or CurrentShape.AnnotaterType = Enums.ObjectModes.Image Then
-            With CType(CurrentShape, Annotater)
+            With CurrentShape
                 txtOpacity.Value = .BackOpacity
                 txtColor.Color = .BackColor
             End With

@@ -52,7 +52,7 @@ Public Class ucLineProperties
             ' Only line shapes fill the controls. For any other shape the controls keep the values
             ' they already show.
             If CurrentShape.AnnotaterType = Enums.ObjectModes.Line Then
-                With DirectCast(CurrentShape, Annotater)
+                With CurrentShape
                     Me.txtThickness.Value = .BorderWidth
                     Me.txtOpacity.Value = .BorderOpacity
                     Me.ceColor.Color = .BorderColor

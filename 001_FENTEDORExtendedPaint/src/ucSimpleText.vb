@@ -38,7 +38,7 @@ Public Class ucSimpleText
         If CurrentShape Is Nothing Then Exit Sub
         ' Only plain-text type 0 and the listed balloon, banner and outline shapes are loaded. For
         ' any other shape the controls keep their previous values.
-        If (CurrentShape.AnnotaterType = 0 AndAlso CurrentShape.TextType <> Enums.eTextType.HTML) Or _
+        If (CurrentShape.AnnotaterType = Enums.ObjectModes.Text AndAlso CurrentShape.TextType <> Enums.eTextType.HTML) Or _
             (CurrentShape.AnnotaterType = Enums.ObjectModes.BalloonBubble Or CurrentShape.AnnotaterType = Enums.ObjectModes.BalloonEllipse Or CurrentShape.AnnotaterType = Enums.ObjectModes.BalloonRectangle Or
             CurrentShape.AnnotaterType = Enums.ObjectModes.Banner_1 Or CurrentShape.AnnotaterType = Enums.ObjectModes.Banner_2 Or CurrentShape.AnnotaterType = Enums.ObjectModes.Circle Or CurrentShape.AnnotaterType = Enums.ObjectModes.Diamond Or CurrentShape.AnnotaterType = Enums.ObjectModes.Ellipse Or CurrentShape.AnnotaterType = Enums.ObjectModes.BalloonEllipse Or CurrentShape.AnnotaterType = Enums.ObjectModes.Rectangle) Then
             With CurrentShape
