@@ -362,8 +362,7 @@ Public Class GetSvgDetails
 
     Function Paint_NormalView_Image(_Color As Color, Optional _size As Integer = 512) As Image
         Dim SvgPicture As String = ApplyColor(Me.NormalSvg, _Color, Me.Variables)
-        Dim Img As Image = ConvertSvgPng(SvgPicture, _size)
-        Return Img
+        Return ConvertSvgPng(SvgPicture, _size)
     End Function
 
     ''' <summary>
@@ -375,8 +374,7 @@ Public Class GetSvgDetails
 
     Function Paint_DoubleView_Image(_Color As Color, Optional _size As Integer = 512) As Image
         Dim SvgPicture As String = ApplyColor(Me.DoubleSvg, _Color, Me.Variables)
-        Dim Img As Image = ConvertSvgPng(SvgPicture, _size)
-        Return Img
+        Return ConvertSvgPng(SvgPicture, _size)
     End Function
 
     ''' <summary>
