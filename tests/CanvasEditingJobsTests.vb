@@ -111,6 +111,15 @@ Public Class CanvasEditingJobsTests
     End Sub
 
     <Test>
+    Public Sub EqualHorizontalSpaceFromAReferenceOnTheRightSpreadsLeftwards()
+        AddRectangleAndCircle(False)
+        designer.cvPaint.AddToSelection(Layer(Enums.ObjectModes.Rectangle))
+        CType(Member(designer, "bbiEqualH"), DevExpress.XtraBars.BarItem).PerformClick()
+        Assert.AreEqual(250, Layer(Enums.ObjectModes.Circle).MinX, 0.5, "the reference stays")
+        Assert.AreEqual(40, Layer(Enums.ObjectModes.Rectangle).MinX, 0.5, "the last item stays at its end")
+    End Sub
+
+    <Test>
     Public Sub TypedToolsBarValueIsAppliedOnEnterOrTab()
         AddRectangleAndCircle(False)
         Dim cv = designer.cvPaint, circle = cv.CurrentAnnotator

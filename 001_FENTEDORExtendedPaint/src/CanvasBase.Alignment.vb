@@ -358,8 +358,8 @@ Partial Public Class CanvasBase
                     ' and four items, Space is 100.
                     Dim Space As Integer = Math.Abs((StartX - EndX) / (SelectedList.Count - 1))
                     Dim Up As Integer = 1
-                    ' Both branches assign the same positions, StartX + i * Space by list index.
-                    ' They differ only in the order items are added to ActionList.
+                    ' Both branches place the items by list index, i * Space from StartX toward
+                    ' EndX: rightwards from a reference on the left, leftwards from one on the right.
                     If StartX < EndX Then
                         'Draw from left to right
                         For i As Integer = 0 To SelectedList.Count - 1
@@ -374,7 +374,7 @@ Partial Public Class CanvasBase
                         'Draw from right to left
                         For i As Integer = SelectedList.Count - 1 To 0 Step -1
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
-                            SelectedList.Item(i).Object_X = StartX + (i * Space)
+                            SelectedList.Item(i).Object_X = StartX - (i * Space)
                             SelectedList.Item(i)._Redraw = True
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                         Next
@@ -408,7 +408,7 @@ Partial Public Class CanvasBase
                         'Draw from bottom to top
                         For i As Integer = SelectedList.Count - 1 To 0 Step -1
                             Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
-                            SelectedList.Item(i).Object_Y = StartY + (i * Space)
+                            SelectedList.Item(i).Object_Y = StartY - (i * Space)
                             SelectedList.Item(i)._Redraw = True
                             ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                         Next
