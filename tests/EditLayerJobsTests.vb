@@ -76,6 +76,30 @@ Public Class EditLayerJobsTests
         Assert.AreEqual(Color.Red.ToArgb(), second.BorderColor.ToArgb())
     End Sub
 
+    <Test, Timeout(20000)>
+    Public Sub MaskAppliedInTheMaskDialogShowsTheMaskedLayerAtOnce()
+        Dim cv = designer.cvPaint
+        AddRectangle()
+        CType(Member(designer, "btnEllipse"), DevExpress.XtraBars.BarItem).PerformClick()
+        cv.CurrentAnnotator.ShapeFillColor = Color.Red
+        ' The dialog gets the rectangle below as the covering mask and OK as soon as it shows.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of frmMask)().FirstOrDefault()
+                               If f IsNot Nothing Then t.Stop() : CType(Member(f, "lstLayers"), DevExpress.XtraEditors.ListBoxControl).SelectedIndex = 1 : CType(Member(f, "btnOK"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                           End Sub
+        t.Start()
+        CType(Member(cv, "ApplyMaskToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+        t.Dispose()
+        Dim buffer = CType(Member(cv, "_PreAnnotatedImage"), Bitmap)
+        Assert.AreEqual(Color.Red.ToArgb(), buffer.GetPixel(200, 150).ToArgb(), "the masked ellipse is drawn")
+        ' A redraw releases the mask picture and the buffer that it replaces.
+        Dim mask = CType(cv.CurrentAnnotator.AppliedMask, Bitmap)
+        cv.AssembleBitmap()
+        Assert.Throws(Of ArgumentException)(Sub() mask.GetPixel(0, 0))
+        Assert.Throws(Of ArgumentException)(Sub() buffer.GetPixel(0, 0))
+    End Sub
+
     <Test>
     Public Sub ClearedTextShowsInTheTextPanel()
         designer.AddText("Some words")

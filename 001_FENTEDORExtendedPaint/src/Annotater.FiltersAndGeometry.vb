@@ -495,7 +495,9 @@ Partial Public Class Annotater
                 End If
 
                 If _ToMaskBMP IsNot Nothing Then
-                    ' A copy goes to _AppliedMask so the working bitmap can be disposed here.
+                    ' A copy goes to _AppliedMask, in place of the last one, so the working bitmap
+                    ' can be disposed here.
+                    If _AppliedMask IsNot Nothing Then _AppliedMask.Dispose()
                     _AppliedMask = _ToMaskBMP.Clone
                     _ToMaskBMP.Dispose()
                     _ToMaskBMP = Nothing
@@ -553,10 +555,6 @@ Partial Public Class Annotater
         Dim rer As Integer = _Radius
 
         ' Top Left Corner    
-        led = 1
-        rel = 1
-        ret = 1
-        rer = 1
 
 
         pa.AddArc(re.X, re.Y, led, led, 180, 90)

@@ -849,8 +849,10 @@ Partial Public Class Annotater
             _ClipByCover = value
             If Not IsLoading AndAlso Not mduCodes.MainCanvas.MakingChange Then RaiseEvent AnnotaterChanged(Enums.ActionTypes.ChangeProperties, Nothing, Nothing)
             ' The mask is refreshed on every assignment, even while loading, whereas MaskLayer and
-            ' MaskStyle skip the refresh during loading.
+            ' MaskStyle skip the refresh during loading. The rebuild makes the canvas-sized copy
+            ' that DrawIt masks.
             RefreshMask()
+            If Not IsLoading Then BuildImage(False)
         End Set
     End Property
 

@@ -216,6 +216,7 @@ Partial Public Class Annotater
         If BuiltImage Is Nothing OrElse _skipBuild Then Exit Sub
         Using mx As New Matrix
             mx.RotateAt(-Me.RotateAngle, Me.ptCenter)
+            g.Transform = mx
             ' With no active mask the clip is cleared so an earlier clip does not carry over.
             If IsMaskActive Then
                 g.SetClip(maskPath)
@@ -257,7 +258,9 @@ Partial Public Class Annotater
 
         ' The alpha is ShadowOpacity/100*255 converted to Integer. Example: 50 gives 127.5, which
         ' rounds to 128.
+        Dim uncoloured As Bitmap = _shImage
         _shImage = doRecolorImage(_shImage, Color.Black, Color.FromArgb((Me.ShadowOpacity / 100) * 255, _ShadowColor))
+        uncoloured.Dispose()
 
 
         Using TmpImage As New Bitmap(_shImage.Width, _shImage.Height)
@@ -281,12 +284,15 @@ Partial Public Class Annotater
                     matrix.RotateAt(-RotateAngle, New PointF(_shImage.Width / 2.0F,
                                              _shImage.Height / 2.0F))
                     gs.Transform = matrix
+                    matrix.Dispose()
                 End If
 
                 gs.DrawImage(_shImage, New Rectangle(0, 0, _shImage.Width, _shImage.Height), 0, 0, _shImage.Width, _shImage.Height, GraphicsUnit.Pixel, ia)
+                gs.Dispose()
 
 
                 ' Clone before the Using block ends, because TmpImage is disposed there.
+                _shImage.Dispose()
                 _shImage = TmpImage.Clone
             End Using
         End Using
@@ -381,8 +387,12 @@ Public Shared Function CompressImage(inputImage As Image, quality As Long) As Im
 
                     inputImage.Save(memoryStream, encoderInfo, encoderParams)
 
-                    ' Load the compressed image from the memory stream
-                    Return Image.FromStream(memoryStream)
+                    ' Load the compressed image from the start of the memory stream, copied so it
+                    ' outlives the stream
+                    memoryStream.Position = 0
+                    Using compressed As Image = Image.FromStream(memoryStream)
+                        Return New Bitmap(compressed)
+                    End Using
                 End Using
 
     Catch ex As Exception
@@ -430,12 +440,13 @@ End Function
                             ' msk.
                             Using MyMask As Image = mduCodes.MainCanvas.GetLayerByID(MaskLayer).FinalBuiltImage(False)
                                 If MyMask IsNot Nothing Then
-
+                                    Dim unmasked As Image = msk
                                     If MaskStyle = CombineMode.Replace Then
                                         msk = SetMask(msk, MyMask)
                                     ElseIf MaskStyle = CombineMode.Xor Then
                                         msk = SetMaskR(msk, MyMask)
                                     End If
+                                    If msk IsNot unmasked Then unmasked.Dispose()
                                 End If
                             End Using
                         End If
@@ -449,6 +460,7 @@ End Function
                         Using bd As New Bitmap(msk)
 
                             ext_ImageFilters.Filters(bd).DropShadow(Color.FromArgb(_ShadowOpacity * 255 / 100, _ShadowColor), New Point(_ShadowX, _ShadowY), _BlurAmount)
+                            msk.Dispose()
                             msk = bd.Clone
                         End Using
                     End If
@@ -461,7 +473,9 @@ End Function
                         _Mask.Dispose()
                         _Mask = Nothing
                     End If
-                    ' Keeps a copy for the AppliedMask property; msk itself is released next.
+                    ' Keeps a copy for the AppliedMask property, in place of the last one; msk
+                    ' itself is released next.
+                    If _AppliedMask IsNot Nothing Then _AppliedMask.Dispose()
                     _AppliedMask = msk.Clone
                     msk.Dispose()
                     msk = Nothing
@@ -593,7 +607,7 @@ End Function
         Next
 
         ' Create a new Bitmap with the cropped size
-        Dim croppedBitmap As New Bitmap(endX - startX, endY - startY)
+        Dim croppedBitmap As New Bitmap(endX - startX + 1, endY - startY + 1)
 
         ' Copy the cropped portion of the original Bitmap to the new Bitmap
         Using g As Graphics = Graphics.FromImage(croppedBitmap)
@@ -619,9 +633,9 @@ End Function
                 End If
             Next
         Next
-        ' If no pixel is recorded, Max on an empty list throws. Sizing is end minus start, as in
-        ' CropBitmap.
-        Dim LRegion = New Bitmap(xList.Max - xList.Min, yList.Max - yList.Min)
+        ' If no pixel is recorded, Max on an empty list throws. Sizing is end minus start plus one,
+        ' as in CropBitmap.
+        Dim LRegion = New Bitmap(xList.Max - xList.Min + 1, yList.Max - yList.Min + 1)
         Using g As Graphics = Graphics.FromImage(LRegion)
             g.DrawImage(original,
                 New Rectangle(0, 0, LRegion.Width, LRegion.Height),

@@ -67,7 +67,7 @@ Partial Public Class CanvasBase
                                         ' Layers with KeepRatio set get only the width change
                                         ' here. Their height is not adjusted in this loop.
                                         If SelectedList(i).KeepRatio = False Then SelectedList(i).ObjectHeight += offSetH
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
                                         SizeAfter = SelectedList.Item(i).Rect.Size
 
                                     Case eResizing.BothBL
@@ -78,7 +78,7 @@ Partial Public Class CanvasBase
                                         SelectedList(i).Object_X += offSetW * -1
                                         SelectedList(i).ObjectWidth += offSetW
                                         If SelectedList(i).KeepRatio = False Then SelectedList(i).ObjectHeight += offSetH
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
 
                                     Case eResizing.BothTL
                                         SelectedList(i).Object_X += offSetW * -1
@@ -87,25 +87,25 @@ Partial Public Class CanvasBase
                                         SelectedList(i).Object_Y += offSetH * -1
                                         SelectedList(i).ObjectWidth += offSetW
                                         If SelectedList(i).KeepRatio = False Then SelectedList(i).ObjectHeight += offSetH
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
 
                                     Case eResizing.Horz
                                         SelectedList(i).ObjectWidth += offSetW
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
 
                                     Case eResizing.HorzL
                                         SelectedList(i).Object_X += offSetW * -1
                                         SelectedList(i).ObjectWidth += offSetW
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
 
                                     Case eResizing.Vert
                                         SelectedList(i).ObjectHeight += offSetH
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
 
                                     Case eResizing.VertT
                                         SelectedList(i).Object_Y += offSetH * -1
                                         SelectedList(i).ObjectHeight += offSetH
-                                        If .SvgImage IsNot Nothing AndAlso .SvgImage <> "" Then .RefreshSVG()
+                                        If SelectedList(i).SvgImage IsNot Nothing AndAlso SelectedList(i).SvgImage <> "" Then SelectedList(i).RefreshSVG()
                                 End Select
 
                                 SelectedList.Item(i).IsLoading = False
@@ -289,7 +289,7 @@ Partial Public Class CanvasBase
             ' draw fails, the full composite is drawn instead.
             If _PreAnnotatedImage IsNot Nothing AndAlso CurrentAnnotator IsNot Nothing Then
                 Try
-                    e.Graphics.DrawImage(CType(_PreAnnotatedImage.Clone(), System.Drawing.Image), DestRect, SrcRect, GraphicsUnit.Pixel)
+                    e.Graphics.DrawImage(_PreAnnotatedImage, DestRect, SrcRect, GraphicsUnit.Pixel)
                 Catch ex As ArgumentException
                     e.Graphics.DrawImage(_annotatedImage, DestRect, SrcRect, GraphicsUnit.Pixel)
                 Catch ex As Exception
@@ -448,7 +448,7 @@ Partial Public Class CanvasBase
                         btiConv.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
 
                         If _Pre IsNot Nothing Then
-                            btiConv.DrawImage(_Pre.Clone(), 0, 0)
+                            btiConv.DrawImage(_Pre, 0, 0)
                         End If
                         ' During a drag, unless Forced is set, the current layer is drawn with 70
                         ' instead of 100 and _Post is left out.
@@ -466,6 +466,7 @@ Partial Public Class CanvasBase
                         End If
                     End Using
 
+                    If _PreAnnotatedImage IsNot Nothing Then _PreAnnotatedImage.Dispose()
                     _PreAnnotatedImage = DirectCast(bmp.Clone(), Image)
 
                     bmp.Dispose()

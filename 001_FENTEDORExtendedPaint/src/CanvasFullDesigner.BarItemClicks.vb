@@ -123,7 +123,7 @@ Partial Public Class CanvasFullDesigner
         mduCodes.ResizeTheProject(Me)
         ' After the resize, the pixel size is copied from the image again so that
         ' ProjectDimensions follows the new canvas size.
-        cvPaint.ProjectDimensions.SetSizeInPx(cvPaint.Image.Size)
+        If cvPaint.Image IsNot Nothing Then cvPaint.ProjectDimensions.SetSizeInPx(cvPaint.Image.Size)
     End Sub
     Private Sub btnChangeBackground_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnChangeBackground.ItemClick
         mduCodes.ChangeTheBackground(Me)
