@@ -54,6 +54,10 @@ Public Class CanvasEditingJobsTests
         DragHandle("ptsResizeRectBottomLeft", -30, 20)
         Assert.Greater(g.ObjectWidth, width + 10)
         Assert.AreEqual(right, g.Rect.Right, 0.5, "the right edge stays")
+        Dim height = g.ObjectHeight
+        ' Kept in ratio, a drag straight down that passes the width makes it taller.
+        DragHandle("ptsResizeRectBottomLeft", 0, 200)
+        Assert.Greater(g.ObjectHeight, height + 100, "taller")
     End Sub
 
     <Test>
@@ -79,6 +83,16 @@ Public Class CanvasEditingJobsTests
         cv.Undo()
         Assert.AreEqual(rx + 1, Layer(Enums.ObjectModes.Rectangle).Object_X, "rectangle")
         Assert.AreEqual(cx + 1, Layer(Enums.ObjectModes.Circle).Object_X, "circle")
+    End Sub
+
+    <Test>
+    Public Sub ClickAfterANudgeLeavesTheOtherSelectedLayerInPlace()
+        AddRectangleAndCircle()
+        Dim cv = designer.cvPaint
+        Dim rx = Layer(Enums.ObjectModes.Rectangle).Object_X
+        Raise(cv, "OnKeyDown", New KeyEventArgs(Keys.Right))
+        Mouse("OnMouseDown", 300, 100) : Mouse("OnMouseUp", 300, 100)
+        Assert.AreEqual(rx + 1, Layer(Enums.ObjectModes.Rectangle).Object_X)
     End Sub
 
     <Test, Timeout(20000)>
@@ -117,6 +131,24 @@ Public Class CanvasEditingJobsTests
         CType(Member(designer, "bbiEqualH"), DevExpress.XtraBars.BarItem).PerformClick()
         Assert.AreEqual(250, Layer(Enums.ObjectModes.Circle).MinX, 0.5, "the reference stays")
         Assert.AreEqual(40, Layer(Enums.ObjectModes.Rectangle).MinX, 0.5, "the last item stays at its end")
+    End Sub
+
+    <Test>
+    Public Sub AlignMiddleLeavesTheCurrentLayerOutOfTheLayersDrawnBelowIt()
+        AddRectangleAndCircle()
+        CType(Member(designer, "btnAlignToMiddle"), DevExpress.XtraBars.BarItem).PerformClick()
+        Dim circle = Layer(Enums.ObjectModes.Circle)
+        Dim below = CType(Member(designer.cvPaint, "_Pre"), Bitmap)
+        Assert.AreEqual(designer.cvPaint.Image.GetPixel(300, 100).ToArgb(), below.GetPixel(CInt(circle.Rect.X + circle.Rect.Width / 2), CInt(circle.Rect.Y + circle.Rect.Height / 2)).ToArgb())
+    End Sub
+
+    <Test>
+    Public Sub RemoveHorizontalSpacePutsTheNextLayerAtATurnedLayersRightEdge()
+        AddRectangleAndCircle()
+        Dim first = designer.cvPaint.SelectedList(0)
+        first.RotateAngle = 45
+        CType(Member(designer, "btnRemHS"), DevExpress.XtraBars.BarItem).PerformClick()
+        Assert.AreEqual(first.MaxX, designer.cvPaint.SelectedList(1).MinX, 0.5)
     End Sub
 
     <Test>

@@ -101,6 +101,17 @@ Public Class EditLayerJobsTests
     End Sub
 
     <Test>
+    Public Sub ReloadedImageIsAnUndoStep()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "reloaded.png")
+        Using b As New Bitmap(60, 40) : b.Save(file, Imaging.ImageFormat.Png) : End Using
+        designer.AddImage(file)
+        Dim history = CType(Member(Member(designer.cvPaint, "NewHistoryController"), "History"), IList)
+        Dim steps = history.Count
+        designer.ReloadImage()
+        Assert.AreEqual(steps + 1, history.Count)
+    End Sub
+
+    <Test>
     Public Sub ClearedTextShowsInTheTextPanel()
         designer.AddText("Some words")
         Dim cv = designer.cvPaint

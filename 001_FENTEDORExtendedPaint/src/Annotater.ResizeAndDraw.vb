@@ -60,7 +60,7 @@ Partial Public Class Annotater
                         Dim W As Single = Me.Rect.Width
                         Dim H As Single = Me.Rect.Height
                         Dim FW As Single = Me.Rect.Width + (Me.Rect.X - points(0).X)
-                        Dim FH As Single = Me.Rect.Height + (Me.Rect.Y - points(0).Y)
+                        Dim FH As Single = points(0).Y - Me.Rect.Y
                         If FW >= FH Then
                             Dim _FW As Single = FW
                             Dim _FH As Single = _FW * H / W

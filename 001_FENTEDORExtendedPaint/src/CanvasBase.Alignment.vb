@@ -321,7 +321,7 @@ Partial Public Class CanvasBase
                     MakingChange = False
                     AddHistory(Enums.ActionTypes.BatchChange_Move, Enums.LayerProperties.None, ActionList)
                     RaiseEvent CheckProperties(CurrentAnnotator)
-                    Order(Nothing)
+                    Order(CurrentAnnotator)
                     SetSelectionRect()
                     AssembleBitmap(False)
                 End If
@@ -429,9 +429,9 @@ Partial Public Class CanvasBase
                         Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                         ' Each item is placed against the previous one after that one has already
                         ' moved, so the chain runs in list order from item 0, which is never
-                        ' moved. With item 0 at MinX 10 and ObjectWidth 50, item 1 gets Object_X
-                        ' 60 plus its own origin-to-bound offset.
-                        SelectedList.Item(i).Object_X = SelectedList.Item(i - 1).MinX + SelectedList.Item(i - 1).ObjectWidth + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
+                        ' moved. With item 0 at MinX 10 and NewWidth (its turned width) 50, item 1
+                        ' gets Object_X 60 plus its own origin-to-bound offset.
+                        SelectedList.Item(i).Object_X = SelectedList.Item(i - 1).MinX + SelectedList.Item(i - 1).NewWidth + (SelectedList.Item(i).Object_X - SelectedList.Item(i).MinX)
                         SelectedList.Item(i)._Redraw = True
                         ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                     Next
@@ -450,8 +450,8 @@ Partial Public Class CanvasBase
                     For i As Integer = 1 To SelectedList.Count - 1
                         Dim OldRect As PointF = SelectedList.Item(i).Rect.Location
                         ' Same chaining as RemoveHor, using the previous item's MinY and
-                        ' ObjectHeight after it has moved.
-                        SelectedList.Item(i).Object_Y = SelectedList.Item(i - 1).MinY + SelectedList.Item(i - 1).ObjectHeight + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
+                        ' NewHeight after it has moved.
+                        SelectedList.Item(i).Object_Y = SelectedList.Item(i - 1).MinY + SelectedList.Item(i - 1).NewHeight + (SelectedList.Item(i).Object_Y - SelectedList.Item(i).MinY)
                         SelectedList.Item(i)._Redraw = True
                         ActionList.Add(New BatchItemMove(SelectedList.Item(i)))
                     Next

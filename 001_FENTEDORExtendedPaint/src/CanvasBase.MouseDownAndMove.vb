@@ -161,6 +161,8 @@ Partial Public Class CanvasBase
         If Not IsNothing(CurrentAnnotator) Then
             If CurrentAnnotator.IsMouseOver_Object(ml) = True And My.Computer.Keyboard.ShiftKeyDown = False And My.Computer.Keyboard.CtrlKeyDown = False And My.Computer.Keyboard.AltKeyDown = False Then
                 MouseMoving = True
+                ' The drag starts from where the layer is now, even after a nudge or a typed X/Y.
+                CurrentAnnotator.BaseLocation = CurrentAnnotator.Rect.Location
 
                 ' The grab offset keeps the clicked point under the cursor: MouseMove places the
                 ' object at l minus this offset.

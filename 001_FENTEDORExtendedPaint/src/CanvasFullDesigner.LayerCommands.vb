@@ -100,7 +100,8 @@ Partial Public Class CanvasFullDesigner
                     cvPaint.RebuildCurrent()
                     cvPaint.AssembleBitmap()
                 Catch ex As Exception
-
+                    cvPaint.MakingChange = False
+                    cvPaint.CurrentAnnotator.IsLoading = False
                 End Try
             End If
         End With
@@ -138,12 +139,14 @@ Partial Public Class CanvasFullDesigner
             cvPaint.CurrentAnnotator.ObjectWidth = cvPaint.CurrentAnnotator.ObjectWidth
             cvPaint.CurrentAnnotator.IsLoading = False
             RestoreOriginalSize()
-            cvPaint.MakingChange = True
+            cvPaint.MakingChange = False
             cvPaint.Order()
             cvPaint.AddHistory()
             cvPaint.RebuildCurrent()
             cvPaint.AssembleBitmap()
         Catch ex As Exception
+            cvPaint.MakingChange = False
+            cvPaint.CurrentAnnotator.IsLoading = False
         End Try
     End Sub
     Sub CropImage()
